@@ -1,0 +1,4 @@
+Partial Class dlgFilter
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,313 @@
+Partial Class frmFleetOutstanding
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart8()
+        SheetView3.Cells.Get(6, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 4).Locked = True
+        SheetView3.Cells.Get(6, 4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 5).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 5).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType11 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType11.DecimalPlaces = 1
+        NumberCellType11.MaximumValue = 10000000.0R
+        NumberCellType11.MinimumValue = -10000000.0R
+        NumberCellType11.ReadOnly = True
+        SheetView3.Cells.Get(6, 5).CellType = NumberCellType11
+        SheetView3.Cells.Get(6, 5).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 5).Locked = True
+        SheetView3.Cells.Get(6, 5).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 6).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 6).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType12 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType12.DecimalPlaces = 0
+        NumberCellType12.MaximumValue = 10000000.0R
+        NumberCellType12.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(6, 6).CellType = NumberCellType12
+        SheetView3.Cells.Get(6, 6).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 6).Locked = True
+        SheetView3.Cells.Get(6, 6).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 7).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 7).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType13 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType13.DecimalPlaces = 0
+        NumberCellType13.MaximumValue = 10000000.0R
+        NumberCellType13.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(6, 7).CellType = NumberCellType13
+        SheetView3.Cells.Get(6, 7).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 7).Locked = True
+        SheetView3.Cells.Get(6, 7).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 8).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 8).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType14 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType14.DecimalPlaces = 1
+        NumberCellType14.MaximumValue = 10000000.0R
+        NumberCellType14.MinimumValue = -10000000.0R
+        NumberCellType14.ReadOnly = True
+        SheetView3.Cells.Get(6, 8).CellType = NumberCellType14
+        SheetView3.Cells.Get(6, 8).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 8).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 8).Locked = True
+        SheetView3.Cells.Get(6, 8).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 9).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 9).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType15 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType15.DecimalPlaces = 0
+        NumberCellType15.MaximumValue = 10000000.0R
+        NumberCellType15.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(6, 9).CellType = NumberCellType15
+        SheetView3.Cells.Get(6, 9).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 9).Locked = True
+        SheetView3.Cells.Get(6, 9).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 10).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 10).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType16 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType16.DecimalPlaces = 0
+        NumberCellType16.MaximumValue = 10000000.0R
+        NumberCellType16.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(6, 10).CellType = NumberCellType16
+        SheetView3.Cells.Get(6, 10).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 10).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 10).Locked = True
+        SheetView3.Cells.Get(6, 10).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 11).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 11).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType17 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType17.DecimalPlaces = 1
+        NumberCellType17.MaximumValue = 10000000.0R
+        NumberCellType17.MinimumValue = -10000000.0R
+        NumberCellType17.ReadOnly = True
+        SheetView3.Cells.Get(6, 11).CellType = NumberCellType17
+        SheetView3.Cells.Get(6, 11).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 11).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 11).Locked = True
+        SheetView3.Cells.Get(6, 11).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 12).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 12).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType18 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType18.DecimalPlaces = 0
+        NumberCellType18.MaximumValue = 10000000.0R
+        NumberCellType18.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(6, 12).CellType = NumberCellType18
+        SheetView3.Cells.Get(6, 12).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 12).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 12).Locked = True
+        SheetView3.Cells.Get(6, 12).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 13).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 13).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType19 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType19.DecimalPlaces = 0
+        NumberCellType19.MaximumValue = 10000000.0R
+        NumberCellType19.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(6, 13).CellType = NumberCellType19
+        SheetView3.Cells.Get(6, 13).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 13).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 13).Locked = True
+        SheetView3.Cells.Get(6, 13).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(6, 14).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(6, 14).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType20 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType20.DecimalPlaces = 1
+        NumberCellType20.MaximumValue = 10000000.0R
+        NumberCellType20.MinimumValue = -10000000.0R
+        NumberCellType20.ReadOnly = True
+        SheetView3.Cells.Get(6, 14).CellType = NumberCellType20
+        SheetView3.Cells.Get(6, 14).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(6, 14).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(6, 14).Locked = True
+        SheetView3.Cells.Get(6, 14).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 1).BackColor = System.Drawing.Color.Silver
+        SheetView3.Cells.Get(8, 1).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        SheetView3.Cells.Get(8, 1).ColumnSpan = 2
+        SheetView3.Cells.Get(8, 1).Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        SheetView3.Cells.Get(8, 1).Value = "Average"
+        SheetView3.Cells.Get(8, 2).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        SheetView3.Cells.Get(8, 3).BackColor = System.Drawing.Color.White
+        SheetView3.Cells.Get(8, 3).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType21 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType21.DecimalPlaces = 1
+        NumberCellType21.MaximumValue = 10000000.0R
+        NumberCellType21.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(8, 3).CellType = NumberCellType21
+        SheetView3.Cells.Get(8, 3).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 3).Locked = True
+        SheetView3.Cells.Get(8, 3).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 4).BackColor = System.Drawing.Color.White
+        SheetView3.Cells.Get(8, 4).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType22 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType22.DecimalPlaces = 1
+        NumberCellType22.MaximumValue = 10000000.0R
+        NumberCellType22.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(8, 4).CellType = NumberCellType22
+        SheetView3.Cells.Get(8, 4).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 4).Locked = True
+        SheetView3.Cells.Get(8, 4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 5).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(8, 5).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType23 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType23.DecimalPlaces = 1
+        NumberCellType23.MaximumValue = 10000000.0R
+        NumberCellType23.MinimumValue = -10000000.0R
+        NumberCellType23.ReadOnly = True
+        SheetView3.Cells.Get(8, 5).CellType = NumberCellType23
+        SheetView3.Cells.Get(8, 5).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 5).Locked = True
+        SheetView3.Cells.Get(8, 5).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 6).BackColor = System.Drawing.Color.White
+        SheetView3.Cells.Get(8, 6).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType24 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType24.DecimalPlaces = 1
+        NumberCellType24.MaximumValue = 10000000.0R
+        NumberCellType24.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(8, 6).CellType = NumberCellType24
+        SheetView3.Cells.Get(8, 6).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 6).Locked = True
+        SheetView3.Cells.Get(8, 6).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 7).BackColor = System.Drawing.Color.White
+        SheetView3.Cells.Get(8, 7).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType25 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType25.DecimalPlaces = 1
+        NumberCellType25.MaximumValue = 10000000.0R
+        NumberCellType25.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(8, 7).CellType = NumberCellType25
+        SheetView3.Cells.Get(8, 7).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 7).Locked = True
+        SheetView3.Cells.Get(8, 7).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 8).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(8, 8).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType26 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType26.DecimalPlaces = 1
+        NumberCellType26.MaximumValue = 10000000.0R
+        NumberCellType26.MinimumValue = -10000000.0R
+        NumberCellType26.ReadOnly = True
+        SheetView3.Cells.Get(8, 8).CellType = NumberCellType26
+        SheetView3.Cells.Get(8, 8).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 8).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 8).Locked = True
+        SheetView3.Cells.Get(8, 8).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 9).BackColor = System.Drawing.Color.White
+        SheetView3.Cells.Get(8, 9).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType27 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType27.DecimalPlaces = 1
+        NumberCellType27.MaximumValue = 10000000.0R
+        NumberCellType27.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(8, 9).CellType = NumberCellType27
+        SheetView3.Cells.Get(8, 9).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 9).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 9).Locked = True
+        SheetView3.Cells.Get(8, 9).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 10).BackColor = System.Drawing.Color.White
+        SheetView3.Cells.Get(8, 10).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType28 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType28.DecimalPlaces = 1
+        NumberCellType28.MaximumValue = 10000000.0R
+        NumberCellType28.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(8, 10).CellType = NumberCellType28
+        SheetView3.Cells.Get(8, 10).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 10).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 10).Locked = True
+        SheetView3.Cells.Get(8, 10).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 11).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(8, 11).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType29 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType29.DecimalPlaces = 1
+        NumberCellType29.MaximumValue = 10000000.0R
+        NumberCellType29.MinimumValue = -10000000.0R
+        NumberCellType29.ReadOnly = True
+        SheetView3.Cells.Get(8, 11).CellType = NumberCellType29
+        SheetView3.Cells.Get(8, 11).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 11).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 11).Locked = True
+        SheetView3.Cells.Get(8, 11).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 12).BackColor = System.Drawing.Color.White
+        SheetView3.Cells.Get(8, 12).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType30 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType30.DecimalPlaces = 1
+        NumberCellType30.MaximumValue = 10000000.0R
+        NumberCellType30.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(8, 12).CellType = NumberCellType30
+        SheetView3.Cells.Get(8, 12).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 12).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 12).Locked = True
+        SheetView3.Cells.Get(8, 12).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 13).BackColor = System.Drawing.Color.White
+        SheetView3.Cells.Get(8, 13).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType31 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType31.DecimalPlaces = 1
+        NumberCellType31.MaximumValue = 10000000.0R
+        NumberCellType31.MinimumValue = -10000000.0R
+        SheetView3.Cells.Get(8, 13).CellType = NumberCellType31
+        SheetView3.Cells.Get(8, 13).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 13).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 13).Locked = True
+        SheetView3.Cells.Get(8, 13).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        SheetView3.Cells.Get(8, 14).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        SheetView3.Cells.Get(8, 14).Border = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.ThinLine, System.Drawing.Color.Black))
+        Dim NumberCellType32 As New FarPoint.Win.Spread.CellType.NumberCellType
+        NumberCellType32.DecimalPlaces = 1
+        NumberCellType32.MaximumValue = 10000000.0R
+        NumberCellType32.MinimumValue = -10000000.0R
+        NumberCellType32.ReadOnly = True
+        SheetView3.Cells.Get(8, 14).CellType = NumberCellType32
+        SheetView3.Cells.Get(8, 14).Font = New System.Drawing.Font("Arial", 10.0!)
+        SheetView3.Cells.Get(8, 14).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Right
+        SheetView3.Cells.Get(8, 14).Locked = True
+        SheetView3.Cells.Get(8, 14).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
+        CType(SheetView3.ColumnFooter.Columns.Default, FarPoint.Win.Spread.Column).VisualStyles = FarPoint.Win.VisualStyles.Off
+        CType(SheetView3.ColumnFooter.Columns.Default, FarPoint.Win.Spread.Column).Width = 72.0!
+        SheetView3.ColumnFooter.DefaultStyle.NoteIndicatorColor = System.Drawing.Color.Red
+        SheetView3.ColumnFooter.DefaultStyle.Parent = "HeaderDefault"
+        SheetView3.ColumnFooter.HorizontalGridLine = New FarPoint.Win.Spread.GridLine(FarPoint.Win.Spread.GridLineType.Lowered, System.Drawing.Color.White)
+        CType(SheetView3.ColumnFooter.Rows.Default, FarPoint.Win.Spread.Row).VisualStyles = FarPoint.Win.VisualStyles.Off
+        SheetView3.ColumnFooter.VerticalGridLine = New FarPoint.Win.Spread.GridLine(FarPoint.Win.Spread.GridLineType.Lowered, System.Drawing.Color.White)
+        SheetView3.ColumnFooterSheetCornerHorizontalGridLine = New FarPoint.Win.Spread.GridLine(FarPoint.Win.Spread.GridLineType.Lowered, System.Drawing.Color.White)
+        SheetView3.ColumnFooterSheetCornerStyle.NoteIndicatorColor = System.Drawing.Color.Red
+        SheetView3.ColumnFooterSheetCornerStyle.Parent = "CornerDefault"
+        SheetView3.ColumnFooterSheetCornerVerticalGridLine = New FarPoint.Win.Spread.GridLine(FarPoint.Win.Spread.GridLineType.Lowered, System.Drawing.Color.White)
+        CType(SheetView3.ColumnHeader.Columns.Default, FarPoint.Win.Spread.Column).VisualStyles = FarPoint.Win.VisualStyles.Off
+        SheetView3.ColumnHeader.DefaultStyle.NoteIndicatorColor = System.Drawing.Color.Red
+        SheetView3.ColumnHeader.DefaultStyle.Parent = "HeaderDefault"
+        SheetView3.ColumnHeader.HorizontalGridLine = New FarPoint.Win.Spread.GridLine(FarPoint.Win.Spread.GridLineType.Lowered, System.Drawing.Color.White)
+        CType(SheetView3.ColumnHeader.Rows.Default, FarPoint.Win.Spread.Row).VisualStyles = FarPoint.Win.VisualStyles.Off
+        SheetView3.ColumnHeader.VerticalGridLine = New FarPoint.Win.Spread.GridLine(FarPoint.Win.Spread.GridLineType.Lowered, System.Drawing.Color.White)
+        SheetView3.ColumnHeader.Visible = False
+        CType(SheetView3.Columns.Default, FarPoint.Win.Spread.Column).Width = 72.0!
+        SheetView3.Columns.Get(0).StyleName = "x-1-23"
+        SheetView3.Columns.Get(0).Width = 115.0!
+        SheetView3.Columns.Get(1).Width = 44.0!
+        SheetView3.Columns.Get(2).Width = 46.0!
+        SheetView3.Columns.Get(3).StyleName = "x-1-23"
+        SheetView3.Columns.Get(3).Width = 75.0!
+        SheetView3.Columns.Get(4).StyleName = "x-1-23"
+        SheetView3.Columns.Get(4).Width = 52.0!
+        SheetView3.Columns.Get(5).StyleName = "x-1-23"
+        SheetView3.Columns.Get(5).Width = 50.0!
+        SheetView3.Columns.Get(6).StyleName = "x-1-23"
+        SheetView3.Columns.Get(6).Width = 75.0!
+        SheetView3.Columns.Get(7).StyleName = "x-1-23"
+        SheetView3.Columns.Get(7).Width = 52.0!
+        SheetView3.Columns.Get(8).StyleName = "x-1-23"
+        SheetView3.Columns.Get(8).Width = 50.0!
+        SheetView3.Columns.Get(9).Width = 75.0!
+        SheetView3.Columns.Get(10).Width = 52.0!
+        SheetView3.Columns.Get(11).Width = 50.0!
+        SheetView3.Columns.Get(12).Width = 75.0!
+        SheetView3.Columns.Get(13).Width = 52.0!
+        SheetView3.Columns.Get(14).Width = 50.0!
+        SheetView3.FrozenColumnCount = 3
+        SheetView3.FrozenRowCount = 6
+        SheetView3.FrozenTrailingRowCount = 2
+        SheetView3.HorizontalGridLine = New FarPoint.Win.Spread.GridLine(FarPoint.Win.Spread.GridLineType.Flat, System.Drawing.Color.White)
+        SheetView3.MaximumIterations = 100
+    End Sub
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class frmWorkRep
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtHandWorkingM_TR As System.Windows.Forms.TextBox
+    Friend WithEvents lblHandWorkingM_TR As System.Windows.Forms.Label
+    Friend WithEvents txtHandWorkingH_TR As System.Windows.Forms.TextBox
+    Friend WithEvents lblHandWorkingH_TR As System.Windows.Forms.Label
+    Friend WithEvents txtShipsComment_TR As System.Windows.Forms.TextBox
+    Friend WithEvents lblShipsComment_TR As System.Windows.Forms.Label
+    Friend WithEvents dtpPostDate_PS As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblPostDate_PS As System.Windows.Forms.Label
+    Friend WithEvents txtShipsComment_PS As System.Windows.Forms.TextBox
+    Friend WithEvents lblShipsComment_PS As System.Windows.Forms.Label
+    Friend WithEvents lblOrgDueDate_PS As System.Windows.Forms.Label
+    Friend WithEvents txtCompanyComment_PS As System.Windows.Forms.TextBox
+    Friend WithEvents lblCompanyComment_PS As System.Windows.Forms.Label
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents dtplOrgDueDate_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlConfirmedBy_RM As System.Windows.Forms.Label
+    Friend WithEvents lblApprovedBy_RM As System.Windows.Forms.Label
+    Friend WithEvents txtlApprovedBy_RM As System.Windows.Forms.Label
+    Friend WithEvents txtlReportedBy_RM As System.Windows.Forms.Label
+    Friend WithEvents txtlPIC_RM As System.Windows.Forms.Label
+    Friend WithEvents txtlDept_RM As System.Windows.Forms.Label
+    Friend WithEvents txtlItemCode_RM As System.Windows.Forms.Label
+    Friend WithEvents lblConfirmedBy_RM As System.Windows.Forms.Label
+    Friend WithEvents txtlSMS_RM As System.Windows.Forms.Label
+    Friend WithEvents txtlSMS_TR As System.Windows.Forms.Label
+    Friend WithEvents txtlPIC_TR As System.Windows.Forms.Label
+    Friend WithEvents txtlDept_TR As System.Windows.Forms.Label
+    Friend WithEvents txtlItemCode_TR As System.Windows.Forms.Label
+    Friend WithEvents lblConfirmedBy_TR As System.Windows.Forms.Label
+    Friend WithEvents txtlConfirmedBy_TR As System.Windows.Forms.Label
+    Friend WithEvents lblApprovedBy_TR As System.Windows.Forms.Label
+    Friend WithEvents txtlApprovedBy_TR As System.Windows.Forms.Label
+    Friend WithEvents txtlReportedBy_TR As System.Windows.Forms.Label
+    Friend WithEvents lblItem_TR As System.Windows.Forms.Label
+    Friend WithEvents dtpWorkDate_TR As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblWorkDate_TR As System.Windows.Forms.Label
+    Friend WithEvents dtpReportedDate_TR As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblReportedDate_TR As System.Windows.Forms.Label
+    Friend WithEvents lblSMS_TR As System.Windows.Forms.Label
+    Friend WithEvents lblPIC_TR As System.Windows.Forms.Label
+    Friend WithEvents lblCode_TR As System.Windows.Forms.Label
+    Friend WithEvents chkConfirmedBy_TR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkApprovedBy_TR As System.Windows.Forms.CheckBox
+    Friend WithEvents lblReportedBy_TR As System.Windows.Forms.Label
+    Friend WithEvents txtlItem_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlSMS_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlPIC_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlDept_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlItemCode_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlEquipCode_PS As System.Windows.Forms.Label
+    Friend WithEvents lblConfirmedBy_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlConfirmedBy_PS As System.Windows.Forms.Label
+    Friend WithEvents lblApprovedBy_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlApprovedBy_PS As System.Windows.Forms.Label
+    Friend WithEvents txtlReportedBy_PS As System.Windows.Forms.Label
+    Friend WithEvents lblEquipXXS1_PS As System.Windows.Forms.Label
+    Friend WithEvents lblTotalRunHEquip_PS As System.Windows.Forms.Label
+
+End Class
