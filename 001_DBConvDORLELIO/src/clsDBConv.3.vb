@@ -230,7 +230,7 @@ Partial Class clsDBConv
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
 
-        RaiseEvent ResponseEvent("M_PERSON Created")
+        RaiseEvent Response("M_PERSON Created")
 
         SQL = "SELECT Count(*) FROM M_PERSON WHERE COMPANY_ID=" & m_COMPANYID & ";"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -260,7 +260,7 @@ Partial Class clsDBConv
 
         End If
 
-        RaiseEvent ResponseEvent("M_SMS Created")
+        RaiseEvent Response("M_SMS Created")
 
         SQL = "DELETE FROM M_SMS WHERE COMPANY_ID=" & m_COMPANYID & ";"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -319,7 +319,7 @@ Partial Class clsDBConv
 
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
-        RaiseEvent ResponseEvent("MM_EQUIPMENT Created")
+        RaiseEvent Response("MM_EQUIPMENT Created")
 
         '2014/01/06 Access標準ODBCドライバ対応 start
         If g_DBType = 0 Then
@@ -401,7 +401,7 @@ Partial Class clsDBConv
 
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
-        RaiseEvent ResponseEvent("M_EQUIPMENT Created")
+        RaiseEvent Response("M_EQUIPMENT Created")
 
         SQL = "SELECT * FROM M_EQUIPMENT;"
         Call mdlDBCtl.setCommandObjOLEDB(inCommandOLEDB, Nothing, SQL)
@@ -479,7 +479,7 @@ Partial Class clsDBConv
 
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
-        RaiseEvent ResponseEvent("M_WRCODE Created")
+        RaiseEvent Response("M_WRCODE Created")
 
         SQL = "DELETE FROM M_WRCODE;"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -504,7 +504,7 @@ Partial Class clsDBConv
 
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
-        RaiseEvent ResponseEvent("M_NKTRCODE Created")
+        RaiseEvent Response("M_NKTRCODE Created")
 
         SQL = "DELETE FROM M_NKTRCODE;"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -529,7 +529,7 @@ Partial Class clsDBConv
 
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
-        RaiseEvent ResponseEvent("M_NKCSCODE Created")
+        RaiseEvent Response("M_NKCSCODE Created")
 
         SQL = "DELETE FROM M_NKCSCODE;"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -554,7 +554,7 @@ Partial Class clsDBConv
 
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
-        RaiseEvent ResponseEvent("M_NKDPCODE Created")
+        RaiseEvent Response("M_NKDPCODE Created")
 
         SQL = "DELETE FROM M_NKDPCODE;"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -579,7 +579,7 @@ Partial Class clsDBConv
 
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
-        RaiseEvent ResponseEvent("M_NKWRCODE Created")
+        RaiseEvent Response("M_NKWRCODE Created")
 
         SQL = "DELETE FROM M_NKWRCODE;"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -605,7 +605,7 @@ Partial Class clsDBConv
         Call mdlDBCtl.closeDataReaderOLEDB(inDataReaderOLEDB)
 
 
-        RaiseEvent ResponseEvent("M_CRITICAL Created")
+        RaiseEvent Response("M_CRITICAL Created")
 
         SQL = "DELETE FROM M_CRITICAL;"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -634,7 +634,7 @@ Partial Class clsDBConv
 
         convDataReaderOLEDB = Nothing
 
-        RaiseEvent ResponseEvent("M_EQUIP_CONV Created [" & SHIP_CODE & "]")
+        RaiseEvent Response("M_EQUIP_CONV Created [" & SHIP_CODE & "]")
 
         SQL = "DELETE FROM M_EQUIP_CONV WHERE COMPANY_ID=" & m_COMPANYID & " AND SHIP_ID=" & SHIP_ID & " AND DORLELIO_USE=TRUE AND SPICS_USE=FALSE;"
         Call mdlDBCtl.setCommandObj(Command, Nothing, SQL)
@@ -706,7 +706,7 @@ Partial Class clsDBConv
 
                 cCount = cCount + 1
 
-                RaiseEvent ResponseEvent("M_EQUIP_CONV Created [" & SHIP_CODE & "] " & cCount.ToString)
+                RaiseEvent Response("M_EQUIP_CONV Created [" & SHIP_CODE & "] " & cCount.ToString)
                 If cCount Mod 100 = 0 Then
                     Application.DoEvents()
                 End If
@@ -715,7 +715,7 @@ Partial Class clsDBConv
             Call mdlDBCtl.closeDataReaderOLEDB(convDataReaderOLEDB)
 
         End If
-        RaiseEvent ResponseEvent("")
+        RaiseEvent Response("")
 
         Call subDispose(inCommandOLEDB)
 

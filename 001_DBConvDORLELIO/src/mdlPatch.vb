@@ -3,7 +3,8 @@ Module mdlPatch
     ''' Builds DDL only for columns and tables the Access file lacks, then runs each statement, so
     ''' running it again on an upgraded file issues nothing.
     ''' </summary>
-    Public Sub AlterTableMDB(ByVal p_strConn As String)
+    Public Sub AlterTableMDB(Optional ByVal p_strConn As String = "")
+        If p_strConn = "" Then p_strConn = glbCNN_SYSDB
         Dim l_objConn As Object = Nothing
         Dim l_objCmd As Object = Nothing
         ' Holds 70 statements. At most 43 are queued today (15 flags × 2, then 12 for the other
@@ -155,7 +156,8 @@ Module mdlPatch
     ''' MySQL version of the upgrade. Each column gets its default inline, so one statement per
     ''' column.
     ''' </summary>
-    Public Sub AlterTable(ByVal p_strConn As String)
+    Public Sub AlterTable(Optional ByVal p_strConn As String = "")
+        If p_strConn = "" Then p_strConn = glbCNN_SHPDB
         Dim l_objConn As Object = Nothing
         Dim l_objCmd As Object = Nothing
         Dim l_strSQL() As String = {"", "", "", "", "", "", "", "", "", "",

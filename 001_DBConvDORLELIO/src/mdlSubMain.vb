@@ -14,6 +14,22 @@ Module mdlSubMain
 
     Public g_TargetDir As String
     Public g_InstDir As String
+    Public g_Lang As String             '"Japan" / "en-US"
+    Public g_RUNType As Integer         '0:対話(ツール画面) 1:インストール(DBConvINST.ini)
+    Public g_SYSMODE As Integer
+    Public g_AsmName As String
+    Public g_oldPGPath As String
+    Public g_strMsg As String
+
+    'DB種別 (0:MDB その他:MySQL)。共通部品(mdlDBCtl)が参照する glbAppInfo.DB_TYPE と同じ設定
+    Public Property g_DBType As Integer
+        Get
+            Return glbAppInfo.DB_TYPE
+        End Get
+        Set(ByVal value As Integer)
+            glbAppInfo.DB_TYPE = value
+        End Set
+    End Property
 
     '****************************************************************************************************
     '	Sub . 
@@ -47,6 +63,8 @@ Module mdlSubMain
         With My.Application.CommandLineArgs
             If .Count <= 0 Then
                 frmTool.ShowDialog()
+                ' Disposed here: a closed dialog left to the finalizer crashes Mono at End.
+                frmTool.Dispose()
             Else
 
                 ' The arguments are joined back with spaces because a path containing spaces
@@ -63,6 +81,7 @@ Module mdlSubMain
                 g_InstDir = l_strParam(1)
 
                 frmInstDB.ShowDialog()
+                frmInstDB.Dispose()
             End If
         End With
 
@@ -70,5 +89,18 @@ Module mdlSubMain
 
     End Sub
 
+    'ユーザーのロケールID (1041:日本語)
+    Function GetUserDefaultLCID() As Integer
+        Return Globalization.CultureInfo.CurrentCulture.LCID
+    End Function
+
+    'DBフォルダのアクセス権設定 (フォルダを作成し、中のファイルを書込み可能にする)
+    Sub SetFolderAccess(ByVal p_path As String)
+        If p_path = "" Then Exit Sub
+        System.IO.Directory.CreateDirectory(p_path)
+        For Each strFile As String In System.IO.Directory.GetFiles(p_path)
+            System.IO.File.SetAttributes(strFile, System.IO.File.GetAttributes(strFile) And (Not System.IO.FileAttributes.ReadOnly))
+        Next
+    End Sub
 
 End Module

@@ -1,3 +1,4 @@
+Imports DataDynamics.ActiveReports
 Public Class arEquipRunH2
     Dim cDataCnt As Integer = 0
     Dim cPage As Integer = 0

@@ -1,3 +1,4 @@
+Imports DataDynamics.ActiveReports
 Imports DataDynamics.ActiveReports.Document
 Public Class arFleetOSEachShip
 

@@ -6,7 +6,6 @@ Imports DataDynamics.ActiveReports
 Partial Public Class arOutstandingRateH
     Inherits DataDynamics.ActiveReports.ActiveReport
 
-    Friend WithEvents lblAdmax As DataDynamics.ActiveReports.Label
     Private WithEvents lblNote As DataDynamics.ActiveReports.Label
 
     '   日付
@@ -117,7 +116,7 @@ Partial Public Class arOutstandingRateH
         End If
         '   レポート Name と Title がReportManager に表示される
         Me.Document.Name = glbAppInfo.TITLE_L2 & " " & lblHeader.Text
-        lblAdmax.Text = glbAppInfo.TITLE_L2
+        lblLorrora.Text = glbAppInfo.TITLE_L2
         lblSMS.Text = glbAppOpt.strCatTitle
 
         ' The header and footer loop reads w_DDate, w_TotalCnt and w_TotalPln. It runs only when

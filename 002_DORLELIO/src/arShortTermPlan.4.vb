@@ -196,7 +196,7 @@ Partial Public Class arShortTermPlan
         CType(Me.txtP34, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtP33, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtP32, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.lblAdmax, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblLorrora, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.lblPAGE, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Label1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Label2, System.ComponentModel.ISupportInitialize).EndInit()

@@ -32,7 +32,6 @@ Partial Public Class arShortTermPlan
     Friend WithEvents txtP26 As DataDynamics.ActiveReports.TextBox
     Friend WithEvents txtP27 As DataDynamics.ActiveReports.TextBox
     Friend WithEvents lblOSS As DataDynamics.ActiveReports.Label
-    Friend WithEvents lblAdmax As DataDynamics.ActiveReports.Label
     Friend WithEvents lblPAGE As DataDynamics.ActiveReports.Label
     Friend WithEvents Label1 As DataDynamics.ActiveReports.Label
     Friend WithEvents Label2 As DataDynamics.ActiveReports.Label

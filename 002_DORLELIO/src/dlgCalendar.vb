@@ -1,7 +1,7 @@
 Public Class dlgCalendar
 
     ''' <summary>
-    ''' Nothing here is Date.MinValue, kept when the dialog closes without a pick.
+    ''' Nothing here is Date.MinValue, kept when the dialog is cancelled.
     ''' </summary>
     Public Property SelectDate As Date = Nothing
 
@@ -11,6 +11,10 @@ Public Class dlgCalendar
         InitializeComponent()
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
+        If glbAppInfo.LANG = 1 Then
+            setJText(Me, "カレンダー", True, 0)
+            setJText(Cancel_Button, "キャンセル", True, 0)
+        End If
 
     End Sub
 
@@ -19,12 +23,13 @@ Public Class dlgCalendar
         calMonth.SetDate(aDate)
     End Sub
 
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.SelectDate = calMonth.SelectionStart
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

@@ -83,10 +83,10 @@ Partial Public Class dlgFilter
     End Sub
 
     ''' <summary>
-    ''' Only txtItem_PLN is wired here. The branch runs by the active tab, so chkItem_PLN follows
-    ''' whether txtItem_PLN has text.
+    ''' The branch runs by the active tab, so chkItem_PLN or chkItem_WH follows whether its text
+    ''' box has text.
     ''' </summary>
-    Private Sub txtItem_TextChanged(sender As Object, e As EventArgs) Handles txtItem_PLN.TextChanged
+    Private Sub txtItem_TextChanged(sender As Object, e As EventArgs) Handles txtItem_PLN.TextChanged, txtItem_WH.TextChanged
         Select Case tabFilter.SelectedIndex
             Case 0
                 If chkItem_PLN.Checked = False Then chkItem_PLN.Checked = True

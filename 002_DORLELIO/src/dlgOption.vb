@@ -691,6 +691,11 @@ Public Class dlgOption
         subDispose(objCMD)
     End Sub
 
+    Private Sub btnEM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEM.Click
+        Dim dlg As New dlgEmailSetting
+        dlg.ShowDialog(Me)
+    End Sub
+
     Private Sub rbtnMailType_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnMailType1.CheckedChanged, rbtnMailType2.CheckedChanged
         If glbSkipEvnt = True Then
             Exit Sub

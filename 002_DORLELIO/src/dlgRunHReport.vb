@@ -32,7 +32,7 @@ Partial Public Class dlgRunHReport
     Friend WithEvents FolderBrowserDialog As System.Windows.Forms.FolderBrowserDialog
 
     '定義ファイル用のログオブジェクト
-    Private Shared ReadOnly log As ILog
+    Private Shared ReadOnly log As ILog = LogManager.GetLogger(System.Reflection.MethodBase.GetCurrentMethod().DeclaringType)
 
     Private m_FTPPath As String                 'FTPパス
     Private m_REPPath As String                 '帳票パス

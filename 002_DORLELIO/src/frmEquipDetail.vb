@@ -412,6 +412,7 @@ Public Class frmEquipDetail
             Sql = "SELECT TOP 1 * FROM M_EQUIPMENT "
             Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             Sql += "AND Left(Equip_Code, 6)='" & orgCode.Substring(0, 6) & "' AND DORLELIO_USE=TRUE;"
+            If glbAppInfo.DB_TYPE <> 0 Then Sql = Replace(Replace(Sql, "TOP 1 ", ""), ";", " LIMIT 1;")
         Else
             Sql = "SELECT * FROM M_EQUIPMENT "
             Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "

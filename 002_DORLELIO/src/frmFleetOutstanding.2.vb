@@ -8,6 +8,93 @@ Partial Public Class frmFleetOutstanding
     Inherits System.Windows.Forms.Form
 
     '------------------------------------------------------------------------------------------
+    ' FUNCTION NAME:EachShip_OverDue（各船のオーバーデュー・アウトスタンディング：最新の遅延率）
+    '------------------------------------------------------------------------------------------
+    Private Sub EachShip_OverDue()
+
+        log.DebugFormat("[TRACE] BEGIN : {0}", System.Reflection.MethodBase.GetCurrentMethod().Name)
+
+        Dim obj_SHPDB_Connection = Nothing
+        Dim obj_SHPDB_Command = Nothing
+        Dim obj_SHPDB_Reader = Nothing
+        Dim sSQL As String
+        Dim r As Integer = 5
+        Dim shipID As String = ""
+        Dim shipCode As String = ""
+        Dim v As SheetView = sprFleetOutStandg.Sheets(0)
+
+        For Each target As KeyValuePair(Of String, String) In dlgSelectShip.targetShipList
+            Dim idx = target.Key.LastIndexOf(",")
+            If (Not idx = -1) Then
+                shipID = target.Key.Substring(0, idx)
+                shipCode = target.Key.Substring(idx + 1)
+            End If
+
+            If glbAppInfo.DB_TYPE = 0 Then
+                obj_SHPDB_Connection = openDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + glbAppInfo.DB_PATH + Replace("PMSC_DB_xxx.mdb", "xxx", shipCode, 1, 1) + ";Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;")
+            Else
+                obj_SHPDB_Connection = openDatabase(glbCNN_SHPDB)
+            End If
+            setCommandObj(obj_SHPDB_Command, obj_SHPDB_Connection, "")
+
+            Try
+                ' Row 5 is the template row; each further ship gets a copy of it.
+                If r > 5 Then v.AddRows(r, 1) : v.CopyRange(5, 0, r, 0, 1, v.ColumnCount, False)
+                v.SetValue(r, 0, target.Value)
+                v.SetNote(r, 0, target.Value)
+
+                ' Deck (DEPT_CODE<>'E') goes to columns 1 and 4, engine to 2 and 5: the latest
+                ' T_OVERDUE_RATE row of each department, as a percentage like Fleet_Monthly.
+                For Each deck As Boolean In New Boolean() {True, False}
+                    If glbAppInfo.DB_TYPE = 0 Then
+                        sSQL = "SELECT TOP 1 OVERDUE_E, ALLITEM_E, C_OVERDUE_E, C_ALLITEM_E FROM T_OVERDUE_RATE "
+                        sSQL = sSQL & "WHERE COMPANY_ID=@COMPANY_ID AND SHIP_ID=@SHIP_ID AND DEPT_CODE='E' ORDER BY EXECUTE_DATE DESC;"
+                    Else
+                        sSQL = "SELECT OVERDUE_E, ALLITEM_E, C_OVERDUE_E, C_ALLITEM_E FROM T_OVERDUE_RATE "
+                        sSQL = sSQL & "WHERE COMPANY_ID=@COMPANY_ID AND SHIP_ID=@SHIP_ID AND DEPT_CODE='E' ORDER BY EXECUTE_DATE DESC LIMIT 1;"
+                    End If
+                    If deck Then sSQL = Replace(sSQL, "='E'", "<>'E'")
+                    setCommandObj(obj_SHPDB_Command, Nothing, sSQL)
+                    obj_SHPDB_Command.Parameters.Clear()
+                    obj_SHPDB_Command.Parameters.AddWithValue("@COMPANY_ID", glbCompanyID)
+                    obj_SHPDB_Command.Parameters.AddWithValue("@SHIP_ID", CLng(shipID))
+                    Dim c As Integer = IIf(deck, 1, 2)
+                    v.SetValue(r, c, 0)
+                    v.SetValue(r, c + 3, 0)
+                    obj_SHPDB_Reader = setDataReader(obj_SHPDB_Command)
+                    If obj_SHPDB_Reader.Read = True Then
+                        If NULLToZERO(obj_SHPDB_Reader("ALLITEM_E")) <> 0 Then
+                            v.SetValue(r, c, CDbl(Format(NULLToZERO(obj_SHPDB_Reader("OVERDUE_E")) / obj_SHPDB_Reader("ALLITEM_E") * 100, "0.00")))
+                        End If
+                        If NULLToZERO(obj_SHPDB_Reader("C_ALLITEM_E")) <> 0 Then
+                            v.SetValue(r, c + 3, CDbl(Format(NULLToZERO(obj_SHPDB_Reader("C_OVERDUE_E")) / obj_SHPDB_Reader("C_ALLITEM_E") * 100, "0.00")))
+                        End If
+                    End If
+                    closeDataReader(obj_SHPDB_Reader)
+                Next
+
+                ' Plain mean of deck and engine, as on the monthly sheet.
+                v.SetValue(r, 3, (NULLToZERO(v.GetValue(r, 1)) + NULLToZERO(v.GetValue(r, 2))) / 2)
+                v.SetValue(r, 6, (NULLToZERO(v.GetValue(r, 4)) + NULLToZERO(v.GetValue(r, 5))) / 2)
+
+                r = r + 1
+
+            Catch ex As Exception
+                log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
+                log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", ex.StackTrace)
+            Finally
+                closeDatabase(obj_SHPDB_Connection)
+                subDispose(obj_SHPDB_Command)
+            End Try
+        Next
+
+        subDispose(obj_SHPDB_Reader)
+
+        log.DebugFormat("[TRACE] END : {0}", System.Reflection.MethodBase.GetCurrentMethod().Name)
+
+    End Sub
+
+    '------------------------------------------------------------------------------------------
     ' FUNCTION NAME:Fleet_Monthly（フリート部門月間オーバーデュー・アウトスタンディング本船推移）
     '------------------------------------------------------------------------------------------
     Private Sub Fleet_Monthly()

@@ -18,7 +18,7 @@ Partial Public Class frmFleetOutstanding
     Friend WithEvents sprFleetOutStandg_Sheet2 As FarPoint.Win.Spread.SheetView
     Friend WithEvents SheetView1_SpreadChart1 As FarPoint.Win.Spread.Chart.SpreadChart
 
-    Private Shared ReadOnly log As ILog
+    Private Shared ReadOnly log As ILog = LogManager.GetLogger(System.Reflection.MethodBase.GetCurrentMethod().DeclaringType)
 
     Public Sub New()
 

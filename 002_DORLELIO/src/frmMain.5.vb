@@ -7,7 +7,7 @@ Imports FarPoint.Win
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly log As log4net.ILog
+    Private Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(System.Reflection.MethodBase.GetCurrentMethod().DeclaringType)
 
     '********************************************************************************************
     '* 機能 : SpreadのSORTINGイベント

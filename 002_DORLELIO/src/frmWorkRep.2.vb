@@ -1,14 +1,15 @@
+Imports Common = DORLELIO.mdlCommon
 Partial Public Class frmWorkRep
     Inherits System.Windows.Forms.Form
 
-    Private cmnWorkRepEditMode As Integer = 0
+    Friend cmnWorkRepEditMode As Integer = 0
     Private cmnNextDueDate As Date = #1/1/1900#
     Private cmnPostDate As Date = #1/1/1900#
 
     ''' <summary>
     ''' Starts at -1 until a report is loaded. It is the ID passed to saveWorkRep.
     ''' </summary>
-    Private m_ReportID As Long = -1
+    Friend m_ReportID As Long = -1
     Private m_checkS_ORG As String = ""
     Private m_checkS_CUR As String = ""
     Private m_LCA As String = "0"
@@ -30,7 +31,7 @@ Partial Public Class frmWorkRep
     Public Property ViewOnlyAttachmensts As Boolean = False
 
     Private activeTRHistoryCell As String = ""
-    Private trhManager As New TRHManager
+    Friend trhManager As New TRHManager
 
     Private haba1(2) As SizeF
     Private haba2(2) As SizeF

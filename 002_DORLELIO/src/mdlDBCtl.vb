@@ -89,7 +89,7 @@ Module mdlDBCtl
 		End If
 	End Sub
 
-	Sub setCommandObj(ByRef p_cmd As Object, ByVal p_conn As Object, ByVal p_cmdText As String)
+	Sub setCommandObj(ByRef p_cmd As Object, Optional ByVal p_conn As Object = Nothing, Optional ByVal p_cmdText As String = "")
 		Try
 			'データベースの種類=MDB
 			If glbAppInfo.DB_TYPE = 0 Then
@@ -123,7 +123,7 @@ Module mdlDBCtl
 		End Try
 	End Sub
 
-	Sub setCommandObjOLEDB(ByRef p_cmd As Object, ByVal p_conn As Object, ByVal p_cmdText As String)
+	Sub setCommandObjOLEDB(ByRef p_cmd As Object, Optional ByVal p_conn As Object = Nothing, Optional ByVal p_cmdText As String = "")
 
 		Dim cmd As OleDbCommand = p_cmd
 		If cmd Is Nothing Then
@@ -475,5 +475,25 @@ Module mdlDBCtl
 
 		End If
 	End Sub
+
+	'接続文字列 p_kind 0:MDBファイルのパス 1:MySQLのDB名("ADMAX_DB":システムDB "DORLELIO_DB":船舶DB)
+	Function setStrConn(ByVal p_target As String, ByVal p_kind As Integer) As String
+		If p_kind = 0 Then
+			Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & p_target & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
+		End If
+		Select Case UCase(p_target)
+			Case "ADMAX_DB"
+				p_target = GetINIValue("DB", "SYSDB", "admax_db")
+			Case "DORLELIO_DB"
+				p_target = GetINIValue("DB", "SHPDB", "dorlelio_db")
+		End Select
+		Return "Database=" & p_target & ";Data Source=" & glbAppInfo.MYSQL_DS & ";User Id=" & glbAppInfo.MYSQL_UID & ";Password=" & glbAppInfo.MYSQL_PWD
+	End Function
+
+	'MDBファイルにテーブルがあるか (ファイルが無ければ False)
+	Function MDBTableExists(ByVal p_mdbPath As String, ByVal p_TableName As String) As Boolean
+		If File.Exists(p_mdbPath) = False Then Return False
+		Return isExistsTableMDB(setStrConn(p_mdbPath, 0), p_TableName)
+	End Function
 
 End Module

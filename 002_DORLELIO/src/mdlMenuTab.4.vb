@@ -230,7 +230,7 @@ Partial Module mdlMenuTab
                 If Not FILE_EXT Then
                     '通常インポート
                     glbCNN_IMPDB = connectStr
-                    Call SetImportDate()
+                    If Not SetImportDate() Then GoTo PROC_EXIT2
                     ' FromDate and ToDate bound the HQS_JOB reports that are deleted and
                     ' re-imported. They are also stored in T_WR_IMP_EXP_HISTORY.
                     FromDate = glbImpPeriodF
@@ -585,15 +585,15 @@ Partial Module mdlMenuTab
                     sqlstr = "SELECT * FROM M_SMS "
                     sqlstr = sqlstr & "WHERE COMPANY_ID=" & glbCompanyID & " "
                     sqlstr = sqlstr & "AND SMS_CODE='" & chkEscapeStringOLEDB(rs("SMS_CODE")) & "'"
-                    Call setCommandObjOLEDB(rsCom, Nothing, sqlstr)
+                    Call setCommandObj(rsCom, Nothing, sqlstr)
                     If NULLToZERO(rsCom.executeScalar()) > 0 Then
                         'UPDATE 処理
                         sqlstr = "UPDATE M_SMS SET "
                         sqlstr = sqlstr & "SMS_CATEGORY='" & chkEscapeStringOLEDB(rs("SMS_CATEGORY")) & "', "
                         ' The names 1st_Notice and 2nd_Notice start with a digit, so Jet needs
                         ' them in brackets. A null notice value is written as 0.
-                        sqlstr = sqlstr & "[1st_Notice]=" & NULLToZERO(rs("1st_Notice")) & ", "
-                        sqlstr = sqlstr & "[2nd_Notice]=" & NULLToZERO(rs("2nd_Notice")) & " "
+                        sqlstr = sqlstr & IIf(glbAppInfo.DB_TYPE = 0, "[1st_Notice]=", "`1st_Notice`=") & NULLToZERO(rs("1st_Notice")) & ", "
+                        sqlstr = sqlstr & IIf(glbAppInfo.DB_TYPE = 0, "[2nd_Notice]=", "`2nd_Notice`=") & NULLToZERO(rs("2nd_Notice")) & " "
                         sqlstr = sqlstr & "WHERE COMPANY_ID=" & glbCompanyID & " "
                         sqlstr = sqlstr & "AND SMS_CODE='" & chkEscapeStringOLEDB(rs("SMS_CODE")) & "';"
                         Call setCommandObj(rsCom, Nothing, sqlstr)
@@ -601,12 +601,16 @@ Partial Module mdlMenuTab
                         rsCom.ExecuteNonQuery()
                     Else
                         'INSERT 処理
-                        sqlstr = "INSERT INTO M_SMS (COMPANY_ID, SMS_CODE, SMS_CATEGORY, [1st_Notice], [2nd_Notice]) "
+                        sqlstr = "INSERT INTO M_SMS (COMPANY_ID, SMS_CODE, SMS_CATEGORY, " & IIf(glbAppInfo.DB_TYPE = 0, "[1st_Notice], [2nd_Notice]) ", "`1st_Notice`, `2nd_Notice`) ")
                         sqlstr = sqlstr & "VALUES ("
                         sqlstr = sqlstr & glbCompanyID & ","
+                        sqlstr = sqlstr & "'" & chkEscapeStringOLEDB(rs("SMS_CODE")) & "',"
                         sqlstr = sqlstr & "'" & chkEscapeStringOLEDB(rs("SMS_CATEGORY")) & "',"
                         sqlstr = sqlstr & NULLToZERO(rs("1st_Notice")) & ","
                         sqlstr = sqlstr & NULLToZERO(rs("2nd_Notice")) & ");"
+                        Call setCommandObj(rsCom, Nothing, sqlstr)
+                        log.InfoFormat("[DB] {0}", sqlstr)
+                        rsCom.ExecuteNonQuery()
                     End If
                     dlgProgress.ProgressBar1.Value += 1
                 Loop

@@ -190,9 +190,9 @@ Partial Module mdlMenuTab
 
             '報告済無し
             If (getOptionValue("OPTION_FLAG17") = 1) Then
-                WK_SQL = "SELECT Count(*) FROM (" & g_W_WORKREPORT_MINETRA & ") "
+                WK_SQL = "SELECT Count(*) FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT_MINETRA, g_W_WORKREPORT_MINETRA_MySQL) & ") AS Q1 "
             Else
-                WK_SQL = "SELECT Count(*) FROM (" & g_W_WORKREPORT & ") "
+                WK_SQL = "SELECT Count(*) FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT, g_W_WORKREPORT_MySQL) & ") AS Q1 "
             End If
             WK_SQL = WK_SQL & "WHERE WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " "
             WK_SQL = WK_SQL & "AND " & DECODE_Date(glbExpPeriodT, 9) & " "
@@ -361,12 +361,12 @@ Partial Module mdlMenuTab
             ' EXPORTED_FLAG, so the order does not change which rows are copied.
             WK_SQL = "UPDATE M_REPORT SET EXPORTED_FLAG=TRUE "
             If (getOptionValue("OPTION_FLAG17") = 1) Then
-                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT_MINETRA & ") "
+                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT_MINETRA, g_W_WORKREPORT_MINETRA_MySQL) & ") AS Q1 "
                 WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                 WK_SQL = WK_SQL & "AND WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " AND " & DECODE_Date(glbExpPeriodT, 9) & " "
                 WK_SQL = WK_SQL & "AND DEPT_CODE='E' AND APPROVE_FLAG=TRUE AND (CONFIRM_FLAG=FALSE OR CONFIRM_FLAG2=FALSE)) "
             Else
-                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT & ") "
+                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT, g_W_WORKREPORT_MySQL) & ") AS Q1 "
                 WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                 WK_SQL = WK_SQL & "AND WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " AND " & DECODE_Date(glbExpPeriodT, 9) & " "
                 WK_SQL = WK_SQL & "AND DEPT_CODE='E' AND APPROVE_FLAG=TRUE AND CONFIRM_FLAG=FALSE) "
@@ -381,7 +381,7 @@ Partial Module mdlMenuTab
 
             WK_SQL = "SELECT * FROM M_REPORT "
             If (getOptionValue("OPTION_FLAG17") = 1) Then
-                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT_MINETRA & ") "
+                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT_MINETRA, g_W_WORKREPORT_MINETRA_MySQL) & ") AS Q1 "
                 WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                 WK_SQL = WK_SQL & "AND WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " AND " & DECODE_Date(glbExpPeriodT, 9) & " "
                 ' AND binds tighter than OR, so the subquery also returns every report flagged 'D'
@@ -390,7 +390,7 @@ Partial Module mdlMenuTab
                 WK_SQL = WK_SQL & "AND DEPT_CODE='E' AND APPROVE_FLAG=TRUE AND (CONFIRM_FLAG=FALSE OR CONFIRM_FLAG2=FALSE) OR APPLICATION_FLAG='D') "
 
             Else
-                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT & ") "
+                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT, g_W_WORKREPORT_MySQL) & ") AS Q1 "
                 WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                 WK_SQL = WK_SQL & "AND WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " AND " & DECODE_Date(glbExpPeriodT, 9) & " "
                 WK_SQL = WK_SQL & "AND DEPT_CODE='E' AND APPROVE_FLAG=TRUE AND CONFIRM_FLAG=FALSE OR APPLICATION_FLAG='D') "
@@ -422,12 +422,12 @@ NEXT_REP_LOOP:
             ' filter; rows flagged 'D' are skipped inside the loop.
             WK_SQL = "SELECT * FROM M_REPORT "
             If (getOptionValue("OPTION_FLAG17") = 1) Then
-                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT_MINETRA & ") "
+                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT_MINETRA, g_W_WORKREPORT_MINETRA_MySQL) & ") AS Q1 "
                 WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                 WK_SQL = WK_SQL & "AND DEPT_CODE='E' AND APPROVE_FLAG=TRUE AND (CONFIRM_FLAG=FALSE OR CONFIRM_FLAG2=FALSE)) "
 
             Else
-                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT & ") "
+                WK_SQL = WK_SQL & "WHERE REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT, g_W_WORKREPORT_MySQL) & ") AS Q1 "
                 WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                 WK_SQL = WK_SQL & "AND DEPT_CODE='E' AND APPROVE_FLAG=TRUE AND CONFIRM_FLAG=FALSE) "
             End If
@@ -916,12 +916,12 @@ NEXT_REP_LOOP:
                         WK_SQL = "UPDATE M_REPORT SET EXPORTED_FLAG=FALSE "
                         WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                         If (getOptionValue("OPTION_FLAG17") = 1) Then
-                            WK_SQL = WK_SQL & "AND REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT_MINETRA & ")"
+                            WK_SQL = WK_SQL & "AND REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT_MINETRA, g_W_WORKREPORT_MINETRA_MySQL) & ") AS Q1 "
                             WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                             WK_SQL = WK_SQL & "AND WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " AND " & DECODE_Date(glbExpPeriodT, 9) & " "
                             WK_SQL = WK_SQL & "AND APPROVE_FLAG=TRUE AND (CONFIRM_FLAG=FALSE OR CONFIRM_FLAG2=FALSE)) "
                         Else
-                            WK_SQL = WK_SQL & "AND REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT & ")"
+                            WK_SQL = WK_SQL & "AND REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT, g_W_WORKREPORT_MySQL) & ") AS Q1 "
                             WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                             WK_SQL = WK_SQL & "AND WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " AND " & DECODE_Date(glbExpPeriodT, 9) & " "
                             WK_SQL = WK_SQL & "AND APPROVE_FLAG=TRUE AND CONFIRM_FLAG=FALSE) "
@@ -1049,12 +1049,12 @@ NEXT_REP_LOOP:
                 WK_SQL = "UPDATE M_REPORT SET EXPORTED_FLAG=FALSE "
                 WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                 If (getOptionValue("OPTION_FLAG17") = 1) Then
-                    WK_SQL = WK_SQL & "AND REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT_MINETRA & ")"
+                    WK_SQL = WK_SQL & "AND REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT_MINETRA, g_W_WORKREPORT_MINETRA_MySQL) & ") AS Q1 "
                     WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                     WK_SQL = WK_SQL & "AND WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " AND " & DECODE_Date(glbExpPeriodT, 9) & " "
                     WK_SQL = WK_SQL & "AND APPROVE_FLAG=TRUE AND (CONFIRM_FLAG=FALSE OR CONFIRM_FLAG2=FALSE)) "
                 Else
-                    WK_SQL = WK_SQL & "AND REPORT_ID IN (SELECT REPORT_ID FROM (" & g_W_WORKREPORT & ")"
+                    WK_SQL = WK_SQL & "AND REPORT_ID IN (SELECT REPORT_ID FROM (" & IIf(glbAppInfo.DB_TYPE = 0, g_W_WORKREPORT, g_W_WORKREPORT_MySQL) & ") AS Q1 "
                     WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                     WK_SQL = WK_SQL & "AND WORK_DATE BETWEEN " & DECODE_Date(glbExpPeriodF, 7) & " AND " & DECODE_Date(glbExpPeriodT, 9) & " "
                     WK_SQL = WK_SQL & "AND APPROVE_FLAG=TRUE AND CONFIRM_FLAG=FALSE) "

@@ -78,7 +78,7 @@ Partial Module mdlMenuTab
         End Try
         ' The file names below are built from glbExpPeriodF and glbExpPeriodT, so these must hold
         ' the export period by this point.
-        SetExportDate()
+        If Not SetExportDate() Then Exit Sub
 
         '自動実行時はrootDirに保存　手動時はユーザー選択 '2015/08/28(20169-001)
         strDBNAME = glbINIPATH & "\Temp\" & "PMSC_HQS_" & glbAppInfo.SHIP_CODE & "_Engine_" & Format(glbExpPeriodF, "yyMMdd") & "-" & Format(glbExpPeriodT, "MMdd") & ".mdb"

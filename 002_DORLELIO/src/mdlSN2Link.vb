@@ -102,5 +102,46 @@ Module mdlSN2Link
 
     End Function
 
+    ''' <summary>
+    ''' Reads the latest run hours up to aRequestDate from the Sea-Navi monitoring service (base address
+    ''' INI SN2/URL): GET api/vessels/{imo}/monitoring?start=0&amp;end=&lt;unix&gt;&amp;limit=1&amp;asc=0, answered with
+    ''' {"data":[{"time":&lt;unix&gt;,"run_hours":{"&lt;equip code&gt;":&lt;hours&gt;,...}}]}. Returns
+    ''' WebExceptionStatus.Success (0) or the failure status.
+    ''' </summary>
+    Public Function GetMonitoringDataFromSN2(aClient As RestClient, aImoNo As String, aRequestDate As DateTimeOffset, ByRef aRunHours As Dictionary(Of String, Long)) As Long
+        Dim baseUrl As String = GetINIValue("SN2", "URL", "")
+        If baseUrl = "" Then Return System.Net.WebExceptionStatus.NameResolutionFailure
+        aClient.BaseUrl = New Uri(baseUrl)
+        Dim status As Long = System.Net.WebExceptionStatus.UnknownError
+        For retry As Integer = 1 To RETRY_NUM
+            Dim request As New RestRequest("api/vessels/" & Uri.EscapeDataString(CStr(aImoNo)) & "/monitoring" & MakeRequestParamater(aRequestDate), Method.GET)
+            Dim response As IRestResponse = aClient.Execute(request)
+            If response.ResponseStatus = ResponseStatus.Completed AndAlso response.StatusCode = System.Net.HttpStatusCode.OK Then
+                Try
+                    Dim json As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(response.Content)
+                    For Each rec As Newtonsoft.Json.Linq.JToken In json("data")
+                        For Each prop As Newtonsoft.Json.Linq.JProperty In rec("run_hours")
+                            aRunHours(prop.Name) = CLng(prop.Value)
+                        Next
+                    Next
+                    Return System.Net.WebExceptionStatus.Success
+                Catch ex As Exception
+                    log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
+                    Return System.Net.WebExceptionStatus.ReceiveFailure
+                End Try
+            ElseIf response.ResponseStatus = ResponseStatus.Completed Then
+                Return System.Net.WebExceptionStatus.ProtocolError
+            ElseIf response.ResponseStatus = ResponseStatus.TimedOut Then
+                status = System.Net.WebExceptionStatus.Timeout
+            ElseIf TypeOf response.ErrorException Is System.Net.WebException Then
+                status = CType(response.ErrorException, System.Net.WebException).Status
+            Else
+                status = System.Net.WebExceptionStatus.ConnectFailure
+            End If
+            log.WarnFormat("[SN2] request failed ({0}), retry {1}", status, retry)
+            System.Threading.Thread.Sleep(RETRY_SLEEP)
+        Next
+        Return status
+    End Function
 
 End Module

@@ -22,6 +22,18 @@ Module mdlTRHistory
         HQS_ATTACH
     End Enum
 
+    '作業報告画面での列名 (clmTR_H と同じ列)
+    Public Enum EnumTRHistory As Integer
+        SBS_INPUTDATE = clmTR_H.SBS_INPUT
+        SBS_WORKDATE = clmTR_H.SBS_WORK
+        SBS_COMMENT = clmTR_H.SBS_COMMENT
+        SBS_ATTACHMENT = clmTR_H.SBS_ATTACH
+        HQS_INPUTDATE = clmTR_H.HQS_INPUT
+        HQS_NEXTDUEDATE = clmTR_H.HQS_DUE
+        HQS_COMMENT = clmTR_H.HQS_COMMENT
+        HQS_ATTACHMENT = clmTR_H.HQS_ATTACH
+    End Enum
+
     Public Class TRHistory
         Public Property history_id As String
         Public Property seq As Integer

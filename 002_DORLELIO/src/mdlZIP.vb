@@ -91,7 +91,7 @@ Module mdlZIP
 
         Try
             ' Must use the same encoding as CreateZip so the names match.
-            Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(ZipFile, System.Text.Encoding.GetEncoding("shift_jis"))
+            Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(ZipFile, New ReadOptions With {.Encoding = System.Text.Encoding.GetEncoding("shift_jis")})
 
                 AddHandler zip.ExtractProgress, AddressOf zip_ExtractProgress
                 ' Existing files with the same name are replaced without asking. Files in the

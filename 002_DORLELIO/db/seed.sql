@@ -1,0 +1,211 @@
+-- Small seed for the MySQL path: one company, users at AUTHOR 2..5, options, two ships and their
+-- plans/reports. Dates are around a fixed "today" of 2026-12-01.
+-- Logins (USER_NAME / USER_PASSWORD, USER_RIGHT = AUTHOR):
+--   admin/admin (2 admin), approver/approver (3 approve), input/input (4 input), viewer/viewer (5 view)
+
+SET NAMES utf8mb4;
+USE admax_db;
+
+INSERT INTO M_COMPANY (COMPANY_ID, COMPANY_NAME, COMPANY_CODE, EXPIRE_DATE, ADDRESS, TEL, FAX)
+VALUES (1, 'Sample Shipping Co., Ltd.', 'SMP', '2099-12-31 00:00:00',
+        '1-1 Kaigan, Minato-ku, Tokyo', '03-0000-0000', '03-0000-0001');
+
+-- 001's new-database defaults (clsDBConv.2.vb:183-205) plus the LTP start month (DATA2),
+-- the equipment-code length (DATA5) and the category title (CONTROL_VAL1).
+INSERT INTO M_OPTION (COMPANY_ID, SYSTEM_NO, OPTION_FLAG1, OPTION_FLAG2, OPTION_FLAG3, OPTION_FLAG4,
+  OPTION_FLAG5, OPTION_FLAG6, OPTION_FLAG7, OPTION_FLAG8, OPTION_FLAG9, OPTION_DATA1, OPTION_DATA2,
+  OPTION_DATA5, CONTROL_VAL1)
+VALUES (1, 1, 1, 1, 0, 2, 1, 1, 0, 1, 0, 1024, 1, 8, 'SMS');
+
+INSERT INTO M_PERSON (COMPANY_ID, PERSON_ID, USER_NAME, USER_PASSWORD, USER_RANK, USER_RIGHT, DEPT_CODE, PIC_CODE) VALUES
+ (1, 1, 'admin',    'admin',    'Superintendent', 2, '',  ''),
+ (1, 2, 'approver', 'approver', 'Chief Engineer', 3, 'E', '1'),
+ (1, 3, 'input',    'input',    'Chief Officer',  4, 'D', '1'),
+ (1, 4, 'viewer',   'viewer',   'Cadet',          5, '',  '');
+
+INSERT INTO M_SHIP (SHIP_ID, COMPANY_ID, SHIP_NAME, SHIP_CODE, SHIP_DELIV, SHIP_TYPE, SHIP_CLASS, SHIP_FLAG,
+  SHIP_DWT, SYSTEM_FLAG1, SYSTEM_FLAG10, RUN_RATE_OR_HOUR) VALUES
+ (1, 1, 'OCEAN PIONEER', 'OPR', '2015-03-20 00:00:00', 'Bulk Carrier', 'NK', 'Panama',  82000, 1, 1, 0),
+ (2, 1, 'PACIFIC STAR',  'PST', '2019-09-10 00:00:00', 'Tanker',       'NK', 'Japan',  115000, 1, 1, 1);
+
+INSERT INTO M_SMS (SMS_ID, COMPANY_ID, SMS_CODE, SMS_CATEGORY, `1st_Notice`, `2nd_Notice`) VALUES
+ (1, 1, 'A', 'Critical Equipment', 2, 1),
+ (2, 1, 'B', 'Class Survey',       3, 1),
+ (3, 1, 'C', 'Statutory',          NULL, NULL),
+ (4, 1, 'D', 'Company Standard',   NULL, NULL);
+
+INSERT INTO M_CRITICAL (CRITICAL_ID, CRITICAL_CODE, CRITICAL_NAME_E, CRITICAL_NAME_J) VALUES
+ (1, 'A', 'Critical Equipment', '重要機器'),
+ (2, 'B', 'Critical Operation', '重要作業');
+
+INSERT INTO M_WRCODE (WR_SEQ, WORK_RESULT_CODE, WORK_RESULT_NAME_E, WORK_RESULT_NAME_J) VALUES
+ (1, '01', 'Good condition', '良好'),
+ (2, '02', 'Adjusted',       '調整'),
+ (3, '03', 'Repaired',       '修理'),
+ (4, '04', 'Replaced',       '交換');
+
+INSERT INTO M_NKTRCODE (NKT_SEQ, NK_TROUBLE_CODE, NK_TROUBLE_NAME_E, NK_TROUBLE_NAME_J) VALUES
+ (1, 'T1', 'Leakage', '漏洩'), (2, 'T2', 'Abnormal noise', '異音'), (3, 'T3', 'Crack', '亀裂');
+INSERT INTO M_NKCSCODE (NKC_SEQ, NK_CAUSE_CODE, NK_CAUSE_NAME_E, NK_CAUSE_NAME_J) VALUES
+ (1, 'C1', 'Wear', '摩耗'), (2, 'C2', 'Corrosion', '腐食'), (3, 'C3', 'Improper operation', '取扱不良');
+INSERT INTO M_NKDPCODE (NKD_SEQ, NK_DISPOSAL_CODE, NK_DISPOSAL_NAME_E, NK_DISPOSAL_NAME_J) VALUES
+ (1, 'D1', 'Renewed', '新替'), (2, 'D2', 'Repaired', '修理'), (3, 'D3', 'Temporary repair', '仮修理');
+INSERT INTO M_NKWRCODE (NKR_SEQ, NK_WORKRESULT_CODE, NK_WORKRESULT_NAME_E, NK_WORKRESULT_NAME_J) VALUES
+ (1, 'R1', 'Completed', '完了'), (2, 'R2', 'Pending', '保留');
+
+INSERT INTO MM_EQUIPMENT (COMPANY_ID, DEPT_CODE, EQUIP_CODE, EQUIP_NAME, SEG) VALUES
+ (1, 'E', 'E1010000', 'MAIN ENGINE', 0),
+ (1, 'E', 'E1020000', 'GENERATOR ENGINE NO.1', 0),
+ (1, 'E', 'E2010000', 'AUXILIARY BOILER', 0),
+ (1, 'E', 'E3010000', 'FRESH WATER GENERATOR', 0),
+ (1, 'D', 'D1010000', 'WINDLASS', 0),
+ (1, 'D', 'D1020000', 'MOORING WINCH', 0),
+ (1, 'D', 'D2010000', 'LIFEBOAT AND DAVIT', 0),
+ (1, 'D', 'D3010000', 'HATCH COVER', 0);
+
+-- Equipment on both ships (every master item except the last of each department).
+INSERT INTO M_EQUIPMENT (COMPANY_ID, SHIP_ID, DEPT_CODE, EQUIP_CODE, EQUIP_NAME, EQUIP_TYPE, EQUIP_MODEL,
+  MAKER_NAME, DORLELIO_USE, SPICS_USE, TOTAL_RUN_HOURS, ACTUAL_RUN_HOURS, EXPECTED_HOURS, RUN_HOURS_UPDATE, RUN_RATE)
+SELECT 1, s.SHIP_ID, m.DEPT_CODE, m.EQUIP_CODE, m.EQUIP_NAME,
+       CASE m.EQUIP_CODE WHEN 'E1010000' THEN 'Diesel' WHEN 'E1020000' THEN 'Diesel' ELSE '' END,
+       CASE m.EQUIP_CODE WHEN 'E1010000' THEN '6S60MC-C' WHEN 'E1020000' THEN '6DK-20' ELSE '' END,
+       CASE m.EQUIP_CODE WHEN 'E1010000' THEN 'MAN B&W' WHEN 'E1020000' THEN 'Daihatsu' ELSE '' END,
+       1, 0,
+       CASE m.EQUIP_CODE WHEN 'E1010000' THEN 52000 WHEN 'E1020000' THEN 31000 ELSE 0 END,
+       CASE m.EQUIP_CODE WHEN 'E1010000' THEN 600 WHEN 'E1020000' THEN 400 ELSE 0 END,
+       CASE m.EQUIP_CODE WHEN 'E1010000' THEN 620 WHEN 'E1020000' THEN 450 ELSE 0 END,
+       CASE WHEN m.EQUIP_CODE IN ('E1010000','E1020000') THEN '2026-11-30 00:00:00' ELSE NULL END,
+       0
+FROM MM_EQUIPMENT m CROSS JOIN M_SHIP s
+WHERE m.EQUIP_CODE NOT IN ('E3010000','D3010000')
+ORDER BY s.SHIP_ID, m.EQUIP_ID;
+UPDATE M_EQUIPMENT SET EQUIPMENTS_Master_ID=EQUIP_ID WHERE EQUIPMENTS_Master_ID=0;
+
+INSERT INTO M_EQUIP_CONV (COMPANY_ID, SHIP_ID, DEPT_CODE, EQUIP_CODE, CUSTOM_EQUIP_CODE, DORLELIO_USE, SPICS_USE, APPLICATION_FLAG)
+SELECT COMPANY_ID, SHIP_ID, DEPT_CODE, EQUIP_CODE, EQUIP_CODE, 1, 0, '' FROM M_EQUIPMENT ORDER BY EQUIP_ID;
+
+-- ---------------------------------------------------------------- ship database
+USE dorlelio_db;
+
+INSERT INTO DBVER_DORLELIO (ITEM_NO, PATCH_NO) VALUES (1, '2017.05.10');
+
+-- Plans of ship 1. 'A' rows are critical; 'H' is hours-based. One is overdue (E1010000/002),
+-- several fall due within two months.
+INSERT INTO M_PLAN (COMPANY_ID, SHIP_ID, DEPT_CODE, EQUIP_CODE, ITEM_CODE, ITEM_NAME, PIC_CODE, INTERV, UNIT,
+  SMS_CODE, SMS_CODE2, SMS_CODE3, WORKER_D, WORKER_S, WORKER_L, POINTED_INSPECTOR, WORK_PROCEDURE,
+  LAST_DATE_L, DUE_DATE_L, PLAN_DATE_L, LAST_DATE_S, DUE_DATE_S, PLAN_DATE_S,
+  EXPECTED_HOURS, ACTUAL_RUN_HOURS, TOTAL_RUN_HOURS, RUN_HOURS_UPDATE, TOTAL_RUN_HOURS_REPORT,
+  APPLICATION_FLAG, NOTICE_FLAG, EXT_JOB_TYPE, PLN_00, PLN_06, CNT_00) VALUES
+ (1,1,'E','E1010000','001','Main engine piston overhaul','1',16000,'H','A','A','', 1,0,0,1,
+  'Open cylinder cover, pull piston, measure rings and liner.',
+  '2025-06-10','2027-06-10','2027-06-10','2025-06-10','2027-06-10','2027-06-10', 620,600,52000,'2026-11-30',40000,'','','',0,1,0),
+ (1,1,'E','E1010000','002','Main engine fuel valve inspection','2',6,'M','B','B','', 0,1,0,0,
+  'Dismantle, clean and pressure-test fuel valves.',
+  '2026-05-15','2026-11-15','2026-11-15','2026-05-15','2026-11-15','2026-11-15', 0,0,0,NULL,0,'','','',1,0,0),
+ (1,1,'E','E1020000','001','Generator engine No.1 inspection','2',12,'M','A','A','', 0,1,0,0,
+  'Inspect crankcase, governor and turbocharger.',
+  '2026-01-20','2027-01-20','2027-01-20','2026-01-20','2027-01-20','2027-01-20', 450,400,31000,'2026-11-30',30000,'','','',0,0,0),
+ (1,1,'E','E2010000','001','Boiler water test','3',1,'M','D','','', 0,0,1,0,
+  'Sample and test boiler water.',
+  '2026-11-05','2026-12-05','2026-12-05','2026-11-05','2026-12-05','2026-12-05', 0,0,0,NULL,0,'','','',1,1,1),
+ (1,1,'D','D1010000','001','Windlass brake test','1',3,'M','A','A','', 1,0,0,1,
+  'Test brake holding load.',
+  '2026-09-10','2026-12-10','2026-12-10','2026-09-10','2026-12-10','2026-12-10', 0,0,0,NULL,0,'','','',1,0,0),
+ (1,1,'D','D1020000','001','Mooring winch greasing','3',1,'M','D','','', 0,0,1,0,
+  'Grease all nipples and check wire.',
+  '2026-11-20','2026-12-20','2026-12-20','2026-11-20','2026-12-20','2026-12-20', 0,0,0,NULL,0,'','','',1,1,1),
+ (1,1,'D','D2010000','001','Lifeboat davit annual inspection','2',12,'M','C','','', 0,1,0,1,
+  'Annual thorough examination of davit and winch.',
+  '2026-02-01','2027-02-01','2027-02-01','2026-02-01','2027-02-01','2027-02-01', 0,0,0,NULL,0,'','','',0,0,0),
+ (1,1,'E','E1010000','H01','Crankcase inspection (HQS request)','1',0,'M','A','','', 1,0,0,0,
+  'Requested by head office.',
+  NULL,'2027-01-31','2027-01-31',NULL,'2027-01-31','2027-01-31', 0,0,0,NULL,0,'','','HQS_JOB',0,0,0),
+ (1,1,'E','ZE000000','F00','For Free Report','',0,'','','','', 0,0,0,0,NULL,
+  NULL,NULL,NULL,NULL,NULL,NULL, 0,0,0,NULL,0,'','','',0,0,0);
+
+-- Ship 2 gets the same plans (without the HQS job), dates two weeks later.
+INSERT INTO M_PLAN (COMPANY_ID, SHIP_ID, DEPT_CODE, EQUIP_CODE, ITEM_CODE, ITEM_NAME, PIC_CODE, INTERV, UNIT,
+  SMS_CODE, SMS_CODE2, SMS_CODE3, WORKER_D, WORKER_S, WORKER_L, POINTED_INSPECTOR, WORK_PROCEDURE,
+  LAST_DATE_L, DUE_DATE_L, PLAN_DATE_L, LAST_DATE_S, DUE_DATE_S, PLAN_DATE_S,
+  EXPECTED_HOURS, ACTUAL_RUN_HOURS, TOTAL_RUN_HOURS, RUN_HOURS_UPDATE, TOTAL_RUN_HOURS_REPORT,
+  APPLICATION_FLAG, NOTICE_FLAG, EXT_JOB_TYPE, PLN_00, PLN_06, CNT_00)
+SELECT COMPANY_ID, 2, DEPT_CODE, EQUIP_CODE, ITEM_CODE, ITEM_NAME, PIC_CODE, INTERV, UNIT,
+  SMS_CODE, SMS_CODE2, SMS_CODE3, WORKER_D, WORKER_S, WORKER_L, POINTED_INSPECTOR, WORK_PROCEDURE,
+  LAST_DATE_L + INTERVAL 14 DAY, DUE_DATE_L + INTERVAL 14 DAY, PLAN_DATE_L + INTERVAL 14 DAY,
+  LAST_DATE_S + INTERVAL 14 DAY, DUE_DATE_S + INTERVAL 14 DAY, PLAN_DATE_S + INTERVAL 14 DAY,
+  EXPECTED_HOURS, ACTUAL_RUN_HOURS, TOTAL_RUN_HOURS, RUN_HOURS_UPDATE, TOTAL_RUN_HOURS_REPORT,
+  APPLICATION_FLAG, NOTICE_FLAG, EXT_JOB_TYPE, PLN_00, PLN_06, CNT_00
+FROM M_PLAN WHERE SHIP_ID=1 AND EXT_JOB_TYPE='' ORDER BY PLAN_ID;
+
+-- Reports: R routine, T trouble, P postpone, FR free report.
+INSERT INTO M_REPORT (COMPANY_ID, SHIP_ID, EQUIP_CODE, ITEM_CODE, REPORT_DATE, WORK_DATE, REPORT_TYPE, REPORT_USER,
+  APPROVE_FLAG, APPROVE_USER, CONFIRM_FLAG, CONFIRM_USER, NEXT_DUE_DATE, ORIGINAL_DUE_DATE, DUE_DATE, LAST_DATE,
+  TOTAL_RUN_HOURS_REP, WORKING_HOURS, WORKING_MEMBERS, VOY_NO, FILE_NO, MACHINARY, PLACE, REASON, OUTLINE_TROUBLE,
+  SHIPS_COMMENT, COMPANY_COMMENT, WORK_RESULT_CODE, NK_TROUBLE_CODE, NK_CAUSE_CODE, NK_DISPOSAL_CODE,
+  NK_WORKRESULT_CODE, TEMP_REPAIR, PENDING_REPAIR, REPAIR_SHIPSHAND, ATTACHMENT, FREE_NAME, APPLICATION_FLAG, EXPORTED_FLAG) VALUES
+ (1,1,'E1010000','002','2026-05-15 10:00:00','2026-05-15 00:00:00','R','input', 1,'approver',1,'admin',
+  '2026-11-15',NULL,'2026-05-15','2025-11-15', 0,4,2,'V101','F-001','MAIN ENGINE','Engine room',NULL,NULL,
+  'All valves within limits.','Noted.','01','','','','', 0,0,0,'','','',1),
+ (1,1,'E2010000','001','2026-11-05 09:00:00','2026-11-05 00:00:00','R','input', 0,'',0,'',
+  '2026-12-05',NULL,'2026-11-05','2026-10-05', 0,1,1,'V106','F-002','AUXILIARY BOILER','Engine room',NULL,NULL,
+  'Chloride slightly high, blown down.','','02','','','','', 0,0,0,'','','',0),
+ (1,1,'E1020000','001','2026-10-02 15:00:00','2026-10-02 00:00:00','T','input', 1,'approver',0,'',
+  NULL,NULL,NULL,NULL, 29800,6,3,'V105','T-001','GENERATOR ENGINE NO.1','Engine room',NULL,
+  'Fuel oil leakage from high-pressure pipe.','Pipe renewed with spare.','','','T1','C1','D1','R1', 1,0,1,'','','',0),
+ (1,1,'D1010000','001','2026-12-01 08:00:00','2026-12-01 00:00:00','P','input', 0,'',0,'',
+  '2027-01-10','2026-12-10','2027-01-10','2026-09-10', 0,0,0,'V107','P-001','WINDLASS','Forecastle',
+  'Vessel at anchor, brake test not possible.',NULL,'','','','','','','', 0,0,0,'','','',0),
+ (1,1,'ZE000000','F00','2026-11-25 11:00:00','2026-11-25 00:00:00','FR','input', 0,'',0,'',
+  NULL,NULL,NULL,NULL, 0,2,1,'V106','FR-001','','Engine room',NULL,NULL,
+  'Cleaned purifier room bilge well.','','','','','','', 0,0,0,'','Purifier room cleaning','',0),
+ (1,2,'E1010000','002','2026-05-29 10:00:00','2026-05-29 00:00:00','R','input', 1,'approver',1,'admin',
+  '2026-11-29',NULL,'2026-05-29','2025-11-29', 0,4,2,'V201','F-001','MAIN ENGINE','Engine room',NULL,NULL,
+  'Good.','','01','','','','', 0,0,0,'','','',1),
+ (1,2,'D1020000','001','2026-12-01 09:00:00','2026-12-01 00:00:00','R','input', 0,'',0,'',
+  '2027-01-03',NULL,'2026-12-01','2026-11-03', 0,1,2,'V203','F-002','MOORING WINCH','Poop deck',NULL,NULL,
+  'Greased.','','01','','','','', 0,0,0,'','','',0);
+
+INSERT INTO M_PERIOD (COMPANY_ID, SHIP_ID, DEPT_CODE, PERIOD_FROM, PERIOD_TO) VALUES
+ (1,1,'D','2026-11-01','2026-11-30'), (1,1,'E','2026-11-01','2026-11-30'),
+ (1,2,'D','2026-11-01','2026-11-30'), (1,2,'E','2026-11-01','2026-11-30');
+
+INSERT INTO M_PIC (COMPANY_ID, SHIP_ID, DEPT_CODE, PIC_CODE, PIC_NAME)
+SELECT 1, s.n, p.d, p.c, p.nm FROM
+ (SELECT 1 AS n UNION ALL SELECT 2) s CROSS JOIN
+ (SELECT 'D' AS d, '1' AS c, 'Chief Officer' AS nm UNION ALL SELECT 'D','2','Second Officer'
+  UNION ALL SELECT 'D','3','Third Officer' UNION ALL SELECT 'E','1','Chief Engineer'
+  UNION ALL SELECT 'E','2','First Engineer' UNION ALL SELECT 'E','3','Second Engineer'
+  UNION ALL SELECT 'E','4','Third Engineer' UNION ALL SELECT 'R','1','Radio Officer') p
+ORDER BY s.n, p.d, p.c;
+
+INSERT INTO T_LTP_IMP_EXP_HISTORY (COMPANY_ID, SHIP_ID, DEPT_CODE, EXECUTE_DATE, UPDATE_DATE, UPDATE_USER,
+  APPROVE_DATE, APPROVE_USER, IMPORT_DATE, IMPORT_FLAG, EXPORT_DATE, EXPORT_FLAG) VALUES
+ (1,1,'E','2026-04-01 10:00:00','2026-04-01 10:00:00','input','2026-04-02 09:00:00','approver',NULL,0,'2026-04-02 10:00:00',1),
+ (1,1,'D','2026-04-01 11:00:00','2026-04-01 11:00:00','input','2026-04-02 09:30:00','approver',NULL,0,'2026-04-02 10:00:00',1),
+ (1,2,'E','2026-04-03 10:00:00','2026-04-03 10:00:00','input','2026-04-04 09:00:00','approver','2026-04-05 09:00:00',1,'2026-04-04 10:00:00',1),
+ (1,2,'D','2026-04-03 11:00:00','2026-04-03 11:00:00','input','2026-04-04 09:30:00','approver','2026-04-05 09:00:00',1,'2026-04-04 10:00:00',1);
+
+INSERT INTO T_WR_IMP_EXP_HISTORY (COMPANY_ID, SHIP_ID, DEPT_CODE, EXECUTE_DATE, FROM_DATE, TO_DATE,
+  IMPORT_FLAG, IMPORT_DATE, EXPORT_FLAG, EXPORT_DATE, SendID) VALUES
+ (1,1,'E','2026-10-01 09:00:00','2026-09-01','2026-09-30',0,NULL,1,'2026-10-01 09:00:00',NULL),
+ (1,1,'E','2026-11-01 09:00:00','2026-10-01','2026-10-31',0,NULL,1,'2026-11-01 09:00:00',NULL),
+ (1,1,'D','2026-11-01 09:30:00','2026-10-01','2026-10-31',0,NULL,1,'2026-11-01 09:30:00',NULL),
+ (1,2,'E','2026-11-02 09:00:00','2026-10-01','2026-10-31',1,'2026-11-03 09:00:00',1,'2026-11-02 09:00:00',NULL),
+ (1,2,'D','2026-11-02 09:30:00','2026-10-01','2026-10-31',1,'2026-11-03 09:00:00',1,'2026-11-02 09:30:00',NULL);
+
+-- Each row is one department; the program writes the _E columns (mdlLTPTab.3.vb:204).
+INSERT INTO T_OVERDUE_RATE (COMPANY_ID, SHIP_ID, DEPT_CODE, EXECUTE_DATE, IMPORT_DATE, EXPORT_DATE,
+  OVERDUE_D, OVERDUE_E, ALLITEM_D, ALLITEM_E, C_OVERDUE_D, C_OVERDUE_E, C_ALLITEM_D, C_ALLITEM_E) VALUES
+ (1,1,'E','2026-09-30 23:00:00',NULL,'2026-10-01 09:00:00', 0,1,0,5, 0,0,0,2),
+ (1,1,'E','2026-10-31 23:00:00',NULL,'2026-11-01 09:00:00', 0,0,0,5, 0,0,0,2),
+ (1,1,'D','2026-10-31 23:00:00',NULL,'2026-11-01 09:30:00', 0,1,0,3, 0,1,0,1),
+ (1,2,'E','2026-10-31 23:00:00','2026-11-03 09:00:00','2026-11-02 09:00:00', 0,1,0,5, 0,1,0,2),
+ (1,2,'D','2026-10-31 23:00:00','2026-11-03 09:00:00','2026-11-02 09:30:00', 0,0,0,3, 0,0,0,1);
+
+INSERT INTO W_OVERDUE_RATE (COMPANY_ID, SHIP_CODE, DEPT_CODE, IMPORT_DATE, OVERDUE, ALLITEM, C_OVERDUE, C_ALLITEM) VALUES
+ (1,'OPR','D','2026-11-01 09:30:00',1,3,1,1), (1,'OPR','E','2026-11-01 09:00:00',0,5,0,2),
+ (1,'PST','D','2026-11-03 09:00:00',0,3,0,1), (1,'PST','E','2026-11-03 09:00:00',1,5,1,2);
+
+INSERT INTO T_IMPORTLOG (COMPANY_ID, SHIP_CODE, DEPT_CODE, LAST_IMPORT_DATE) VALUES
+ (1,'OPR','D','2026-11-01 10:00:00'), (1,'OPR','E','2026-11-01 10:00:00'),
+ (1,'PST','D','2026-11-03 09:00:00'), (1,'PST','E','2026-11-03 09:00:00');
