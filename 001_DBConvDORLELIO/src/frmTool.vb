@@ -30,7 +30,6 @@ Public Class frmTool
 
     Private Sub frmTool_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         g_AsmName = Me.GetType().Assembly.GetName().Name
-        g_SYSMODE = Val(GetINIValue("SYSTEM", "MODE", "0"))
         g_RUNType = 0
 
         'ツールと同じフォルダの PMSC.ini

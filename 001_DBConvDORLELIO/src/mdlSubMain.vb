@@ -96,7 +96,6 @@ Module mdlSubMain
 
     'DBフォルダのアクセス権設定 (フォルダを作成し、中のファイルを書込み可能にする)
     Sub SetFolderAccess(ByVal p_path As String)
-        If p_path = "" Then Exit Sub
         System.IO.Directory.CreateDirectory(p_path)
         For Each strFile As String In System.IO.Directory.GetFiles(p_path)
             System.IO.File.SetAttributes(strFile, System.IO.File.GetAttributes(strFile) And (Not System.IO.FileAttributes.ReadOnly))

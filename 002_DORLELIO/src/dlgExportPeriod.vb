@@ -21,10 +21,12 @@ Public Class dlgExportPeriod
             Call setJText(Me.lblGuide, "下記の実施期間の作業報告をエクスポートします、[OK]ボタンをクリックしてください。", True, 0.0F)
             Call setJText(Me.btnCancel, "キャンセル", True, 0.0F)
         End If
-        dtpFrom.CustomFormat = glbAppOpt.strDATE_FMT
-        dtpFrom.Format = DateTimePickerFormat.Custom
-        dtpTo.CustomFormat = glbAppOpt.strDATE_FMT
-        dtpTo.Format = DateTimePickerFormat.Custom
+        If glbAppOpt.strDATE_FMT <> "" Then
+            dtpFrom.CustomFormat = glbAppOpt.strDATE_FMT
+            dtpFrom.Format = DateTimePickerFormat.Custom
+            dtpTo.CustomFormat = glbAppOpt.strDATE_FMT
+            dtpTo.Format = DateTimePickerFormat.Custom
+        End If
     End Sub
 
     Private Sub dlgExportPeriod_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

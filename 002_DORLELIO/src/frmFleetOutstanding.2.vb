@@ -44,16 +44,17 @@ Partial Public Class frmFleetOutstanding
                 v.SetNote(r, 0, target.Value)
 
                 ' Deck (DEPT_CODE<>'E') goes to columns 1 and 4, engine to 2 and 5: the latest
-                ' T_OVERDUE_RATE row of each department, as a percentage like Fleet_Monthly.
+                ' T_OVERDUE_RATE row of each department, as a percentage like Fleet_Monthly. Deck
+                ' rows keep their counts in the _D columns (LTP_Update).
                 For Each deck As Boolean In New Boolean() {True, False}
                     If glbAppInfo.DB_TYPE = 0 Then
-                        sSQL = "SELECT TOP 1 OVERDUE_E, ALLITEM_E, C_OVERDUE_E, C_ALLITEM_E FROM T_OVERDUE_RATE "
+                        sSQL = "SELECT TOP 1 OVERDUE_E AS OD, ALLITEM_E AS AI, C_OVERDUE_E AS COD, C_ALLITEM_E AS CAI FROM T_OVERDUE_RATE "
                         sSQL = sSQL & "WHERE COMPANY_ID=@COMPANY_ID AND SHIP_ID=@SHIP_ID AND DEPT_CODE='E' ORDER BY EXECUTE_DATE DESC;"
                     Else
-                        sSQL = "SELECT OVERDUE_E, ALLITEM_E, C_OVERDUE_E, C_ALLITEM_E FROM T_OVERDUE_RATE "
+                        sSQL = "SELECT OVERDUE_E AS OD, ALLITEM_E AS AI, C_OVERDUE_E AS COD, C_ALLITEM_E AS CAI FROM T_OVERDUE_RATE "
                         sSQL = sSQL & "WHERE COMPANY_ID=@COMPANY_ID AND SHIP_ID=@SHIP_ID AND DEPT_CODE='E' ORDER BY EXECUTE_DATE DESC LIMIT 1;"
                     End If
-                    If deck Then sSQL = Replace(sSQL, "='E'", "<>'E'")
+                    If deck Then sSQL = Replace(Replace(sSQL, "='E'", "<>'E'"), "_E", "_D")
                     setCommandObj(obj_SHPDB_Command, Nothing, sSQL)
                     obj_SHPDB_Command.Parameters.Clear()
                     obj_SHPDB_Command.Parameters.AddWithValue("@COMPANY_ID", glbCompanyID)
@@ -63,11 +64,11 @@ Partial Public Class frmFleetOutstanding
                     v.SetValue(r, c + 3, 0)
                     obj_SHPDB_Reader = setDataReader(obj_SHPDB_Command)
                     If obj_SHPDB_Reader.Read = True Then
-                        If NULLToZERO(obj_SHPDB_Reader("ALLITEM_E")) <> 0 Then
-                            v.SetValue(r, c, CDbl(Format(NULLToZERO(obj_SHPDB_Reader("OVERDUE_E")) / obj_SHPDB_Reader("ALLITEM_E") * 100, "0.00")))
+                        If NULLToZERO(obj_SHPDB_Reader("AI")) <> 0 Then
+                            v.SetValue(r, c, CDbl(Format(NULLToZERO(obj_SHPDB_Reader("OD")) / obj_SHPDB_Reader("AI") * 100, "0.00")))
                         End If
-                        If NULLToZERO(obj_SHPDB_Reader("C_ALLITEM_E")) <> 0 Then
-                            v.SetValue(r, c + 3, CDbl(Format(NULLToZERO(obj_SHPDB_Reader("C_OVERDUE_E")) / obj_SHPDB_Reader("C_ALLITEM_E") * 100, "0.00")))
+                        If NULLToZERO(obj_SHPDB_Reader("CAI")) <> 0 Then
+                            v.SetValue(r, c + 3, CDbl(Format(NULLToZERO(obj_SHPDB_Reader("COD")) / obj_SHPDB_Reader("CAI") * 100, "0.00")))
                         End If
                     End If
                     closeDataReader(obj_SHPDB_Reader)

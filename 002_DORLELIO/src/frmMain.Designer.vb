@@ -478,34 +478,34 @@ Partial Class frmMain
         Me.pnlMenu1_HQS.Controls.AddRange(New Control() {Me.sprSHIP_HQS, Me.Panel4})
         Me.tabPageMenuHQS = New System.Windows.Forms.TabPage With {.Name = "tabPageMenuHQS", .Text = "Menu"}
         Me.tabPageMenuHQS.Controls.AddRange(New Control() {Me.grpIHE_HQS, Me.Panel5, Me.pnlMenu1_HQS})
-        Me.lblSHIP_LTP = New System.Windows.Forms.Label With {.Name = "lblSHIP_LTP", .Location = New Point(6, 9), .AutoSize = True}
-        Me.btnWP_LTP = New System.Windows.Forms.Button With {.Name = "btnWP_LTP", .Text = "Work Procedure", .Location = New Point(34, 6), .Size = New Size(150, 28)}
-        Me.btnModify_LTP = New System.Windows.Forms.Button With {.Name = "btnModify_LTP", .Text = "Modify", .Location = New Point(188, 6), .Size = New Size(150, 28)}
-        Me.btnAppend_LTP = New System.Windows.Forms.Button With {.Name = "btnAppend_LTP", .Text = "Append", .Location = New Point(342, 6), .Size = New Size(150, 28)}
-        Me.btnDelete_LTP = New System.Windows.Forms.Button With {.Name = "btnDelete_LTP", .Text = "Delete", .Location = New Point(496, 6), .Size = New Size(150, 28)}
-        Me.btnUpdatePlan_LTP = New System.Windows.Forms.Button With {.Name = "btnUpdatePlan_LTP", .Text = "Update Plan", .Location = New Point(650, 6), .Size = New Size(150, 28)}
-        Me.btnUpdatePlan_LTPR = New System.Windows.Forms.Button With {.Name = "btnUpdatePlan_LTPR", .Text = "Enable Update", .Location = New Point(804, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnFilter_LTP = New System.Windows.Forms.Button With {.Name = "btnFilter_LTP", .Text = "Filter", .Location = New Point(958, 6), .Size = New Size(150, 28)}
-        Me.btnCodeSerch_LTP = New System.Windows.Forms.Button With {.Name = "btnCodeSerch_LTP", .Text = "Code Search", .Location = New Point(6, 36), .Size = New Size(150, 28)}
-        Me.btnCSV_LTP = New System.Windows.Forms.Button With {.Name = "btnCSV_LTP", .Text = "CSV", .Location = New Point(160, 36), .Size = New Size(150, 28)}
-        Me.btnPrint_LTP = New System.Windows.Forms.Button With {.Name = "btnPrint_LTP", .Text = "Print", .Location = New Point(314, 36), .Size = New Size(150, 28)}
-        Me.btnPreview_LTP = New System.Windows.Forms.Button With {.Name = "btnPreview_LTP", .Text = "Print Preview", .Location = New Point(468, 36), .Size = New Size(150, 28)}
-        Me.btnMenu_LTP = New System.Windows.Forms.Button With {.Name = "btnMenu_LTP", .Text = "Back to Menu", .Location = New Point(622, 36), .Size = New Size(150, 28)}
-        Me.lblUpdateOnT_LTP = New System.Windows.Forms.Label With {.Name = "lblUpdateOnT_LTP", .Text = "Updated on", .Location = New Point(776, 39), .AutoSize = True}
-        Me.lblUpdatedOn_LTP = New System.Windows.Forms.Label With {.Name = "lblUpdatedOn_LTP", .Location = New Point(874, 39), .AutoSize = True}
-        Me.lblUpdateByT_LTP = New System.Windows.Forms.Label With {.Name = "lblUpdateByT_LTP", .Text = "Updated by", .Location = New Point(902, 39), .AutoSize = True}
-        Me.lblUpdatedBy_LTP = New System.Windows.Forms.Label With {.Name = "lblUpdatedBy_LTP", .Location = New Point(1000, 39), .AutoSize = True}
-        Me.lblApprovedOnT_LTP = New System.Windows.Forms.Label With {.Name = "lblApprovedOnT_LTP", .Text = "Approved on", .Location = New Point(1028, 39), .AutoSize = True}
-        Me.lblApplovedOn_LTP = New System.Windows.Forms.Label With {.Name = "lblApplovedOn_LTP", .Location = New Point(1133, 39), .AutoSize = True}
-        Me.lblApprovedByT_LTP = New System.Windows.Forms.Label With {.Name = "lblApprovedByT_LTP", .Text = "Approved by", .Location = New Point(6, 69), .AutoSize = True}
-        Me.lblApplovedBy_LTP = New System.Windows.Forms.Label With {.Name = "lblApplovedBy_LTP", .Location = New Point(111, 69), .AutoSize = True}
+        Me.lblSHIP_LTP = New System.Windows.Forms.Label With {.Name = "lblSHIP_LTP", .Location = New Point(6, 9), .Size = New Size(700, 20)}
+        Me.btnWP_LTP = New System.Windows.Forms.Button With {.Name = "btnWP_LTP", .Text = "Work Procedure", .Location = New Point(6, 30), .Size = New Size(130, 28)}
+        Me.btnModify_LTP = New System.Windows.Forms.Button With {.Name = "btnModify_LTP", .Text = "Modify", .Location = New Point(140, 30), .Size = New Size(130, 28)}
+        Me.btnAppend_LTP = New System.Windows.Forms.Button With {.Name = "btnAppend_LTP", .Text = "Append", .Location = New Point(274, 30), .Size = New Size(130, 28)}
+        Me.btnDelete_LTP = New System.Windows.Forms.Button With {.Name = "btnDelete_LTP", .Text = "Delete", .Location = New Point(408, 30), .Size = New Size(130, 28)}
+        Me.btnUpdatePlan_LTP = New System.Windows.Forms.Button With {.Name = "btnUpdatePlan_LTP", .Text = "Update Plan", .Location = New Point(542, 30), .Size = New Size(130, 28)}
+        Me.btnUpdatePlan_LTPR = New System.Windows.Forms.Button With {.Name = "btnUpdatePlan_LTPR", .Text = "Enable Update", .Location = New Point(676, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnFilter_LTP = New System.Windows.Forms.Button With {.Name = "btnFilter_LTP", .Text = "Filter", .Location = New Point(810, 30), .Size = New Size(130, 28)}
+        Me.btnCodeSerch_LTP = New System.Windows.Forms.Button With {.Name = "btnCodeSerch_LTP", .Text = "Code Search", .Location = New Point(944, 30), .Size = New Size(130, 28)}
+        Me.btnCSV_LTP = New System.Windows.Forms.Button With {.Name = "btnCSV_LTP", .Text = "CSV", .Location = New Point(6, 60), .Size = New Size(130, 28)}
+        Me.btnPrint_LTP = New System.Windows.Forms.Button With {.Name = "btnPrint_LTP", .Text = "Print", .Location = New Point(140, 60), .Size = New Size(130, 28)}
+        Me.btnPreview_LTP = New System.Windows.Forms.Button With {.Name = "btnPreview_LTP", .Text = "Print Preview", .Location = New Point(274, 60), .Size = New Size(130, 28)}
+        Me.btnMenu_LTP = New System.Windows.Forms.Button With {.Name = "btnMenu_LTP", .Text = "Back to Menu", .Location = New Point(408, 60), .Size = New Size(130, 28)}
+        Me.lblUpdateOnT_LTP = New System.Windows.Forms.Label With {.Name = "lblUpdateOnT_LTP", .Text = "Updated on", .Location = New Point(542, 63), .AutoSize = True}
+        Me.lblUpdatedOn_LTP = New System.Windows.Forms.Label With {.Name = "lblUpdatedOn_LTP", .Location = New Point(640, 63), .Size = New Size(110, 20)}
+        Me.lblUpdateByT_LTP = New System.Windows.Forms.Label With {.Name = "lblUpdateByT_LTP", .Text = "Updated by", .Location = New Point(754, 63), .AutoSize = True}
+        Me.lblUpdatedBy_LTP = New System.Windows.Forms.Label With {.Name = "lblUpdatedBy_LTP", .Location = New Point(852, 63), .Size = New Size(110, 20)}
+        Me.lblApprovedOnT_LTP = New System.Windows.Forms.Label With {.Name = "lblApprovedOnT_LTP", .Text = "Approved on", .Location = New Point(966, 63), .AutoSize = True}
+        Me.lblApplovedOn_LTP = New System.Windows.Forms.Label With {.Name = "lblApplovedOn_LTP", .Location = New Point(6, 93), .Size = New Size(110, 20)}
+        Me.lblApprovedByT_LTP = New System.Windows.Forms.Label With {.Name = "lblApprovedByT_LTP", .Text = "Approved by", .Location = New Point(120, 93), .AutoSize = True}
+        Me.lblApplovedBy_LTP = New System.Windows.Forms.Label With {.Name = "lblApplovedBy_LTP", .Location = New Point(225, 93), .Size = New Size(110, 20)}
         Me.opt1Y_LTP = New System.Windows.Forms.RadioButton With {.Name = "opt1Y_LTP", .Text = "1 Year", .Checked = True, .AutoSize = True}
         Me.optNext1Y_LTP = New System.Windows.Forms.RadioButton With {.Name = "optNext1Y_LTP", .Text = "Next Year", .AutoSize = True}
         Me.opt6Y_LTP = New System.Windows.Forms.RadioButton With {.Name = "opt6Y_LTP", .Text = "6 Years", .AutoSize = True}
         Me.opt12Y_LTP = New System.Windows.Forms.RadioButton With {.Name = "opt12Y_LTP", .Text = "12 Years", .AutoSize = True}
         Me.FlowLayoutPanel4 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel4", .Dock = DockStyle.Fill}
         Me.FlowLayoutPanel4.Controls.AddRange(New Control() {Me.opt1Y_LTP, Me.optNext1Y_LTP, Me.opt6Y_LTP, Me.opt12Y_LTP})
-        Me.grpViewterm_LTP = New System.Windows.Forms.GroupBox With {.Name = "grpViewterm_LTP", .Text = "View", .Location = New Point(6, 96), .Size = New Size(330, 44)}
+        Me.grpViewterm_LTP = New System.Windows.Forms.GroupBox With {.Name = "grpViewterm_LTP", .Text = "View", .Location = New Point(6, 120), .Size = New Size(330, 44)}
         Me.grpViewterm_LTP.Controls.AddRange(New Control() {Me.FlowLayoutPanel4})
         Me.lblMarkWCD_LTP = New System.Windows.Forms.Label With {.Name = "lblMarkWCD_LTP", .Text = "●", .AutoSize = True}
         Me.lblWCD_LTP = New System.Windows.Forms.Label With {.Name = "lblWCD_LTP", .Text = "Work Completion Date", .AutoSize = True}
@@ -515,33 +515,33 @@ Partial Class frmMain
         Me.lblOD_LTP = New System.Windows.Forms.Label With {.Name = "lblOD_LTP", .Text = "Over Due", .AutoSize = True}
         Me.lblMarkPOST_LTP = New System.Windows.Forms.Label With {.Name = "lblMarkPOST_LTP", .Text = "△", .AutoSize = True}
         Me.lblPOST_LTP = New System.Windows.Forms.Label With {.Name = "lblPOST_LTP", .Text = "Postponed", .AutoSize = True}
-        Me.FlowLayoutPanel3 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel3", .Location = New Point(350, 108), .Size = New Size(600, 26)}
+        Me.FlowLayoutPanel3 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel3", .Location = New Point(350, 132), .Size = New Size(600, 26)}
         Me.FlowLayoutPanel3.Controls.AddRange(New Control() {Me.lblMarkWCD_LTP, Me.lblWCD_LTP, Me.lblMarkDD_LTP, Me.lblDD_LTP, Me.lblMarkOD_LTP, Me.lblOD_LTP, Me.lblMarkPOST_LTP, Me.lblPOST_LTP})
-        Me.grpLTP = New System.Windows.Forms.Panel With {.Name = "grpLTP", .Dock = DockStyle.Top, .Height = 146}
+        Me.grpLTP = New System.Windows.Forms.Panel With {.Name = "grpLTP", .Dock = DockStyle.Top, .Height = 170}
         Me.grpLTP.Controls.AddRange(New Control() {Me.lblSHIP_LTP, Me.btnWP_LTP, Me.btnModify_LTP, Me.btnAppend_LTP, Me.btnDelete_LTP, Me.btnUpdatePlan_LTP, Me.btnUpdatePlan_LTPR, Me.btnFilter_LTP, Me.btnCodeSerch_LTP, Me.btnCSV_LTP, Me.btnPrint_LTP, Me.btnPreview_LTP, Me.btnMenu_LTP, Me.lblUpdateOnT_LTP, Me.lblUpdatedOn_LTP, Me.lblUpdateByT_LTP, Me.lblUpdatedBy_LTP, Me.lblApprovedOnT_LTP, Me.lblApplovedOn_LTP, Me.lblApprovedByT_LTP, Me.lblApplovedBy_LTP, Me.grpViewterm_LTP, Me.FlowLayoutPanel3})
         Me.sprLTP = New FarPoint.Win.Spread.FpSpread With {.Name = "sprLTP", .Dock = DockStyle.Fill}
         Me.tabPageLTP = New System.Windows.Forms.TabPage With {.Name = "tabPageLTP", .Text = "Long Term Plan"}
         Me.tabPageLTP.Controls.AddRange(New Control() {Me.sprLTP, Me.grpLTP})
-        Me.lblSHIP_STP = New System.Windows.Forms.Label With {.Name = "lblSHIP_STP", .Location = New Point(6, 9), .AutoSize = True}
-        Me.btnWP_STP = New System.Windows.Forms.Button With {.Name = "btnWP_STP", .Text = "Work Procedure", .Location = New Point(34, 6), .Size = New Size(150, 28)}
-        Me.btnReportInput_STP = New System.Windows.Forms.Button With {.Name = "btnReportInput_STP", .Text = "Input Work Report", .Location = New Point(188, 6), .Size = New Size(150, 28)}
-        Me.btnReportRegist_STP = New System.Windows.Forms.Button With {.Name = "btnReportRegist_STP", .Text = "Registration Work Data", .Location = New Point(342, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnFreeReport_STP = New System.Windows.Forms.Button With {.Name = "btnFreeReport_STP", .Text = "Free Report", .Location = New Point(496, 6), .Size = New Size(150, 28)}
-        Me.btnQuit_STP = New System.Windows.Forms.Button With {.Name = "btnQuit_STP", .Text = "Quit Input", .Location = New Point(650, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnFilter_STP = New System.Windows.Forms.Button With {.Name = "btnFilter_STP", .Text = "Filter", .Location = New Point(804, 6), .Size = New Size(150, 28)}
-        Me.btnCodeSerch_STP = New System.Windows.Forms.Button With {.Name = "btnCodeSerch_STP", .Text = "Code Search", .Location = New Point(958, 6), .Size = New Size(150, 28)}
-        Me.btnPeriod_STP = New System.Windows.Forms.Button With {.Name = "btnPeriod_STP", .Text = "Period", .Location = New Point(6, 36), .Size = New Size(150, 28)}
-        Me.lblPeriodFrom_STP = New System.Windows.Forms.Label With {.Name = "lblPeriodFrom_STP", .Location = New Point(160, 39), .AutoSize = True}
-        Me.lblPeriodSepa_STP = New System.Windows.Forms.Label With {.Name = "lblPeriodSepa_STP", .Text = "-", .Location = New Point(188, 39), .AutoSize = True}
-        Me.lblPeriodTo_STP = New System.Windows.Forms.Label With {.Name = "lblPeriodTo_STP", .Location = New Point(223, 39), .AutoSize = True}
-        Me.btnCSV_STP = New System.Windows.Forms.Button With {.Name = "btnCSV_STP", .Text = "CSV", .Location = New Point(251, 36), .Size = New Size(150, 28)}
-        Me.btnPDF_STP = New System.Windows.Forms.Button With {.Name = "btnPDF_STP", .Text = "PDF", .Location = New Point(405, 36), .Size = New Size(150, 28), .Visible = False}
-        Me.btnPrint_STP = New System.Windows.Forms.Button With {.Name = "btnPrint_STP", .Text = "Print", .Location = New Point(559, 36), .Size = New Size(150, 28)}
-        Me.btnPreview_STP = New System.Windows.Forms.Button With {.Name = "btnPreview_STP", .Text = "Print Preview", .Location = New Point(713, 36), .Size = New Size(150, 28)}
-        Me.btnMenu_STP = New System.Windows.Forms.Button With {.Name = "btnMenu_STP", .Text = "Back to Menu", .Location = New Point(867, 36), .Size = New Size(150, 28)}
-        Me.lblReportInput_STP = New System.Windows.Forms.Label With {.Name = "lblReportInput_STP", .Text = "Select the work item(s) to report ==> ", .Location = New Point(6, 69), .Visible = False, .AutoSize = True}
-        Me.dtpWorkDate_STP = New System.Windows.Forms.DateTimePicker With {.Name = "dtpWorkDate_STP", .Location = New Point(300, 66), .Size = New Size(130, 23), .Visible = False}
-        Me.lblFilterSMS = New System.Windows.Forms.Label With {.Name = "lblFilterSMS", .Text = "- Critical -", .Location = New Point(434, 69), .Visible = False, .AutoSize = True}
+        Me.lblSHIP_STP = New System.Windows.Forms.Label With {.Name = "lblSHIP_STP", .Location = New Point(6, 9), .Size = New Size(700, 20)}
+        Me.btnWP_STP = New System.Windows.Forms.Button With {.Name = "btnWP_STP", .Text = "Work Procedure", .Location = New Point(6, 30), .Size = New Size(130, 28)}
+        Me.btnReportInput_STP = New System.Windows.Forms.Button With {.Name = "btnReportInput_STP", .Text = "Input Work Report", .Location = New Point(140, 30), .Size = New Size(130, 28)}
+        Me.btnReportRegist_STP = New System.Windows.Forms.Button With {.Name = "btnReportRegist_STP", .Text = "Registration Work Data", .Location = New Point(274, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnFreeReport_STP = New System.Windows.Forms.Button With {.Name = "btnFreeReport_STP", .Text = "Free Report", .Location = New Point(408, 30), .Size = New Size(130, 28)}
+        Me.btnQuit_STP = New System.Windows.Forms.Button With {.Name = "btnQuit_STP", .Text = "Quit Input", .Location = New Point(542, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnFilter_STP = New System.Windows.Forms.Button With {.Name = "btnFilter_STP", .Text = "Filter", .Location = New Point(676, 30), .Size = New Size(130, 28)}
+        Me.btnCodeSerch_STP = New System.Windows.Forms.Button With {.Name = "btnCodeSerch_STP", .Text = "Code Search", .Location = New Point(810, 30), .Size = New Size(130, 28)}
+        Me.btnPeriod_STP = New System.Windows.Forms.Button With {.Name = "btnPeriod_STP", .Text = "Period", .Location = New Point(944, 30), .Size = New Size(130, 28)}
+        Me.lblPeriodFrom_STP = New System.Windows.Forms.Label With {.Name = "lblPeriodFrom_STP", .Location = New Point(6, 63), .Size = New Size(110, 20)}
+        Me.lblPeriodSepa_STP = New System.Windows.Forms.Label With {.Name = "lblPeriodSepa_STP", .Text = "-", .Location = New Point(120, 63), .AutoSize = True}
+        Me.lblPeriodTo_STP = New System.Windows.Forms.Label With {.Name = "lblPeriodTo_STP", .Location = New Point(155, 63), .Size = New Size(110, 20)}
+        Me.btnCSV_STP = New System.Windows.Forms.Button With {.Name = "btnCSV_STP", .Text = "CSV", .Location = New Point(269, 60), .Size = New Size(130, 28)}
+        Me.btnPDF_STP = New System.Windows.Forms.Button With {.Name = "btnPDF_STP", .Text = "PDF", .Location = New Point(403, 60), .Size = New Size(130, 28), .Visible = False}
+        Me.btnPrint_STP = New System.Windows.Forms.Button With {.Name = "btnPrint_STP", .Text = "Print", .Location = New Point(537, 60), .Size = New Size(130, 28)}
+        Me.btnPreview_STP = New System.Windows.Forms.Button With {.Name = "btnPreview_STP", .Text = "Print Preview", .Location = New Point(671, 60), .Size = New Size(130, 28)}
+        Me.btnMenu_STP = New System.Windows.Forms.Button With {.Name = "btnMenu_STP", .Text = "Back to Menu", .Location = New Point(805, 60), .Size = New Size(130, 28)}
+        Me.lblReportInput_STP = New System.Windows.Forms.Label With {.Name = "lblReportInput_STP", .Text = "Select the work item(s) to report ==> ", .Location = New Point(6, 93), .Visible = False, .AutoSize = True}
+        Me.dtpWorkDate_STP = New System.Windows.Forms.DateTimePicker With {.Name = "dtpWorkDate_STP", .Location = New Point(300, 90), .Size = New Size(130, 23), .Visible = False}
+        Me.lblFilterSMS = New System.Windows.Forms.Label With {.Name = "lblFilterSMS", .Text = "- Critical -", .Location = New Point(434, 93), .Visible = False, .AutoSize = True}
         Me.optAllItem_STP = New System.Windows.Forms.RadioButton With {.Name = "optAllItem_STP", .Text = "All Items", .AutoSize = True}
         Me.OptOverDue_STP = New System.Windows.Forms.RadioButton With {.Name = "OptOverDue_STP", .Text = "Over Due", .AutoSize = True}
         Me.optManthlyPlan_STP = New System.Windows.Forms.RadioButton With {.Name = "optManthlyPlan_STP", .Text = "Monthly Plan", .Checked = True, .AutoSize = True}
@@ -550,7 +550,7 @@ Partial Class frmMain
         Me.optIndicated_STP = New System.Windows.Forms.RadioButton With {.Name = "optIndicated_STP", .Text = "Indicated", .AutoSize = True}
         Me.FlowLayoutPanel6 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel6", .Dock = DockStyle.Fill}
         Me.FlowLayoutPanel6.Controls.AddRange(New Control() {Me.optAllItem_STP, Me.OptOverDue_STP, Me.optManthlyPlan_STP, Me.optOutStanding_STP, Me.optPostpone_STP, Me.optIndicated_STP})
-        Me.grpViewterm_STP = New System.Windows.Forms.GroupBox With {.Name = "grpViewterm_STP", .Text = "View", .Location = New Point(6, 96), .Size = New Size(560, 44)}
+        Me.grpViewterm_STP = New System.Windows.Forms.GroupBox With {.Name = "grpViewterm_STP", .Text = "View", .Location = New Point(6, 120), .Size = New Size(560, 44)}
         Me.grpViewterm_STP.Controls.AddRange(New Control() {Me.FlowLayoutPanel6})
         Me.lblMarkWCD_STP = New System.Windows.Forms.Label With {.Name = "lblMarkWCD_STP", .Text = "●", .AutoSize = True}
         Me.lblWCD_STP = New System.Windows.Forms.Label With {.Name = "lblWCD_STP", .Text = "Work Completion Date", .AutoSize = True}
@@ -560,81 +560,81 @@ Partial Class frmMain
         Me.lblOD_STP = New System.Windows.Forms.Label With {.Name = "lblOD_STP", .Text = "Over Due", .AutoSize = True}
         Me.lblMarkPOST_STP = New System.Windows.Forms.Label With {.Name = "lblMarkPOST_STP", .Text = "△", .AutoSize = True}
         Me.lblPOST_STP = New System.Windows.Forms.Label With {.Name = "lblPOST_STP", .Text = "Postponed", .AutoSize = True}
-        Me.pnlMarkNote_STP = New System.Windows.Forms.FlowLayoutPanel With {.Name = "pnlMarkNote_STP", .Location = New Point(6, 144), .Size = New Size(600, 26)}
+        Me.pnlMarkNote_STP = New System.Windows.Forms.FlowLayoutPanel With {.Name = "pnlMarkNote_STP", .Location = New Point(6, 168), .Size = New Size(600, 26)}
         Me.pnlMarkNote_STP.Controls.AddRange(New Control() {Me.lblMarkWCD_STP, Me.lblWCD_STP, Me.lblMarkDD_STP, Me.lblDD_STP, Me.lblMarkOD_STP, Me.lblOD_STP, Me.lblMarkPOST_STP, Me.lblPOST_STP})
         Me.lblOutStdg_STP = New System.Windows.Forms.Label With {.Name = "lblOutStdg_STP", .Text = "Outstanding : ----/--", .AutoSize = True}
         Me.sprOuts_STP = New FarPoint.Win.Spread.FpSpread With {.Name = "sprOuts_STP", .Size = New Size(420, 62)}
-        Me.outstdNote_STP = New System.Windows.Forms.FlowLayoutPanel With {.Name = "outstdNote_STP", .Location = New Point(620, 96), .Size = New Size(440, 90), .FlowDirection = FlowDirection.TopDown}
+        Me.outstdNote_STP = New System.Windows.Forms.FlowLayoutPanel With {.Name = "outstdNote_STP", .Location = New Point(620, 120), .Size = New Size(440, 90), .FlowDirection = FlowDirection.TopDown}
         Me.outstdNote_STP.Controls.AddRange(New Control() {Me.lblOutStdg_STP, Me.sprOuts_STP})
-        Me.grpSTP = New System.Windows.Forms.Panel With {.Name = "grpSTP", .Dock = DockStyle.Top, .Height = 192}
+        Me.grpSTP = New System.Windows.Forms.Panel With {.Name = "grpSTP", .Dock = DockStyle.Top, .Height = 216}
         Me.grpSTP.Controls.AddRange(New Control() {Me.lblSHIP_STP, Me.btnWP_STP, Me.btnReportInput_STP, Me.btnReportRegist_STP, Me.btnFreeReport_STP, Me.btnQuit_STP, Me.btnFilter_STP, Me.btnCodeSerch_STP, Me.btnPeriod_STP, Me.lblPeriodFrom_STP, Me.lblPeriodSepa_STP, Me.lblPeriodTo_STP, Me.btnCSV_STP, Me.btnPDF_STP, Me.btnPrint_STP, Me.btnPreview_STP, Me.btnMenu_STP, Me.lblReportInput_STP, Me.dtpWorkDate_STP, Me.lblFilterSMS, Me.grpViewterm_STP, Me.pnlMarkNote_STP, Me.outstdNote_STP})
         Me.sprSTP = New FarPoint.Win.Spread.FpSpread With {.Name = "sprSTP", .Dock = DockStyle.Fill}
         Me.tabPageSTP = New System.Windows.Forms.TabPage With {.Name = "tabPageSTP", .Text = "Short Term Plan"}
         Me.tabPageSTP.Controls.AddRange(New Control() {Me.sprSTP, Me.grpSTP})
-        Me.lblSHIP_WH = New System.Windows.Forms.Label With {.Name = "lblSHIP_WH", .Location = New Point(6, 9), .AutoSize = True}
-        Me.btnDetailWR_WH = New System.Windows.Forms.Button With {.Name = "btnDetailWR_WH", .Text = "Work Report", .Location = New Point(34, 6), .Size = New Size(150, 28)}
-        Me.btnModify_WH = New System.Windows.Forms.Button With {.Name = "btnModify_WH", .Text = "Modify", .Location = New Point(188, 6), .Size = New Size(150, 28)}
-        Me.btnDelete_WH = New System.Windows.Forms.Button With {.Name = "btnDelete_WH", .Text = "Delete", .Location = New Point(342, 6), .Size = New Size(150, 28)}
-        Me.btnApprove_WH = New System.Windows.Forms.Button With {.Name = "btnApprove_WH", .Text = "Report Approval", .Location = New Point(496, 6), .Size = New Size(150, 28)}
-        Me.btnApproveAll_WH = New System.Windows.Forms.Button With {.Name = "btnApproveAll_WH", .Text = "Approve All", .Location = New Point(650, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnConfirm2All_WH = New System.Windows.Forms.Button With {.Name = "btnConfirm2All_WH", .Text = "Confirm All(2nd)", .Location = New Point(804, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnQuit_WH = New System.Windows.Forms.Button With {.Name = "btnQuit_WH", .Text = "Quit Approval", .Location = New Point(958, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnFilter_WH = New System.Windows.Forms.Button With {.Name = "btnFilter_WH", .Text = "Filter", .Location = New Point(6, 36), .Size = New Size(150, 28)}
-        Me.btnSort_WH = New System.Windows.Forms.Button With {.Name = "btnSort_WH", .Text = "Sort", .Location = New Point(160, 36), .Size = New Size(150, 28)}
-        Me.btnCodeSerch_WH = New System.Windows.Forms.Button With {.Name = "btnCodeSerch_WH", .Text = "Code Search", .Location = New Point(314, 36), .Size = New Size(150, 28)}
-        Me.btnPrint_WH = New System.Windows.Forms.Button With {.Name = "btnPrint_WH", .Text = "Print", .Location = New Point(468, 36), .Size = New Size(150, 28)}
-        Me.btnPreview_WH = New System.Windows.Forms.Button With {.Name = "btnPreview_WH", .Text = "Print Preview", .Location = New Point(622, 36), .Size = New Size(150, 28)}
-        Me.btnMenu_WH = New System.Windows.Forms.Button With {.Name = "btnMenu_WH", .Text = "Back to Menu", .Location = New Point(776, 36), .Size = New Size(150, 28)}
-        Me.lblApprovedBy_WH = New System.Windows.Forms.Label With {.Name = "lblApprovedBy_WH", .Text = "Select the work report(s) to be approved by =>", .Location = New Point(6, 69), .Visible = False, .AutoSize = True}
-        Me.txtlApproveUser_WH = New System.Windows.Forms.Label With {.Name = "txtlApproveUser_WH", .Location = New Point(356, 69), .Visible = False, .AutoSize = True}
-        Me.chklbl_WH = New System.Windows.Forms.CheckBox With {.Name = "chklbl_WH", .Text = "Approved Report", .Location = New Point(384, 69), .AutoSize = True}
-        Me.lblGuide_WH = New System.Windows.Forms.Label With {.Name = "lblGuide_WH", .Text = "DR:Docking Repair  PR:Pending for Repair  CL:All Pending Cleared  SC:Ship's Comment  CC:Company's Comment  AT:Attachment", .Location = New Point(6, 99), .AutoSize = True}
-        Me.grpWorkH = New System.Windows.Forms.Panel With {.Name = "grpWorkH", .Dock = DockStyle.Top, .Height = 132}
+        Me.lblSHIP_WH = New System.Windows.Forms.Label With {.Name = "lblSHIP_WH", .Location = New Point(6, 9), .Size = New Size(700, 20)}
+        Me.btnDetailWR_WH = New System.Windows.Forms.Button With {.Name = "btnDetailWR_WH", .Text = "Work Report", .Location = New Point(6, 30), .Size = New Size(130, 28)}
+        Me.btnModify_WH = New System.Windows.Forms.Button With {.Name = "btnModify_WH", .Text = "Modify", .Location = New Point(140, 30), .Size = New Size(130, 28)}
+        Me.btnDelete_WH = New System.Windows.Forms.Button With {.Name = "btnDelete_WH", .Text = "Delete", .Location = New Point(274, 30), .Size = New Size(130, 28)}
+        Me.btnApprove_WH = New System.Windows.Forms.Button With {.Name = "btnApprove_WH", .Text = "Report Approval", .Location = New Point(408, 30), .Size = New Size(130, 28)}
+        Me.btnApproveAll_WH = New System.Windows.Forms.Button With {.Name = "btnApproveAll_WH", .Text = "Approve All", .Location = New Point(542, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnConfirm2All_WH = New System.Windows.Forms.Button With {.Name = "btnConfirm2All_WH", .Text = "Confirm All(2nd)", .Location = New Point(676, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnQuit_WH = New System.Windows.Forms.Button With {.Name = "btnQuit_WH", .Text = "Quit Approval", .Location = New Point(810, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnFilter_WH = New System.Windows.Forms.Button With {.Name = "btnFilter_WH", .Text = "Filter", .Location = New Point(944, 30), .Size = New Size(130, 28)}
+        Me.btnSort_WH = New System.Windows.Forms.Button With {.Name = "btnSort_WH", .Text = "Sort", .Location = New Point(6, 60), .Size = New Size(130, 28)}
+        Me.btnCodeSerch_WH = New System.Windows.Forms.Button With {.Name = "btnCodeSerch_WH", .Text = "Code Search", .Location = New Point(140, 60), .Size = New Size(130, 28)}
+        Me.btnPrint_WH = New System.Windows.Forms.Button With {.Name = "btnPrint_WH", .Text = "Print", .Location = New Point(274, 60), .Size = New Size(130, 28)}
+        Me.btnPreview_WH = New System.Windows.Forms.Button With {.Name = "btnPreview_WH", .Text = "Print Preview", .Location = New Point(408, 60), .Size = New Size(130, 28)}
+        Me.btnMenu_WH = New System.Windows.Forms.Button With {.Name = "btnMenu_WH", .Text = "Back to Menu", .Location = New Point(542, 60), .Size = New Size(130, 28)}
+        Me.lblApprovedBy_WH = New System.Windows.Forms.Label With {.Name = "lblApprovedBy_WH", .Text = "Select the work report(s) to be approved by =>", .Location = New Point(676, 63), .Visible = False, .AutoSize = True}
+        Me.txtlApproveUser_WH = New System.Windows.Forms.Label With {.Name = "txtlApproveUser_WH", .Location = New Point(1026, 63), .Size = New Size(110, 20), .Visible = False}
+        Me.chklbl_WH = New System.Windows.Forms.CheckBox With {.Name = "chklbl_WH", .Text = "Approved Report", .Location = New Point(6, 93), .AutoSize = True}
+        Me.lblGuide_WH = New System.Windows.Forms.Label With {.Name = "lblGuide_WH", .Text = "DR:Docking Repair  PR:Pending for Repair  CL:All Pending Cleared  SC:Ship's Comment  CC:Company's Comment  AT:Attachment", .Location = New Point(139, 93), .AutoSize = True}
+        Me.grpWorkH = New System.Windows.Forms.Panel With {.Name = "grpWorkH", .Dock = DockStyle.Top, .Height = 126}
         Me.grpWorkH.Controls.AddRange(New Control() {Me.lblSHIP_WH, Me.btnDetailWR_WH, Me.btnModify_WH, Me.btnDelete_WH, Me.btnApprove_WH, Me.btnApproveAll_WH, Me.btnConfirm2All_WH, Me.btnQuit_WH, Me.btnFilter_WH, Me.btnSort_WH, Me.btnCodeSerch_WH, Me.btnPrint_WH, Me.btnPreview_WH, Me.btnMenu_WH, Me.lblApprovedBy_WH, Me.txtlApproveUser_WH, Me.chklbl_WH, Me.lblGuide_WH})
         Me.sprWH = New FarPoint.Win.Spread.FpSpread With {.Name = "sprWH", .Dock = DockStyle.Fill}
         Me.tabPageWORK = New System.Windows.Forms.TabPage With {.Name = "tabPageWORK", .Text = "Work History"}
         Me.tabPageWORK.Controls.AddRange(New Control() {Me.sprWH, Me.grpWorkH})
-        Me.lblSHIP_ERH = New System.Windows.Forms.Label With {.Name = "lblSHIP_ERH", .Location = New Point(6, 9), .AutoSize = True}
-        Me.btnDetail_ERH = New System.Windows.Forms.Button With {.Name = "btnDetail_ERH", .Text = "Equipment Detail", .Location = New Point(34, 6), .Size = New Size(150, 28)}
-        Me.btnUpdate_ERH = New System.Windows.Forms.Button With {.Name = "btnUpdate_ERH", .Text = "Input Running Hours", .Location = New Point(188, 6), .Size = New Size(150, 28)}
-        Me.btnSave_ERH = New System.Windows.Forms.Button With {.Name = "btnSave_ERH", .Text = "Save", .Location = New Point(342, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnCancel_ERH = New System.Windows.Forms.Button With {.Name = "btnCancel_ERH", .Text = "Cancel", .Location = New Point(496, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnSN2Link = New System.Windows.Forms.Button With {.Name = "btnSN2Link", .Text = "SeaNavi Data Link", .Location = New Point(650, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnPrint_ERH = New System.Windows.Forms.Button With {.Name = "btnPrint_ERH", .Text = "Print", .Location = New Point(804, 6), .Size = New Size(150, 28)}
-        Me.btnPreview_ERH = New System.Windows.Forms.Button With {.Name = "btnPreview_ERH", .Text = "Print Preview", .Location = New Point(958, 6), .Size = New Size(150, 28)}
-        Me.btnMenu_ERH = New System.Windows.Forms.Button With {.Name = "btnMenu_ERH", .Text = "Back to Menu", .Location = New Point(6, 36), .Size = New Size(150, 28)}
-        Me.lblUpdateon_ERH = New System.Windows.Forms.Label With {.Name = "lblUpdateon_ERH", .Text = "Running hours updated on :", .Location = New Point(160, 39), .AutoSize = True}
-        Me.dtptUpdateon_ERH = New System.Windows.Forms.MaskedTextBox With {.Name = "dtptUpdateon_ERH", .Location = New Point(370, 36), .Size = New Size(100, 23)}
-        Me.dtpUpdateon_ERH = New System.Windows.Forms.DateTimePicker With {.Name = "dtpUpdateon_ERH", .Location = New Point(474, 36), .Size = New Size(130, 23)}
-        Me.lblState_ERH = New System.Windows.Forms.Label With {.Name = "lblState_ERH", .Location = New Point(608, 39), .AutoSize = True}
-        Me.chkRate = New System.Windows.Forms.CheckBox With {.Name = "chkRate", .Text = "Use rate conversion.", .Location = New Point(636, 39), .AutoSize = True}
+        Me.lblSHIP_ERH = New System.Windows.Forms.Label With {.Name = "lblSHIP_ERH", .Location = New Point(6, 9), .Size = New Size(700, 20)}
+        Me.btnDetail_ERH = New System.Windows.Forms.Button With {.Name = "btnDetail_ERH", .Text = "Equipment Detail", .Location = New Point(6, 30), .Size = New Size(130, 28)}
+        Me.btnUpdate_ERH = New System.Windows.Forms.Button With {.Name = "btnUpdate_ERH", .Text = "Input Running Hours", .Location = New Point(140, 30), .Size = New Size(130, 28)}
+        Me.btnSave_ERH = New System.Windows.Forms.Button With {.Name = "btnSave_ERH", .Text = "Save", .Location = New Point(274, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnCancel_ERH = New System.Windows.Forms.Button With {.Name = "btnCancel_ERH", .Text = "Cancel", .Location = New Point(408, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnSN2Link = New System.Windows.Forms.Button With {.Name = "btnSN2Link", .Text = "SeaNavi Data Link", .Location = New Point(542, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnPrint_ERH = New System.Windows.Forms.Button With {.Name = "btnPrint_ERH", .Text = "Print", .Location = New Point(676, 30), .Size = New Size(130, 28)}
+        Me.btnPreview_ERH = New System.Windows.Forms.Button With {.Name = "btnPreview_ERH", .Text = "Print Preview", .Location = New Point(810, 30), .Size = New Size(130, 28)}
+        Me.btnMenu_ERH = New System.Windows.Forms.Button With {.Name = "btnMenu_ERH", .Text = "Back to Menu", .Location = New Point(944, 30), .Size = New Size(130, 28)}
+        Me.lblUpdateon_ERH = New System.Windows.Forms.Label With {.Name = "lblUpdateon_ERH", .Text = "Running hours updated on :", .Location = New Point(6, 63), .AutoSize = True}
+        Me.dtptUpdateon_ERH = New System.Windows.Forms.MaskedTextBox With {.Name = "dtptUpdateon_ERH", .Location = New Point(216, 60), .Size = New Size(100, 23)}
+        Me.dtpUpdateon_ERH = New System.Windows.Forms.DateTimePicker With {.Name = "dtpUpdateon_ERH", .Location = New Point(320, 60), .Size = New Size(130, 23)}
+        Me.lblState_ERH = New System.Windows.Forms.Label With {.Name = "lblState_ERH", .Location = New Point(454, 63), .Size = New Size(110, 20)}
+        Me.chkRate = New System.Windows.Forms.CheckBox With {.Name = "chkRate", .Text = "Use rate conversion.", .Location = New Point(568, 63), .AutoSize = True}
         Me.rbtnRunH1 = New System.Windows.Forms.RadioButton With {.Name = "rbtnRunH1", .Text = "All Equipment", .Checked = True, .AutoSize = True}
         Me.rbtnRunH2 = New System.Windows.Forms.RadioButton With {.Name = "rbtnRunH2", .Text = "Running Hour Equipment", .AutoSize = True}
         Me.FlowLayoutPanel7 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel7", .Dock = DockStyle.Fill}
         Me.FlowLayoutPanel7.Controls.AddRange(New Control() {Me.rbtnRunH1, Me.rbtnRunH2})
-        Me.grpRunHView = New System.Windows.Forms.GroupBox With {.Name = "grpRunHView", .Text = "View", .Location = New Point(6, 66), .Size = New Size(360, 44)}
+        Me.grpRunHView = New System.Windows.Forms.GroupBox With {.Name = "grpRunHView", .Text = "View", .Location = New Point(6, 90), .Size = New Size(360, 44)}
         Me.grpRunHView.Controls.AddRange(New Control() {Me.FlowLayoutPanel7})
-        Me.grpERH = New System.Windows.Forms.Panel With {.Name = "grpERH", .Dock = DockStyle.Top, .Height = 116}
+        Me.grpERH = New System.Windows.Forms.Panel With {.Name = "grpERH", .Dock = DockStyle.Top, .Height = 140}
         Me.grpERH.Controls.AddRange(New Control() {Me.lblSHIP_ERH, Me.btnDetail_ERH, Me.btnUpdate_ERH, Me.btnSave_ERH, Me.btnCancel_ERH, Me.btnSN2Link, Me.btnPrint_ERH, Me.btnPreview_ERH, Me.btnMenu_ERH, Me.lblUpdateon_ERH, Me.dtptUpdateon_ERH, Me.dtpUpdateon_ERH, Me.lblState_ERH, Me.chkRate, Me.grpRunHView})
         Me.sprERH = New FarPoint.Win.Spread.FpSpread With {.Name = "sprERH", .Dock = DockStyle.Fill}
         Me.tabPageRUNHR = New System.Windows.Forms.TabPage With {.Name = "tabPageRUNHR", .Text = "Running Hours"}
         Me.tabPageRUNHR.Controls.AddRange(New Control() {Me.sprERH, Me.grpERH})
-        Me.lblSHIP_Notice = New System.Windows.Forms.Label With {.Name = "lblSHIP_Notice", .Location = New Point(6, 9), .AutoSize = True}
-        Me.btnAcknowledged = New System.Windows.Forms.Button With {.Name = "btnAcknowledged", .Text = "Acknowledge", .Location = New Point(34, 6), .Size = New Size(150, 28)}
-        Me.btnAcknowledgedQuit = New System.Windows.Forms.Button With {.Name = "btnAcknowledgedQuit", .Text = "Quit Acknowledge", .Location = New Point(188, 6), .Size = New Size(150, 28), .Visible = False}
-        Me.btnFilter_Notice = New System.Windows.Forms.Button With {.Name = "btnFilter_Notice", .Text = "Filter", .Location = New Point(342, 6), .Size = New Size(150, 28)}
-        Me.btnCodeSerch_Notice = New System.Windows.Forms.Button With {.Name = "btnCodeSerch_Notice", .Text = "Code Search", .Location = New Point(496, 6), .Size = New Size(150, 28)}
-        Me.btnPrint_Notice = New System.Windows.Forms.Button With {.Name = "btnPrint_Notice", .Text = "Print", .Location = New Point(650, 6), .Size = New Size(150, 28)}
-        Me.btnPreview_Notice = New System.Windows.Forms.Button With {.Name = "btnPreview_Notice", .Text = "Print Preview", .Location = New Point(804, 6), .Size = New Size(150, 28)}
-        Me.btnMenu_Notice = New System.Windows.Forms.Button With {.Name = "btnMenu_Notice", .Text = "Back to Menu", .Location = New Point(958, 6), .Size = New Size(150, 28)}
-        Me.chklblNotice = New System.Windows.Forms.CheckBox With {.Name = "chklblNotice", .Text = "Acknowledged", .Location = New Point(6, 39), .AutoSize = True}
-        Me.lblUpdateOn_Notice = New System.Windows.Forms.Label With {.Name = "lblUpdateOn_Notice", .Text = "Work plan updated on :", .Location = New Point(118, 39), .AutoSize = True}
-        Me.lblUpdatedOn_Notice = New System.Windows.Forms.Label With {.Name = "lblUpdatedOn_Notice", .Location = New Point(300, 39), .AutoSize = True}
+        Me.lblSHIP_Notice = New System.Windows.Forms.Label With {.Name = "lblSHIP_Notice", .Location = New Point(6, 9), .Size = New Size(700, 20)}
+        Me.btnAcknowledged = New System.Windows.Forms.Button With {.Name = "btnAcknowledged", .Text = "Acknowledge", .Location = New Point(6, 30), .Size = New Size(130, 28)}
+        Me.btnAcknowledgedQuit = New System.Windows.Forms.Button With {.Name = "btnAcknowledgedQuit", .Text = "Quit Acknowledge", .Location = New Point(140, 30), .Size = New Size(130, 28), .Visible = False}
+        Me.btnFilter_Notice = New System.Windows.Forms.Button With {.Name = "btnFilter_Notice", .Text = "Filter", .Location = New Point(274, 30), .Size = New Size(130, 28)}
+        Me.btnCodeSerch_Notice = New System.Windows.Forms.Button With {.Name = "btnCodeSerch_Notice", .Text = "Code Search", .Location = New Point(408, 30), .Size = New Size(130, 28)}
+        Me.btnPrint_Notice = New System.Windows.Forms.Button With {.Name = "btnPrint_Notice", .Text = "Print", .Location = New Point(542, 30), .Size = New Size(130, 28)}
+        Me.btnPreview_Notice = New System.Windows.Forms.Button With {.Name = "btnPreview_Notice", .Text = "Print Preview", .Location = New Point(676, 30), .Size = New Size(130, 28)}
+        Me.btnMenu_Notice = New System.Windows.Forms.Button With {.Name = "btnMenu_Notice", .Text = "Back to Menu", .Location = New Point(810, 30), .Size = New Size(130, 28)}
+        Me.chklblNotice = New System.Windows.Forms.CheckBox With {.Name = "chklblNotice", .Text = "Acknowledged", .Location = New Point(944, 33), .AutoSize = True}
+        Me.lblUpdateOn_Notice = New System.Windows.Forms.Label With {.Name = "lblUpdateOn_Notice", .Text = "Work plan updated on :", .Location = New Point(6, 63), .AutoSize = True}
+        Me.lblUpdatedOn_Notice = New System.Windows.Forms.Label With {.Name = "lblUpdatedOn_Notice", .Location = New Point(188, 63), .Size = New Size(110, 20)}
         Me.lblMarkOD_Notice = New System.Windows.Forms.Label With {.Name = "lblMarkOD_Notice", .Text = "★", .AutoSize = True}
         Me.lblOD_Notice = New System.Windows.Forms.Label With {.Name = "lblOD_Notice", .Text = "Over Due", .AutoSize = True}
-        Me.FlowLayoutPanel5 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel5", .Location = New Point(6, 66), .Size = New Size(300, 26)}
+        Me.FlowLayoutPanel5 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel5", .Location = New Point(6, 90), .Size = New Size(300, 26)}
         Me.FlowLayoutPanel5.Controls.AddRange(New Control() {Me.lblMarkOD_Notice, Me.lblOD_Notice})
-        Me.grpNotice = New System.Windows.Forms.Panel With {.Name = "grpNotice", .Dock = DockStyle.Top, .Height = 96}
+        Me.grpNotice = New System.Windows.Forms.Panel With {.Name = "grpNotice", .Dock = DockStyle.Top, .Height = 120}
         Me.grpNotice.Controls.AddRange(New Control() {Me.lblSHIP_Notice, Me.btnAcknowledged, Me.btnAcknowledgedQuit, Me.btnFilter_Notice, Me.btnCodeSerch_Notice, Me.btnPrint_Notice, Me.btnPreview_Notice, Me.btnMenu_Notice, Me.chklblNotice, Me.lblUpdateOn_Notice, Me.lblUpdatedOn_Notice, Me.FlowLayoutPanel5})
         Me.sprNotice = New FarPoint.Win.Spread.FpSpread With {.Name = "sprNotice", .Dock = DockStyle.Fill}
         Me.TabPageNotice = New System.Windows.Forms.TabPage With {.Name = "TabPageNotice", .Text = "Preparation Notice"}
@@ -653,6 +653,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 10
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -684,6 +685,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 7
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -691,13 +693,13 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 2).Value = "Export"
             .ColumnHeader.Cells.Get(0, 3).Value = "Work Term"
             .ColumnHeader.Cells.Get(0, 4).Value = "Send Status"
-            .ColumnHeader.Cells.Get(0, 6).Value = "Status"
+            .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(2).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
             .Columns.Get(2).Width = 90
             .Columns.Get(3).Width = 170
             .Columns.Get(4).Width = 100
-            .Columns.Get(6).Width = 100
         End With
         Me.sprIEHLTP_SBS_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.sprIEHLTP_SBS.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprIEHLTP_SBS_Sheet1})
@@ -705,6 +707,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 7
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -714,6 +717,10 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 4).Value = "By"
             .ColumnHeader.Cells.Get(0, 5).Value = "Approved"
             .ColumnHeader.Cells.Get(0, 6).Value = "By"
+            .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(2).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(5).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
             .Columns.Get(2).Width = 90
@@ -728,6 +735,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 8
             .RowCount = 15
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .ColumnHeader.Visible = False
             .RowHeader.Visible = False
             .Columns.Get(0).Width = 30
@@ -749,6 +757,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 10
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -780,6 +789,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 7
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -787,13 +797,13 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 2).Value = "Export"
             .ColumnHeader.Cells.Get(0, 3).Value = "Work Term"
             .ColumnHeader.Cells.Get(0, 4).Value = "Send Status"
-            .ColumnHeader.Cells.Get(0, 6).Value = "Status"
+            .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(2).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
             .Columns.Get(2).Width = 90
             .Columns.Get(3).Width = 170
             .Columns.Get(4).Width = 100
-            .Columns.Get(6).Width = 100
         End With
         Me.sprIEHLTP_HQS_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.sprIEHLTP_HQS.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprIEHLTP_HQS_Sheet1})
@@ -801,6 +811,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 7
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -810,6 +821,10 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 4).Value = "By"
             .ColumnHeader.Cells.Get(0, 5).Value = "Approved"
             .ColumnHeader.Cells.Get(0, 6).Value = "By"
+            .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(2).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(5).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
             .Columns.Get(2).Width = 90
@@ -824,6 +839,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 8
             .RowCount = 15
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .ColumnHeader.Visible = False
             .RowHeader.Visible = False
             .Columns.Get(0).Width = 30
@@ -845,6 +861,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 10
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -876,6 +893,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 7
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -883,13 +901,13 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 2).Value = "Export"
             .ColumnHeader.Cells.Get(0, 3).Value = "Work Term"
             .ColumnHeader.Cells.Get(0, 4).Value = "Send Status"
-            .ColumnHeader.Cells.Get(0, 6).Value = "Status"
+            .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(2).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
             .Columns.Get(2).Width = 90
             .Columns.Get(3).Width = 170
             .Columns.Get(4).Width = 100
-            .Columns.Get(6).Width = 100
         End With
         Me.sprIEHLTP_PICS_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.sprIEHLTP_PICS.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprIEHLTP_PICS_Sheet1})
@@ -897,6 +915,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 7
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .RowHeader.Visible = False
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "No."
@@ -906,6 +925,10 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 4).Value = "By"
             .ColumnHeader.Cells.Get(0, 5).Value = "Approved"
             .ColumnHeader.Cells.Get(0, 6).Value = "By"
+            .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(2).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(5).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
             .Columns.Get(2).Width = 90
@@ -920,6 +943,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 8
             .RowCount = 15
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .ColumnHeader.Visible = False
             .RowHeader.Visible = False
             .Columns.Get(0).Width = 30
@@ -941,19 +965,25 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 30
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
+            .ColumnHeader.Rows.Get(0).Height = 34
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 1).Value = "Code"
+            .ColumnHeader.Cells.Get(0, 2).Value = "Item"
             .ColumnHeader.Cells.Get(0, 3).Value = "Work Item"
             .ColumnHeader.Cells.Get(0, 4).Value = "WP"
             .ColumnHeader.Cells.Get(0, 8).Value = "D"
             .ColumnHeader.Cells.Get(0, 9).Value = "S"
             .ColumnHeader.Cells.Get(0, 10).Value = "L"
             .ColumnHeader.Cells.Get(0, 11).Value = "Interval"
+            .ColumnHeader.Cells.Get(0, 12).Value = "Unit"
             .ColumnHeader.Cells.Get(0, 13).Value = "Last Done"
             .ColumnHeader.Cells.Get(0, 14).Value = "Due Date"
             .ColumnHeader.Cells.Get(0, 28).Value = "REP-P"
             .ColumnHeader.Cells.Get(0, 29).Value = "REP-S"
+            .ColumnHeader.Cells.Get(0, 5).Value = "PIC"
             .ColumnHeader.Cells.Get(0, 5).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "PIC"}
+            .ColumnHeader.Cells.Get(0, 7).Value = "Cat."
             .ColumnHeader.Cells.Get(0, 7).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Cat."}
             .Columns.Get(13).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(14).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
@@ -998,13 +1028,17 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 65
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
+            .ColumnHeader.Rows.Get(0).Height = 34
             .ColumnHeader.Cells.Get(0, 1).Value = "Code"
+            .ColumnHeader.Cells.Get(0, 2).Value = "Item"
             .ColumnHeader.Cells.Get(0, 3).Value = "Work Item"
             .ColumnHeader.Cells.Get(0, 4).Value = "WP"
             .ColumnHeader.Cells.Get(0, 8).Value = "D"
             .ColumnHeader.Cells.Get(0, 9).Value = "S"
             .ColumnHeader.Cells.Get(0, 10).Value = "L"
             .ColumnHeader.Cells.Get(0, 11).Value = "Interval"
+            .ColumnHeader.Cells.Get(0, 12).Value = "Unit"
             .ColumnHeader.Cells.Get(0, 13).Value = "Last Done"
             .ColumnHeader.Cells.Get(0, 14).Value = "Due Date"
             .ColumnHeader.Cells.Get(0, 15).Value = "Outstanding (*)"
@@ -1012,7 +1046,9 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 17).Value = "PP"
             .ColumnHeader.Cells.Get(0, 18).Value = "Done"
             .ColumnHeader.Cells.Get(0, 19).Value = "Report"
+            .ColumnHeader.Cells.Get(0, 5).Value = "PIC"
             .ColumnHeader.Cells.Get(0, 5).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "PIC"}
+            .ColumnHeader.Cells.Get(0, 7).Value = "Cat."
             .ColumnHeader.Cells.Get(0, 7).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Cat."}
             .Columns.Get(13).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(14).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
@@ -1050,6 +1086,7 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 6
             .RowCount = 1
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .ColumnHeader.RowCount = 2
             .RowHeader.Visible = False
             .ColumnHeader.Cells.Get(0, 0).Value = "Non-Critical"
@@ -1073,10 +1110,12 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 23
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "Apv"
             .ColumnHeader.Cells.Get(0, 1).Value = "Cfm"
             .ColumnHeader.Cells.Get(0, 2).Value = "Code"
+            .ColumnHeader.Cells.Get(0, 3).Value = "Item"
             .ColumnHeader.Cells.Get(0, 4).Value = "Work Item"
             .ColumnHeader.Cells.Get(0, 8).Value = "Work Date"
             .ColumnHeader.Cells.Get(0, 9).Value = "Report"
@@ -1091,7 +1130,9 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 18).Value = "KB"
             .ColumnHeader.Cells.Get(0, 19).Value = "AT(HQ)"
             .ColumnHeader.Cells.Get(0, 20).Value = "KB"
+            .ColumnHeader.Cells.Get(0, 5).Value = "PIC"
             .ColumnHeader.Cells.Get(0, 5).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "PIC"}
+            .ColumnHeader.Cells.Get(0, 7).Value = "Cat."
             .ColumnHeader.Cells.Get(0, 7).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Cat."}
             .Columns.Get(0).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
@@ -1132,7 +1173,9 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 8
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .ColumnHeader.RowCount = 2
+            .ColumnHeader.Rows.Get(0).Height = 34
             .ColumnHeader.Cells.Get(0, 0).Value = "Code"
             .ColumnHeader.Cells.Get(0, 1).Value = "Equipment"
             .ColumnHeader.Cells.Get(0, 2).Value = "Average Monthly" & vbCrLf & "Run Hours"
@@ -1142,6 +1185,8 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 6).Value = "Next Month Expected"
             .ColumnHeader.Cells.Get(1, 6).Value = "Value"
             .ColumnHeader.Cells.Get(1, 7).Value = "Rate (%)"
+            .Columns.Get(6).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(7).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(0).Width = 80
             .Columns.Get(1).Width = 240
             .Columns.Get(2).Width = 100
@@ -1157,20 +1202,29 @@ Partial Class frmMain
             .SheetName = "Sheet1"
             .ColumnCount = 16
             .RowCount = 0
+            .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .OperationMode = FarPoint.Win.Spread.OperationMode.RowMode
             .ColumnHeader.Cells.Get(0, 0).Value = "Ack"
             .ColumnHeader.Cells.Get(0, 1).Value = "Code"
+            .ColumnHeader.Cells.Get(0, 2).Value = "Item"
             .ColumnHeader.Cells.Get(0, 3).Value = "Work Item"
             .ColumnHeader.Cells.Get(0, 4).Value = "WP"
             .ColumnHeader.Cells.Get(0, 8).Value = "D"
             .ColumnHeader.Cells.Get(0, 9).Value = "S"
             .ColumnHeader.Cells.Get(0, 10).Value = "L"
             .ColumnHeader.Cells.Get(0, 11).Value = "Interval"
+            .ColumnHeader.Cells.Get(0, 12).Value = "Unit"
             .ColumnHeader.Cells.Get(0, 13).Value = "Last Done"
             .ColumnHeader.Cells.Get(0, 14).Value = "Due Date"
+            .ColumnHeader.Cells.Get(0, 5).Value = "PIC"
             .ColumnHeader.Cells.Get(0, 5).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "PIC"}
+            .ColumnHeader.Cells.Get(0, 7).Value = "Cat."
             .ColumnHeader.Cells.Get(0, 7).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Cat."}
             .Columns.Get(0).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(4).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(10).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(13).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(14).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(0).Width = 20

@@ -456,7 +456,7 @@ Partial Public Class frmWorkProc
         ' With no active row the first equipment in the combo is used, so the combo must hold at
         ' least one DataRow or Items(0) throws.
         If frmMain.sprLTP.Sheets(0).ActiveRowIndex < 0 Then
-            Dim ddr1 As DataRow = CType(cmbEquipCode.Items(0), DataRow)
+            Dim ddr1 As DataRow = CType(cmbEquipCode.Items(0), DataRowView).Row
             EquipCode = CStr(ddr1("EQUIP_CODE"))
         Else
             EquipCode = CStr(frmMain.sprLTP.Sheets(0).GetValue(frmMain.sprLTP.Sheets(0).ActiveRowIndex, 1))

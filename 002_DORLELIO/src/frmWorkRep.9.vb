@@ -4,7 +4,7 @@ Imports log4net
 Partial Public Class frmWorkRep
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly log As ILog
+    Private Shared ReadOnly log As ILog = LogManager.GetLogger(MethodBase.GetCurrentMethod().DeclaringType)
 
     Private Sub setCombo()
         log.DebugFormat("[TRACE] BEGIN : {0}", MethodBase.GetCurrentMethod().Name)

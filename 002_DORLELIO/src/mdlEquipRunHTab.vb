@@ -114,7 +114,7 @@ Module mdlEquipRunHTab
                 Call GetEquipCode(strOrg, strCode)
                 Dim dblTotal As Double = NULLToZERO(dr("TOTAL_RUN_HOURS"))
                 Dim dblExp As Double = NULLToZERO(dr("EXPECTED_HOURS"))
-                Dim dblRep As Double = IIf(repTotal.ContainsKey(strOrg), repTotal(strOrg), 0)
+                Dim dblRep As Double = If(repTotal.ContainsKey(strOrg), repTotal(strOrg), 0)
                 sv.SetValue(r, 0, IIf(strCode = "", strOrg, strCode))
                 sv.SetValue(r, 1, DECODE_Str(dr("EQUIP_NAME"), 0))
                 sv.SetValue(r, 2, NULLToZERO(dr("ACTUAL_RUN_HOURS")))

@@ -15,7 +15,9 @@ Partial Module mdlMenuTab
     ' <name> (the archive name without extension) is the SendID of the exporting side and the
     ' CODE_NO of the importing side.
     Private Function exchangeFolder(ByVal p_sysmode As Integer) As String
-        Return GetINIValue("PATH", "SERVER", "") & "\" & IIf(p_sysmode = SYSTEM_MODE.SYS_MODE_HQ, "HQS", "SBS")
+        Dim root As String = GetINIValue("PATH", "SERVER", "")
+        If root = "" Then Return ""
+        Return root & "\" & IIf(p_sysmode = SYSTEM_MODE.SYS_MODE_HQ, "HQS", "SBS")
     End Function
 
     Private Function receiveFolder() As String
@@ -54,15 +56,14 @@ Partial Module mdlMenuTab
         Dim folder As String = receiveFolder()
         Dim pattern As String = "PMSC_" & IIf(glbAppInfo.SYSMODE = SYSTEM_MODE.SYS_MODE_HQ, "SBS", "HQS") & "_" & p_shipCode & "_" & IIf(p_dept = 0, "Deck", "Engine") & "_*.cmx"
         p_code = ""
-        If Directory.Exists(folder) Then
+        If folder <> "" AndAlso Directory.Exists(folder) Then
             For Each f As FileInfo In New DirectoryInfo(folder).GetFiles(pattern)
-                ' Archives already taken (with a result) or dated after now are left out.
-                If File.Exists(folder & "\" & Path.GetFileNameWithoutExtension(f.Name) & ".sts") Then Continue For
                 If f.LastWriteTime > Now Then Continue For
                 If newest Is Nothing OrElse f.LastWriteTime > newest.LastWriteTime Then newest = f
             Next
         End If
-        If newest Is Nothing Then Return ""
+        ' Once the newest archive has a result (.sts), older ones are not taken any more.
+        If newest Is Nothing OrElse File.Exists(folder & "\" & Path.GetFileNameWithoutExtension(newest.Name) & ".sts") Then Return ""
         p_code = Path.GetFileNameWithoutExtension(newest.Name)
         Return folder & "\" & newest.Name
     End Function
@@ -86,7 +87,7 @@ Partial Module mdlMenuTab
     '   入力：p_code getNewestInfo のアーカイブ名、p_status 結果
     '-----------------------------------------------------------------------------------
     Public Function RegistImportResult(ByVal p_code As String, ByVal p_status As ExchangeDataAccessLib.DataStatus) As Boolean
-        If p_code = "" Then Return False
+        If p_code = "" OrElse receiveFolder() = "" Then Return False
         Try
             File.WriteAllText(receiveFolder() & "\" & p_code & ".sts", p_status.ToString() & "," & Format(Now, "yyyy/MM/dd HH:mm:ss"))
             Return True
@@ -103,6 +104,7 @@ Partial Module mdlMenuTab
     Public Function GetDataStatus(ByVal p_sendId As Object, ByVal p_serial As Object) As String
         Dim sendDir As String = exchangeFolder(glbAppInfo.SYSMODE)
         Dim sts As String = sendDir & "\" & DECODE_Str(p_sendId, 0) & ".sts"
+        If sendDir = "" Then Return ""
         Try
             If File.Exists(sts) Then
                 Select Case File.ReadAllText(sts).Split(","c)(0)

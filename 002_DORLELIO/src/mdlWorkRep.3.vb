@@ -77,9 +77,7 @@ Partial Module mdlWorkRep
             myDr = setDataReader(myCmd)
             If myDr.Read() Then
                 Dim reportType As String = DECODE_Str(myDr("REPORT_TYPE"), 0)
-                ' The two attachment checks are used in opposite sense. A file is deleted here
-                ' when checkAttachmentTRHistory returns False, but below when checkAttachment
-                ' returns True.
+                ' A file is deleted only when no other report still lists it.
                 If (getOptionValue("OPTION_FLAG17") = 1 And (reportType = "T" Or reportType = "FT")) Then ' [System Managerモード]作業実績の暫定・追加報告の添付は削除するを使用しない
                     Dim strTrHistory As String = DECODE_Str(myDr("TR_HISTORY"), 0)
                     If strTrHistory <> "" Then
@@ -114,7 +112,7 @@ Partial Module mdlWorkRep
                     myAttachment = Split(DECODE_Str(myDr("Attachment"), 0), ",")
                     For afterCount As Short = 0 To myAttachment.Length - 1
                         If myAttachment(afterCount) <> "" Then
-                            If checkAttachment(myAttachment(afterCount), pSerial) Then
+                            If Not checkAttachment(myAttachment(afterCount), pSerial) Then
                                 File.Delete(glbAttachPATH & "\" & myAttachment(afterCount))
                             End If
                         End If
@@ -123,7 +121,7 @@ Partial Module mdlWorkRep
                     myAttachment = Split(DECODE_Str(myDr("Attachment_HQS"), 0), ",")
                     For afterCount As Short = 0 To myAttachment.Length - 1
                         If myAttachment(afterCount) <> "" Then
-                            If checkAttachment(myAttachment(afterCount), pSerial) Then
+                            If Not checkAttachment(myAttachment(afterCount), pSerial) Then
                                 File.Delete(glbAttachPATH & "\" & myAttachment(afterCount))
                             End If
                         End If

@@ -60,9 +60,8 @@ Partial Module mdlWorkRep
                     ' Empty entries are skipped. For example, "a.pdf,,b.pdf" splits into three
                     ' items and only two are handled.
                     If WorkInfStr(i) = "" Then Continue For
-                    ' A file is deleted only when checkAttachment returns True for this name and
-                    ' serial.
-                    If checkAttachment(WorkInfStr(i), pSerial) = True Then
+                    ' A file is deleted only when no other report still lists it.
+                    If checkAttachment(WorkInfStr(i), pSerial) = False Then
                         ' File deletions are outside the transaction. A rollback by the caller
                         ' does not restore the files.
                         File.Delete(mdlCommonTable.glbAttachPATH & "\" & WorkInfStr(i))
@@ -73,7 +72,7 @@ Partial Module mdlWorkRep
                 WorkInfStr = Split(DECODE_Str(RS1.Item("Attachment_HQS"), 0), ",")
                 For i = 0 To WorkInfStr.Length - 1
                     If WorkInfStr(i) = "" Then Continue For
-                    If checkAttachment(WorkInfStr(i), pSerial) = True Then
+                    If checkAttachment(WorkInfStr(i), pSerial) = False Then
                         File.Delete(mdlCommonTable.glbAttachPATH & "\" & WorkInfStr(i))
                     End If
                 Next i

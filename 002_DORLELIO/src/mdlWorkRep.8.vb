@@ -53,9 +53,9 @@ Partial Module mdlWorkRep
         ' NULL has to be listed on its own, because APPLICATION_FLAG<>'D' is not true for a NULL
         ' value and those reports would drop out.
         SQL = SQL & "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
-        ' Flags are stored as -1 when set. Newest report first, so only the latest matching
+        ' Flags are tested as TRUE (-1 in Access, 1 in MySQL). Newest report first, so only the latest matching
         ' report's WORK_DATE is used.
-        SQL = SQL & "AND temp_repair = -1 ORDER BY REPORT_DATE DESC;"
+        SQL = SQL & "AND temp_repair = TRUE ORDER BY REPORT_DATE DESC;"
 
         'SQL文設定 
         setCommandObj(Cmd, Nothing, SQL)
@@ -76,7 +76,7 @@ Partial Module mdlWorkRep
         SQL = SQL & "WHERE COMPANY_ID=" & mdlCommonTable.glbCompanyID & " AND SHIP_ID=" & mdlCommonTable.glbAppInfo.SHIP_ID & " "
         SQL = SQL & "AND EQUIP_CODE='" & pEcode & "' And Item_CODE='" & pIcode & "' "
         SQL = SQL & "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
-        SQL = SQL & "AND pending_repair = -1 ORDER BY REPORT_DATE DESC;"
+        SQL = SQL & "AND pending_repair = TRUE ORDER BY REPORT_DATE DESC;"
 
         'SQL文設定 
         setCommandObj(Cmd, Nothing, SQL)
@@ -96,7 +96,7 @@ Partial Module mdlWorkRep
         SQL = SQL & "WHERE COMPANY_ID=" & mdlCommonTable.glbCompanyID & " AND SHIP_ID=" & mdlCommonTable.glbAppInfo.SHIP_ID & " "
         SQL = SQL & "AND EQUIP_CODE='" & pEcode & "' AND Item_CODE='" & pIcode & "' "
         SQL = SQL & "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
-        SQL = SQL & "AND allpendingcleared  = -1 ORDER BY REPORT_DATE DESC;"
+        SQL = SQL & "AND allpendingcleared  = TRUE ORDER BY REPORT_DATE DESC;"
         'SQL文設定 
         setCommandObj(Cmd, Nothing, SQL)
         '(全要対応対応済修理を取得)
@@ -137,11 +137,11 @@ Partial Module mdlWorkRep
 
             ElseIf TEMP_REPAIR = True And PENDING_REPAIR = False And ALLPENDINGCLEARED = False Then
                 '調整中
-                SQL = "UPDATE M_PLAN SET TEMP_REPAIR=-1, PENDING_REPAIR=0 "
+                SQL = "UPDATE M_PLAN SET TEMP_REPAIR=TRUE, PENDING_REPAIR=0 "
 
             ElseIf TEMP_REPAIR = False And PENDING_REPAIR = True And ALLPENDINGCLEARED = False Then
                 '要対応
-                SQL = "UPDATE M_PLAN SET TEMP_REPAIR=0, PENDING_REPAIR=-1 "
+                SQL = "UPDATE M_PLAN SET TEMP_REPAIR=0, PENDING_REPAIR=TRUE "
 
             ElseIf TEMP_REPAIR = False And PENDING_REPAIR = False And ALLPENDINGCLEARED = True Then
                 '全要対応終了
@@ -154,7 +154,7 @@ Partial Module mdlWorkRep
                     SQL = "UPDATE M_PLAN SET TEMP_REPAIR=0 "
                 Else
                     '調整中が終了より後
-                    SQL = "UPDATE M_PLAN SET TEMP_REPAIR=-1 "
+                    SQL = "UPDATE M_PLAN SET TEMP_REPAIR=TRUE "
 
                 End If
             ElseIf TEMP_REPAIR = False And PENDING_REPAIR = True And ALLPENDINGCLEARED = True Then
@@ -164,12 +164,12 @@ Partial Module mdlWorkRep
                     SQL = "UPDATE M_PLAN SET PENDING_REPAIR=0 "
                 Else
                     '対応中が終了より後
-                    SQL = "UPDATE M_PLAN SET PENDING_REPAIR=-1 "
+                    SQL = "UPDATE M_PLAN SET PENDING_REPAIR=TRUE "
 
                 End If
             ElseIf TEMP_REPAIR = True And PENDING_REPAIR = True And ALLPENDINGCLEARED = False Then
                 '調整中、要対応
-                SQL = "UPDATE M_PLAN SET TEMP_REPAIR=-1, PENDING_REPAIR=-1 "
+                SQL = "UPDATE M_PLAN SET TEMP_REPAIR=TRUE, PENDING_REPAIR=TRUE "
 
             ElseIf TEMP_REPAIR = True And PENDING_REPAIR = True And ALLPENDINGCLEARED = True Then
                 '調整中、要対応、全要対応対応済
@@ -178,7 +178,7 @@ Partial Module mdlWorkRep
                     SQL = "UPDATE M_PLAN SET TEMP_REPAIR=0, PENDING_REPAIR=0 "
                 Else
                     '修理中、対応中が全要対応対応済より後
-                    SQL = "UPDATE M_PLAN SET TEMP_REPAIR=-1, PENDING_REPAIR=-1 "
+                    SQL = "UPDATE M_PLAN SET TEMP_REPAIR=TRUE, PENDING_REPAIR=TRUE "
 
                 End If
             End If

@@ -16,7 +16,6 @@ Namespace Global.FarPoint.Win.Spread.CellType
 
     Public MustInherit Class BaseCellType
         Implements ICellType, ICloneable
-        Public Property Tag As Object
 
         Friend Overridable ReadOnly Property IsReadOnly As Boolean
             Get

@@ -115,19 +115,11 @@ Namespace Global.FarPoint.Win.Spread
                 Return editor
             End Get
         End Property
-        Public ReadOnly Property IsEditing As Boolean
-            Get
-                Return editor IsNot Nothing
-            End Get
-        End Property
 
         Public Function GetInputMap(ByVal mode As InputMapMode) As InputMap
             If Not inputMaps.ContainsKey(mode) Then inputMaps(mode) = New InputMap
             Return inputMaps(mode)
         End Function
-        Public Sub SetInputMap(ByVal mode As InputMapMode, ByVal map As InputMap)
-            inputMaps(mode) = map
-        End Sub
         Private Function KeyDisabled(ByVal keyData As Keys) As Boolean
             For Each m In inputMaps.Values
                 If m.IsDisabled(keyData) Then Return True
@@ -151,11 +143,13 @@ Namespace Global.FarPoint.Win.Spread
             MyBase.ResumeLayout(performLayout)
             RefreshView()
         End Sub
+        ' Scroll bars are brought up to date at the next paint, so filling many cells stays cheap.
         Private Sub RefreshView()
             If layoutSuspended > 0 Then Return
-            UpdateScrollBars()
+            scrollDirty = True
             Invalidate()
         End Sub
+        Private scrollDirty As Boolean
         Protected Overrides Sub OnResize(ByVal e As EventArgs)
             MyBase.OnResize(e)
             UpdateScrollBars()
@@ -188,10 +182,10 @@ Namespace Global.FarPoint.Win.Spread
             End If
         End Sub
         Private Function DataWidth() As Integer
-            Return ClientSize.Width - If(vScroll.Visible, vScroll.Width, 0)
+            Return ClientSize.Width - If(VerticalScrollBarPolicy <> ScrollBarPolicy.Never, vScroll.Width, 0)
         End Function
         Private Function DataBottom() As Integer
-            Return ClientSize.Height - If(hScroll.Visible OrElse ShowTabs(), Math.Max(hScroll.Height, If(ShowTabs(), TabHeight, 0)), 0)
+            Return ClientSize.Height - If(HorizontalScrollBarPolicy <> ScrollBarPolicy.Never OrElse ShowTabs(), Math.Max(hScroll.Height, If(ShowTabs(), TabHeight, 0)), 0)
         End Function
         Private Function VisibleRowCapacity() As Integer
             Dim sh = ActiveSheet
@@ -260,6 +254,7 @@ Namespace Global.FarPoint.Win.Spread
         ' ---- painting ----
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
+            If scrollDirty Then scrollDirty = False : UpdateScrollBars()
             Dim sh = ActiveSheet
             Dim g = e.Graphics
             g.Clear(If(BackColor = Color.Transparent, SystemColors.Control, BackColor))
@@ -296,12 +291,12 @@ Namespace Global.FarPoint.Win.Spread
 
         ' ---- hit testing ----
         Friend Enum HitArea
-        None
-        Cell
-        ColumnHeader
-        RowHeader
-        Corner
-        Tab
+            None
+            Cell
+            ColumnHeader
+            RowHeader
+            Corner
+            Tab
         End Enum
         Private Function HitTest(ByVal p As Point, ByRef row As Integer, ByRef col As Integer) As HitArea
             row = -1 : col = -1
@@ -454,6 +449,8 @@ Namespace Global.FarPoint.Win.Spread
                 tip.ForeColor = viewObj.TextTipAppearance.ForeColor
                 tip.BackColor = viewObj.TextTipAppearance.BackColor
                 tip.Show(te.TipText, Me, e.X + 12, e.Y + 16, 5000)
+            ElseIf hit = HitArea.Cell AndAlso Not String.IsNullOrEmpty(sh.Cells(r, c).Note) Then
+                tip.Show(sh.Cells(r, c).Note, Me, bounds.Right, bounds.Top, 5000)
             End If
         End Sub
 
@@ -490,19 +487,22 @@ Namespace Global.FarPoint.Win.Spread
                 End If
             End If
             Dim c = sh.ActiveColumnIndex - sh.FrozenColumnCount
-            If c >= 0 AndAlso (horizontal = HorizontalPosition.Left OrElse c < leftCol) Then
-                If c < leftCol OrElse horizontal = HorizontalPosition.Left Then leftCol = If(horizontal = HorizontalPosition.Left, Math.Min(leftCol, c), c)
+            If c >= 0 Then
+                If horizontal = HorizontalPosition.Left OrElse c < leftCol Then
+                    leftCol = c
+                Else
+                    Do While leftCol < c
+                        Dim cols = ColumnPositions(sh, RowHeaderWidth(sh), leftCol, DataWidth() + 20000)
+                        Dim i = cols.FindIndex(Function(k) k.Key = sh.ActiveColumnIndex)
+                        If i < 0 OrElse cols(i + 1).Value <= DataWidth() Then Exit Do
+                        leftCol += 1
+                    Loop
+                End If
             End If
             RefreshView()
         End Sub
-        Public Sub ShowRow(ByVal viewportRow As Integer, ByVal row As Integer, ByVal position As VerticalPosition)
-            SetViewportTopRow(0, row)
-        End Sub
         Public Function GetViewportTopRow(ByVal viewport As Integer) As Integer
             Return topRow + If(ActiveSheet Is Nothing, 0, ActiveSheet.FrozenRowCount)
-        End Function
-        Public Function GetViewportLeftColumn(ByVal viewport As Integer) As Integer
-            Return leftCol + If(ActiveSheet Is Nothing, 0, ActiveSheet.FrozenColumnCount)
         End Function
         Public Sub SetViewportTopRow(ByVal viewport As Integer, ByVal row As Integer)
             topRow = Math.Max(0, row - If(ActiveSheet Is Nothing, 0, ActiveSheet.FrozenRowCount))
@@ -582,7 +582,7 @@ Namespace Global.FarPoint.Win.Spread
             If Not Focused Then Focus()
             Return True
         End Function
-        Public Sub CancelCellEditing()
+        Private Sub CancelCellEditing()
             If editor Is Nothing Then Return
             Dim ed = editor
             RaiseEvent EditModeOff(Me, EventArgs.Empty)
@@ -722,7 +722,7 @@ Namespace Global.FarPoint.Win.Spread
                     Dim flags = SearchFoundFlags.None
                     If test(sh.GetText(r, c)) Then flags = flags Or SearchFoundFlags.CellText
                     If searchNotes AndAlso test(sh.Cells(r, c).Note) Then flags = flags Or SearchFoundFlags.CellNote
-                    If searchTags AndAlso test(Convert.ToString(sh.Cells(r, c).Tag)) Then flags = flags Or SearchFoundFlags.CellTag
+                    If searchTags AndAlso test(Convert.ToString(sh.Data.GetData(r, c, False)?.Tag)) Then flags = flags Or SearchFoundFlags.CellTag
                     If flags <> SearchFoundFlags.None Then
                         rowFound = r : columnFound = c
                         Return flags
@@ -740,21 +740,10 @@ Namespace Global.FarPoint.Win.Spread
             If sheetIndex < 0 OrElse sheetIndex >= sheetList.Count Then Return
             SheetPrinter.Print(Me, sheetList(sheetIndex))
         End Sub
-        Public Sub PrintSheet(ByVal sheet As SheetView)
-            SheetPrinter.Print(Me, sheet)
-        End Sub
 
         Public Function SaveExcel(ByVal stream As IO.Stream, ByVal flags As FarPoint.Excel.ExcelSaveFlags) As Boolean
             FarPoint.Excel.ExcelWriter.Write(Me, stream)
             Return True
-        End Function
-        Public Function SaveExcel(ByVal fileName As String, ByVal flags As FarPoint.Excel.ExcelSaveFlags) As Boolean
-            Using fs As New IO.FileStream(fileName, IO.FileMode.Create)
-                Return SaveExcel(fs, flags)
-            End Using
-        End Function
-        Public Function SaveExcel(ByVal fileName As String) As Boolean
-            Return SaveExcel(fileName, FarPoint.Excel.ExcelSaveFlags.NoFlagsSet)
         End Function
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)

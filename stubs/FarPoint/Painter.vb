@@ -193,6 +193,8 @@ Namespace Global.FarPoint.Win.Spread
                 doc.DocumentName = If(String.IsNullOrEmpty(pi.JobName), sheet.SheetName, pi.JobName)
                 If pi.Orientation = PrintOrientation.Landscape Then doc.DefaultPageSettings.Landscape = True
                 If pi.PaperSize IsNot Nothing Then doc.DefaultPageSettings.PaperSize = pi.PaperSize
+                ' Mono's preview waits forever without a printer, so fail as printing itself would.
+                If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then Throw New System.Drawing.Printing.InvalidPrinterException(doc.PrinterSettings)
                 AddHandler doc.BeginPrint, Sub() p.nextRow = 0
                 AddHandler doc.PrintPage, AddressOf p.PrintPage
                 If spread.PreviewDialog IsNot Nothing Then

@@ -160,22 +160,13 @@ Namespace Global.FarPoint.Win.Spread
             Next
             Grid.Changed()
         End Sub
-        Public ReadOnly Property Row As Integer
-            Get
-                Return R1
-            End Get
-        End Property
-        Public ReadOnly Property Column As Integer
-            Get
-                Return C1
-            End Get
-        End Property
         Public Property Value As Object
             Get
                 Dim cd = D()
                 Return If(cd Is Nothing, Nothing, cd.Value)
             End Get
             Set(ByVal v As Object)
+                If TypeOf v Is DBNull Then v = Nothing
                 SetAll(Sub(cd) cd.Value = v)
             End Set
         End Property
@@ -208,15 +199,6 @@ Namespace Global.FarPoint.Win.Spread
             End Get
             Set(ByVal v As String)
                 SetAll(Sub(cd) cd.Note = v)
-            End Set
-        End Property
-        Public Property Tag As Object
-            Get
-                Dim cd = D()
-                Return If(cd Is Nothing, Nothing, cd.Tag)
-            End Get
-            Set(ByVal v As Object)
-                SetAll(Sub(cd) cd.Tag = v)
             End Set
         End Property
         Public Property BackColor As Color
@@ -401,7 +383,7 @@ Namespace Global.FarPoint.Win.Spread
         Friend Sub New(ByVal grid As CellGrid)
             Me.Grid = grid
         End Sub
-        Public ReadOnly Property Index As Integer
+        Friend ReadOnly Property Index As Integer
             Get
                 Return If(Grid Is Nothing, -1, Grid.RowList.IndexOf(Me))
             End Get
@@ -478,12 +460,6 @@ Namespace Global.FarPoint.Win.Spread
                 Return If(defaultRow.HeightValue < 0, 20.0F, defaultRow.HeightValue)
             End Get
         End Property
-        Public Sub Add(ByVal row As Integer, ByVal count As Integer)
-            grid.Sheet.AddRows(row, count)
-        End Sub
-        Public Sub Remove(ByVal row As Integer, ByVal count As Integer)
-            grid.Sheet.RemoveRows(row, count)
-        End Sub
     End Class
 
     Public Class Column
@@ -505,12 +481,10 @@ Namespace Global.FarPoint.Win.Spread
         Public Property CanFocus As Boolean = True
         Public Property ShowSortIndicator As Boolean = True
         Public Property SortIndicator As SortIndicator
-        Public Property Tag As Object
-        Public Property DataField As String
         Friend Sub New(ByVal owner As Columns)
             Me.Owner = owner
         End Sub
-        Public ReadOnly Property Index As Integer
+        Friend ReadOnly Property Index As Integer
             Get
                 Return If(Owner Is Nothing, -1, Owner.List.IndexOf(Me))
             End Get

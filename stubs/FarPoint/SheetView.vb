@@ -50,11 +50,7 @@ Namespace Global.FarPoint.Win.Spread
         Public Property DefaultStyle As New StyleInfo
         Public Property PrintInfo As New PrintInfo
         Public Property NamedStyles As New NamedStyleCollection
-        Public Property Tag As Object
-        Public Property GrayAreaBackColor As Color = SystemColors.ControlDark
-        Public Property LockBackColor As Color = Color.Empty
-        Public Property LockForeColor As Color = Color.Empty
-        Public Property SelectionBackColor As Color = Color.FromArgb(90, 51, 153, 255)
+        Friend Property SelectionBackColor As Color = Color.FromArgb(90, 51, 153, 255)
 
         Public Sub New()
             Data = New CellGrid(Me)
@@ -192,29 +188,17 @@ Namespace Global.FarPoint.Win.Spread
         End Function
         Public Sub SetValue(ByVal row As Integer, ByVal column As Integer, ByVal value As Object)
             Dim d = Data.GetData(row, column, True)
+            If TypeOf value Is DBNull Then value = Nothing
             If d IsNot Nothing Then d.Value = value : NotifyChanged()
         End Sub
-        Public Function GetText(ByVal row As Integer, ByVal column As Integer) As String
+        Friend Function GetText(ByVal row As Integer, ByVal column As Integer) As String
             Return FormatCell(Data, row, column)
         End Function
         Public Sub SetText(ByVal row As Integer, ByVal column As Integer, ByVal value As String)
             Cells(row, column).Text = value
         End Sub
-        Public Function GetNote(ByVal row As Integer, ByVal column As Integer) As String
-            Return Cells(row, column).Note
-        End Function
         Public Sub SetNote(ByVal row As Integer, ByVal column As Integer, ByVal value As String)
             Cells(row, column).Note = value
-        End Sub
-        Public Sub ClearRange(ByVal row As Integer, ByVal column As Integer, ByVal rowCount As Integer, ByVal columnCount As Integer, ByVal dataOnly As Boolean)
-            For r = row To row + rowCount - 1
-                For c = column To column + columnCount - 1
-                    Dim d = Data.GetData(r, c, False)
-                    If d Is Nothing Then Continue For
-                    If dataOnly Then d.Value = Nothing Else Data.RowList(r).CellMap.Remove(c)
-                Next
-            Next
-            NotifyChanged()
         End Sub
 
         ' ---- rows ----
@@ -235,9 +219,6 @@ Namespace Global.FarPoint.Win.Spread
             If curRow >= Data.Count Then curRow = Math.Max(0, Data.Count - 1)
             Selections.Clear()
             NotifyChanged()
-        End Sub
-        Public Sub AddColumns(ByVal column As Integer, ByVal count As Integer)
-            ColumnCount = ColumnCount + count
         End Sub
 
         ' Copies values (and styles) of a block to another place; styles go with it like a template row.
@@ -302,13 +283,6 @@ Namespace Global.FarPoint.Win.Spread
             Next
             NotifyChanged()
         End Sub
-        Public Sub SortRows(ByVal column As Integer, ByVal ascending As Boolean, ByVal showIndicator As Boolean)
-            SortRows(0, RowCount, {New SortInfo(column, ascending)})
-            If showIndicator AndAlso column >= 0 AndAlso column < ColumnCount Then
-                For Each c In colsObj.List : c.SortIndicator = SortIndicator.None : Next
-                colsObj(column).SortIndicator = If(ascending, SortIndicator.Ascending, SortIndicator.Descending)
-            End If
-        End Sub
         Private Shared Function GetValueOf(ByVal r As Row, ByVal c As Integer) As Object
             Dim d As CellData = Nothing
             If r.CellMap.TryGetValue(c, d) Then Return d.Value
@@ -350,23 +324,9 @@ Namespace Global.FarPoint.Win.Spread
                 Return Cells(curRow, curCol)
             End Get
         End Property
-        Public ReadOnly Property ActiveRow As Row
-            Get
-                Return Rows(curRow)
-            End Get
-        End Property
-        Public ReadOnly Property ActiveColumn As Column
-            Get
-                Return Columns(curCol)
-            End Get
-        End Property
         Public Sub SetActiveCell(ByVal row As Integer, ByVal column As Integer)
             curRow = row : curCol = column
             NotifyChanged()
-        End Sub
-        Public Sub SetActiveCell(ByVal row As Integer, ByVal column As Integer, ByVal clearSelection As Boolean)
-            If clearSelection Then Selections.Clear()
-            SetActiveCell(row, column)
         End Sub
         ' A -1 row or column stands for whole columns or rows, as the real control does.
         Public Sub AddSelection(ByVal row As Integer, ByVal column As Integer, ByVal rowCount As Integer, ByVal columnCount As Integer)
@@ -381,11 +341,6 @@ Namespace Global.FarPoint.Win.Spread
         Public Function GetSelections() As CellRange()
             Return Selections.ToArray()
         End Function
-        Public ReadOnly Property SelectionCount As Integer
-            Get
-                Return Selections.Count
-            End Get
-        End Property
         Friend Function IsRowSelected(ByVal r As Integer) As Boolean
             For Each s In Selections
                 If s.Row = -1 OrElse (r >= s.Row AndAlso r < s.Row + s.RowCount) Then
