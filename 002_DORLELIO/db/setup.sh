@@ -46,7 +46,7 @@ FLUSH PRIVILEGES;
 EOF
 
 # Folders PMSC.ini names (DB PATH, import/export and work folders).
-mkdir -p /tmp/dorlelio/data /tmp/dorlelio/imp /tmp/dorlelio/exp /tmp/dorlelio/work
+mkdir -p /tmp/dorlelio/data /tmp/dorlelio/imp /tmp/dorlelio/exp /tmp/dorlelio/work /tmp/dorlelio/server
 
 mariadb -h127.0.0.1 -u"$DB_USER" -p"$DB_PASS" -N -e \
   "SELECT CONCAT('setup.sh: loaded ', (SELECT COUNT(*) FROM $SYSDB.M_SHIP), ' ships, ',

@@ -276,17 +276,17 @@ Partial Class frmMain
         Me.sprIEHWR_PICS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprIEHWR_PICS", .Dock = DockStyle.Fill}
         Me.sprIEHLTP_PICS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprIEHLTP_PICS", .Dock = DockStyle.Fill}
         Me.sprSHIP_PICS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprSHIP_PICS", .Dock = DockStyle.Fill}
-        Me.sprIEHOS_SBS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprIEHOS_SBS", .Location = New Point(4, 4), .Size = New Size(560, 330), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Bottom}
-        Me.chartIEHOS_SBS = New C1.Win.C1Chart.C1Chart With {.Name = "chartIEHOS_SBS", .Location = New Point(570, 4), .Size = New Size(300, 250), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
+        Me.sprIEHOS_SBS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprIEHOS_SBS", .Location = New Point(4, 4), .Size = New Size(500, 330)}
+        Me.chartIEHOS_SBS = New C1.Win.C1Chart.C1Chart With {.Name = "chartIEHOS_SBS", .Location = New Point(4, 340), .Size = New Size(500, 220)}
         Me.lblNonCritical_SBS = New System.Windows.Forms.Label With {.Name = "lblNonCritical_SBS", .Text = "Non-Critical", .AutoSize = True}
         Me.lblGR_SBS = New System.Windows.Forms.Label With {.Name = "lblGR_SBS", .Text = "Green : Value < 1%", .AutoSize = True}
         Me.lblBR_SBS = New System.Windows.Forms.Label With {.Name = "lblBR_SBS", .Text = "Blue : Value < 3%", .AutoSize = True}
         Me.lblBW_SBS = New System.Windows.Forms.Label With {.Name = "lblBW_SBS", .Text = "Brown : Value < 6%", .AutoSize = True}
         Me.lblRD_SBS = New System.Windows.Forms.Label With {.Name = "lblRD_SBS", .Text = "Red : Value >= 6%", .AutoSize = True}
-        Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel1", .Location = New Point(570, 260), .Size = New Size(300, 60), .FlowDirection = FlowDirection.TopDown}
+        Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel1", .Location = New Point(510, 4), .Size = New Size(160, 90), .FlowDirection = FlowDirection.TopDown}
         Me.FlowLayoutPanel1.Controls.AddRange(New Control() {Me.lblNonCritical_SBS, Me.lblGR_SBS, Me.lblBR_SBS, Me.lblBW_SBS, Me.lblRD_SBS})
-        Me.lblOSTNOTE_SBS = New System.Windows.Forms.Label With {.Name = "lblOSTNOTE_SBS", .Text = """Outstanding"" is calculated from the data at the end of each month.", .Location = New Point(6, 18), .Size = New Size(280, 40)}
-        Me.grpIEHOSNOTE_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpIEHOSNOTE_SBS", .Text = "<Note>", .Location = New Point(570, 325), .Size = New Size(300, 64)}
+        Me.lblOSTNOTE_SBS = New System.Windows.Forms.Label With {.Name = "lblOSTNOTE_SBS", .Text = """Outstanding"" is calculated from the data at the end of each month.", .Location = New Point(6, 18), .Size = New Size(150, 90)}
+        Me.grpIEHOSNOTE_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpIEHOSNOTE_SBS", .Text = "<Note>", .Location = New Point(510, 100), .Size = New Size(165, 115)}
         Me.grpIEHOSNOTE_SBS.Controls.AddRange(New Control() {Me.lblOSTNOTE_SBS})
         Me.tabPageIHEWR_SBS = New System.Windows.Forms.TabPage With {.Name = "tabPageIHEWR_SBS", .Text = "Work Report"}
         Me.tabPageIHEWR_SBS.Controls.AddRange(New Control() {Me.sprIEHWR_SBS})
@@ -345,17 +345,17 @@ Partial Class frmMain
         Me.pnlMenu1_SBS.Controls.AddRange(New Control() {Me.sprSHIP_SBS})
         Me.tabPageMenuSBS = New System.Windows.Forms.TabPage With {.Name = "tabPageMenuSBS", .Text = "Menu"}
         Me.tabPageMenuSBS.Controls.AddRange(New Control() {Me.grpIHE_SBS, Me.Panel2, Me.pnlMenu1_SBS})
-        Me.sprIEHOS_PICS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprIEHOS_PICS", .Location = New Point(4, 4), .Size = New Size(560, 330), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Bottom}
-        Me.chartIEHOS_PICS = New C1.Win.C1Chart.C1Chart With {.Name = "chartIEHOS_PICS", .Location = New Point(570, 4), .Size = New Size(300, 250), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
+        Me.sprIEHOS_PICS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprIEHOS_PICS", .Location = New Point(4, 4), .Size = New Size(500, 330)}
+        Me.chartIEHOS_PICS = New C1.Win.C1Chart.C1Chart With {.Name = "chartIEHOS_PICS", .Location = New Point(4, 340), .Size = New Size(500, 220)}
         Me.lblNonCritical_PICS = New System.Windows.Forms.Label With {.Name = "lblNonCritical_PICS", .Text = "Non-Critical", .AutoSize = True}
         Me.lblGR_PICS = New System.Windows.Forms.Label With {.Name = "lblGR_PICS", .Text = "Green : Value < 1%", .AutoSize = True}
         Me.lblBR_PICS = New System.Windows.Forms.Label With {.Name = "lblBR_PICS", .Text = "Blue : Value < 3%", .AutoSize = True}
         Me.lblBW_PICS = New System.Windows.Forms.Label With {.Name = "lblBW_PICS", .Text = "Brown : Value < 6%", .AutoSize = True}
         Me.lblRD_PICS = New System.Windows.Forms.Label With {.Name = "lblRD_PICS", .Text = "Red : Value >= 6%", .AutoSize = True}
-        Me.FlowLayoutPanel8 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel8", .Location = New Point(570, 260), .Size = New Size(300, 60), .FlowDirection = FlowDirection.TopDown}
+        Me.FlowLayoutPanel8 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel8", .Location = New Point(510, 4), .Size = New Size(160, 90), .FlowDirection = FlowDirection.TopDown}
         Me.FlowLayoutPanel8.Controls.AddRange(New Control() {Me.lblNonCritical_PICS, Me.lblGR_PICS, Me.lblBR_PICS, Me.lblBW_PICS, Me.lblRD_PICS})
-        Me.lblOSTNOTE_PICS = New System.Windows.Forms.Label With {.Name = "lblOSTNOTE_PICS", .Text = """Outstanding"" is calculated from the data at the end of each month.", .Location = New Point(6, 18), .Size = New Size(280, 40)}
-        Me.grpIEHOSNOTE_PICS = New System.Windows.Forms.GroupBox With {.Name = "grpIEHOSNOTE_PICS", .Text = "<Note>", .Location = New Point(570, 325), .Size = New Size(300, 64)}
+        Me.lblOSTNOTE_PICS = New System.Windows.Forms.Label With {.Name = "lblOSTNOTE_PICS", .Text = """Outstanding"" is calculated from the data at the end of each month.", .Location = New Point(6, 18), .Size = New Size(150, 90)}
+        Me.grpIEHOSNOTE_PICS = New System.Windows.Forms.GroupBox With {.Name = "grpIEHOSNOTE_PICS", .Text = "<Note>", .Location = New Point(510, 100), .Size = New Size(165, 115)}
         Me.grpIEHOSNOTE_PICS.Controls.AddRange(New Control() {Me.lblOSTNOTE_PICS})
         Me.tabPageIHEWR_PICS = New System.Windows.Forms.TabPage With {.Name = "tabPageIHEWR_PICS", .Text = "Work Report"}
         Me.tabPageIHEWR_PICS.Controls.AddRange(New Control() {Me.sprIEHWR_PICS})
@@ -412,17 +412,17 @@ Partial Class frmMain
         Me.TabPageMemuPICS = New System.Windows.Forms.TabPage With {.Name = "TabPageMemuPICS", .Text = "Menu"}
         Me.TabPageMemuPICS.Controls.AddRange(New Control() {Me.grpIHE_PICS, Me.Panel3, Me.Panel1})
         Me.lblIEH_HQS = New System.Windows.Forms.Label With {.Name = "lblIEH_HQS", .Text = "Work Report", .Location = New Point(300, 0), .Visible = False, .AutoSize = True}
-        Me.sprIEHOS_HQS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprIEHOS_HQS", .Location = New Point(4, 4), .Size = New Size(560, 330), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Bottom}
-        Me.chartIEHOS_HQS = New C1.Win.C1Chart.C1Chart With {.Name = "chartIEHOS_HQS", .Location = New Point(570, 4), .Size = New Size(300, 250), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
+        Me.sprIEHOS_HQS = New FarPoint.Win.Spread.FpSpread With {.Name = "sprIEHOS_HQS", .Location = New Point(4, 4), .Size = New Size(500, 330)}
+        Me.chartIEHOS_HQS = New C1.Win.C1Chart.C1Chart With {.Name = "chartIEHOS_HQS", .Location = New Point(4, 340), .Size = New Size(500, 220)}
         Me.lblNonCritical_HQS = New System.Windows.Forms.Label With {.Name = "lblNonCritical_HQS", .Text = "Non-Critical", .AutoSize = True}
         Me.lblGR_HQS = New System.Windows.Forms.Label With {.Name = "lblGR_HQS", .Text = "Green : Value < 1%", .AutoSize = True}
         Me.lblBR_HQS = New System.Windows.Forms.Label With {.Name = "lblBR_HQS", .Text = "Blue : Value < 3%", .AutoSize = True}
         Me.lblBW_HQS = New System.Windows.Forms.Label With {.Name = "lblBW_HQS", .Text = "Brown : Value < 6%", .AutoSize = True}
         Me.lblRD_HQS = New System.Windows.Forms.Label With {.Name = "lblRD_HQS", .Text = "Red : Value >= 6%", .AutoSize = True}
-        Me.FlowLayoutPanel2 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel2", .Location = New Point(570, 260), .Size = New Size(300, 60), .FlowDirection = FlowDirection.TopDown}
+        Me.FlowLayoutPanel2 = New System.Windows.Forms.FlowLayoutPanel With {.Name = "FlowLayoutPanel2", .Location = New Point(510, 4), .Size = New Size(160, 90), .FlowDirection = FlowDirection.TopDown}
         Me.FlowLayoutPanel2.Controls.AddRange(New Control() {Me.lblNonCritical_HQS, Me.lblGR_HQS, Me.lblBR_HQS, Me.lblBW_HQS, Me.lblRD_HQS})
-        Me.lblOSTNOTE_HQS = New System.Windows.Forms.Label With {.Name = "lblOSTNOTE_HQS", .Text = """Outstanding"" is calculated from the data at the end of each month.", .Location = New Point(6, 18), .Size = New Size(280, 40)}
-        Me.grpIEHOSNOTE_HQS = New System.Windows.Forms.GroupBox With {.Name = "grpIEHOSNOTE_HQS", .Text = "<Note>", .Location = New Point(570, 325), .Size = New Size(300, 64)}
+        Me.lblOSTNOTE_HQS = New System.Windows.Forms.Label With {.Name = "lblOSTNOTE_HQS", .Text = """Outstanding"" is calculated from the data at the end of each month.", .Location = New Point(6, 18), .Size = New Size(150, 90)}
+        Me.grpIEHOSNOTE_HQS = New System.Windows.Forms.GroupBox With {.Name = "grpIEHOSNOTE_HQS", .Text = "<Note>", .Location = New Point(510, 100), .Size = New Size(165, 115)}
         Me.grpIEHOSNOTE_HQS.Controls.AddRange(New Control() {Me.lblOSTNOTE_HQS})
         Me.tabPageIHEWR_HQS = New System.Windows.Forms.TabPage With {.Name = "tabPageIHEWR_HQS", .Text = "Work Report"}
         Me.tabPageIHEWR_HQS.Controls.AddRange(New Control() {Me.sprIEHWR_HQS})
@@ -668,6 +668,7 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 9).Value = "Sel"
             .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60
@@ -740,6 +741,12 @@ Partial Class frmMain
             .RowHeader.Visible = False
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
+            .Columns.Get(2).Width = 65
+            .Columns.Get(3).Width = 65
+            .Columns.Get(4).Width = 60
+            .Columns.Get(5).Width = 65
+            .Columns.Get(6).Width = 65
+            .Columns.Get(7).Width = 60
             .Cells.Get(0, 1).Value = "Export Date"
             .Cells.Get(1, 2).Value = "Outstanding"
             .Cells.Get(1, 3).Value = "Planned"
@@ -772,6 +779,7 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 9).Value = "Sel"
             .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60
@@ -844,6 +852,12 @@ Partial Class frmMain
             .RowHeader.Visible = False
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
+            .Columns.Get(2).Width = 65
+            .Columns.Get(3).Width = 65
+            .Columns.Get(4).Width = 60
+            .Columns.Get(5).Width = 65
+            .Columns.Get(6).Width = 65
+            .Columns.Get(7).Width = 60
             .Cells.Get(0, 1).Value = "Export Date"
             .Cells.Get(1, 2).Value = "Outstanding"
             .Cells.Get(1, 3).Value = "Planned"
@@ -876,6 +890,7 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 9).Value = "Sel"
             .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
+            .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60
@@ -948,6 +963,12 @@ Partial Class frmMain
             .RowHeader.Visible = False
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 90
+            .Columns.Get(2).Width = 65
+            .Columns.Get(3).Width = 65
+            .Columns.Get(4).Width = 60
+            .Columns.Get(5).Width = 65
+            .Columns.Get(6).Width = 65
+            .Columns.Get(7).Width = 60
             .Cells.Get(0, 1).Value = "Export Date"
             .Cells.Get(1, 2).Value = "Outstanding"
             .Cells.Get(1, 3).Value = "Planned"

@@ -11,12 +11,12 @@ Module mdlSTPTab
     ' sprSTP columns (SS_STP_COL: CHK = REP_ICON = 0, ROW_TYPE = REP_TYPE = 1, PLAN_ID = 2, PIC = 5, REP_CAT = 7):
     '  0 report entered on the work date (report input mode only; the click target)  1 EQUIP_CODE  2 ITEM_CODE
     '  3 ITEM_NAME  4 WP  5 DEPT  6 PIC  7 SMS  8-10 WORKER_D/S/L  11 INTERV  12 UNIT  13 LAST_DATE_S
-    '  14 DUE_DATE_S  15 outstanding (*)  16 overdue  17 postponed  18-62 days 1-45 of the M_PERIOD period
+    '  14 DUE_DATE_S  15 outstanding of the month "out/planned" (pln_00, cnt_00)  16 overdue mark (red), or the
+    '  postpone mark (blue)  17-61 days 1-45 of the M_PERIOD period (header row 0 month, row 1 day when 2 rows)
     Private Const STP_C_CHK As Integer = SS_STP_COL.CHK
     Private Const STP_C_OS As Integer = 15
     Private Const STP_C_OD As Integer = 16
-    Private Const STP_C_POST As Integer = 17
-    Private Const STP_C_DAY1 As Integer = 18
+    Private Const STP_C_DAY1 As Integer = 17
     Private Const STP_DAYS As Integer = 45
 
     Private m_PeriodFrom As Date
@@ -144,11 +144,16 @@ Module mdlSTPTab
                 For i = 0 To STP_DAYS - 1
                     dteDay = DateAdd(DateInterval.Day, i, m_PeriodFrom)
                     .Columns(STP_C_DAY1 + i).Visible = (dteDay <= m_PeriodTo)
-                    If i = 0 OrElse dteDay.Day = 1 Then
-                        .ColumnHeader.Cells(0, STP_C_DAY1 + i).Text = setIfLangMonthName(dteDay.Month) & vbNewLine & dteDay.Day.ToString
+                    Dim strMonth As String = IIf(i = 0 OrElse dteDay.Day = 1, setIfLangMonthName(dteDay.Month), "")
+                    If .ColumnHeader.RowCount > 1 Then
+                        .ColumnHeader.Cells(0, STP_C_DAY1 + i).Text = strMonth
+                        .ColumnHeader.Cells(1, STP_C_DAY1 + i).Text = dteDay.Day.ToString
                     Else
-                        .ColumnHeader.Cells(0, STP_C_DAY1 + i).Text = vbNewLine & dteDay.Day.ToString
+                        .ColumnHeader.Cells(0, STP_C_DAY1 + i).Text = strMonth & vbNewLine & dteDay.Day.ToString
                     End If
+                Next
+                For i = STP_C_DAY1 + STP_DAYS To .ColumnCount - 1
+                    .Columns(i).Visible = False
                 Next
                 .Columns(STP_C_CHK).Visible = frmMain.btnQuit_STP.Visible
                 .Columns(1).AllowAutoSort = True
@@ -232,11 +237,17 @@ Module mdlSTPTab
                 End If
             Next
         End If
-        sv.SetValue(p_Row, STP_C_OS, IIf(objDue IsNot Nothing AndAlso objDue <= m_PeriodTo, "*", ""))
-        sv.SetValue(p_Row, STP_C_OD, IIf(objDue IsNot Nothing AndAlso objDue < Today, frmMain.lblMarkOD_STP.Text, ""))
-        sv.Cells(p_Row, STP_C_OD).ForeColor = Color.Red
-        sv.SetValue(p_Row, STP_C_POST, IIf(bolPost, frmMain.lblMarkPOST_STP.Text, ""))
-        sv.Cells(p_Row, STP_C_POST).ForeColor = Color.Blue
+        Dim lngPln As Long = NULLToZERO(dr("PLN_00"))
+        Dim lngOut As Long = NULLToZERO(dr("CNT_00"))
+        If glbAppOpt.valCOUNT_METHOD = 1 Then lngOut = lngPln - lngOut
+        sv.SetValue(p_Row, STP_C_OS, IIf(lngPln > 0, lngOut & "/" & lngPln, ""))
+        If bolPost Then
+            sv.SetValue(p_Row, STP_C_OD, frmMain.lblMarkPOST_STP.Text)
+            sv.Cells(p_Row, STP_C_OD).ForeColor = Color.Blue
+        Else
+            sv.SetValue(p_Row, STP_C_OD, IIf(objDue IsNot Nothing AndAlso objDue < Today, frmMain.lblMarkOD_STP.Text, ""))
+            sv.Cells(p_Row, STP_C_OD).ForeColor = Color.Red
+        End If
         sv.SetValue(p_Row, STP_C_CHK, False)
         For i = 0 To STP_DAYS - 1
             sv.SetValue(p_Row, STP_C_DAY1 + i, "")
@@ -469,9 +480,10 @@ Module mdlSTPTab
             Next
             strLine &= "," & DECODE_Str(sv.GetValue(r, 11), 0) & "," & DECODE_Str(sv.GetValue(r, 12), 4)
             strLine &= "," & DECODE_Date(sv.GetValue(r, 13), 6) & "," & DECODE_Date(sv.GetValue(r, 14), 6)
-            strLine &= "," & IIf(DECODE_Str(sv.GetValue(r, STP_C_OS), 0) <> "", "v", "")
-            strLine &= "," & IIf(DECODE_Str(sv.GetValue(r, STP_C_OD), 0) <> "", "v", "")
-            strLine &= "," & IIf(DECODE_Str(sv.GetValue(r, STP_C_POST), 0) <> "", "v", "")
+            strLine &= "," & DECODE_Str(sv.GetValue(r, STP_C_OS), 0)
+            Dim bolPost As Boolean = (sv.Cells(r, STP_C_OD).ForeColor = Color.Blue)
+            strLine &= "," & IIf(Not bolPost AndAlso DECODE_Str(sv.GetValue(r, STP_C_OD), 0) <> "", "v", "")
+            strLine &= "," & IIf(bolPost AndAlso DECODE_Str(sv.GetValue(r, STP_C_OD), 0) <> "", "v", "")
             For i = 0 To STP_DAYS - 1
                 If DateAdd(DateInterval.Day, i, m_PeriodFrom) <= m_PeriodTo Then
                     strLine &= "," & DECODE_Str(sv.GetValue(r, STP_C_DAY1 + i), 4)
