@@ -9,10 +9,10 @@ Partial Class frmOutStanding
         Me.SheetView1 = New FarPoint.Win.Spread.SheetView()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar With {.Name = "ProgressBar1", .Location = New Point(6, 8), .Size = New Size(300, 20), .Visible = False}
         Me.lblMSG = New System.Windows.Forms.Label With {.Name = "lblMSG", .Location = New Point(312, 10), .AutoSize = True, .Visible = False}
-        Me.btnPrint = New System.Windows.Forms.Button With {.Name = "btnPrint", .Text = "Print", .Size = New Size(110, 28), .Anchor = AnchorStyles.Top Or AnchorStyles.Right}
-        Me.btnPreview = New System.Windows.Forms.Button With {.Name = "btnPreview", .Text = "Print Preview", .Size = New Size(110, 28), .Anchor = AnchorStyles.Top Or AnchorStyles.Right}
-        Me.btnSaveExcel = New System.Windows.Forms.Button With {.Name = "btnSaveExcel", .Text = "Save to Excel", .Size = New Size(110, 28), .Anchor = AnchorStyles.Top Or AnchorStyles.Right}
-        Me.btnClose = New System.Windows.Forms.Button With {.Name = "btnClose", .Text = "Close", .Size = New Size(110, 28), .Anchor = AnchorStyles.Top Or AnchorStyles.Right}
+        Me.btnPrint = New System.Windows.Forms.Button With {.Name = "btnPrint", .Text = "Print", .Size = New Size(110, 28)}
+        Me.btnPreview = New System.Windows.Forms.Button With {.Name = "btnPreview", .Text = "Print Preview", .Size = New Size(110, 28)}
+        Me.btnSaveExcel = New System.Windows.Forms.Button With {.Name = "btnSaveExcel", .Text = "Save to Excel", .Size = New Size(110, 28)}
+        Me.btnClose = New System.Windows.Forms.Button With {.Name = "btnClose", .Text = "Close", .Size = New Size(110, 28)}
         Me.SaveFileDialog = New System.Windows.Forms.SaveFileDialog()
         Me.Panel1 = New System.Windows.Forms.Panel With {.Name = "Panel1", .Dock = DockStyle.Fill}
         Me.Panel2 = New System.Windows.Forms.Panel With {.Name = "Panel2", .Dock = DockStyle.Bottom, .Height = 38}

@@ -226,8 +226,8 @@ Module mdlCommonTable
         PICS_MODE = 2
     End Enum
     Public Enum SYSMODE
-        _SHIP = 0
-        _HQS = 1
+        _HQS = 0
+        _SHIP = 1
         _MANILA = 2
     End Enum
     Public Enum AppSysMode

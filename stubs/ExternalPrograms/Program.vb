@@ -1,5 +1,6 @@
 ' Stand-ins for the outside programs the main program starts: Excel (excel.exe <book>), Paint (mspaint.exe <picture>),
-' the SPICS client (SPICSC.exe) and the LC-A program (REPORT_SYSTEM.exe). The first argument names the role.
+' the SPICS client (SPICSC.exe) and the LC-A program (REPORT_SYSTEM.exe, which also checks a check sheet:
+' /check <sheet> <result>). The first argument names the role.
 Imports System.IO
 Imports NPOI.SS.UserModel
 
@@ -19,9 +20,38 @@ Namespace Global.ExternalPrograms
                     Application.Run(New PaintForm(arg))
                 Case "spicsc"
                     Application.Run(InfoForm("SPICS Client", arg))
+                Case "lca"
+                    If args.Length > 3 AndAlso args(1).ToLower() = "/check" Then
+                        CheckSheet(args(2), args(3))
+                    Else
+                        Application.Run(InfoForm("LC-A", arg))
+                    End If
                 Case Else
                     Application.Run(InfoForm("LC-A", arg))
             End Select
+        End Sub
+
+        ' LC-A's check of a filled check sheet: the result is the sheet with "No entry" in column 16 of each item row
+        ' (from row 3) whose name (column 1) is given and whose entry cells (columns 2-15) are all empty.
+        Private Sub CheckSheet(ByVal sendFile As String, ByVal resultFile As String)
+            Dim book As IWorkbook
+            Using fs As New FileStream(sendFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                book = WorkbookFactory.Create(fs)
+            End Using
+            Dim sheet As ISheet = book.GetSheetAt(0)
+            Dim fmt As New DataFormatter()
+            For r As Integer = 2 To sheet.LastRowNum
+                Dim row As IRow = sheet.GetRow(r)
+                If row Is Nothing OrElse fmt.FormatCellValue(row.GetCell(0)).Trim() = "" Then Continue For
+                Dim filled As Boolean = False
+                For c As Integer = 1 To 14
+                    If fmt.FormatCellValue(row.GetCell(c)).Trim() <> "" Then filled = True
+                Next
+                If Not filled Then row.CreateCell(15).SetCellValue("No entry")
+            Next
+            Using fs As New FileStream(resultFile, FileMode.Create, FileAccess.Write)
+                book.Write(fs)
+            End Using
         End Sub
 
         ' A plain window telling what was started, with what and where.
