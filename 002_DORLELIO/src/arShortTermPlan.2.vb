@@ -160,7 +160,7 @@ Partial Public Class arShortTermPlan
         ' The view option checked on the screen names the rows printed.
         For Each opt As RadioButton In New RadioButton() {frmMain.optAllItem_STP, frmMain.OptOverDue_STP, frmMain.optManthlyPlan_STP,
                                                           frmMain.optOutStanding_STP, frmMain.optPostpone_STP, frmMain.optIndicated_STP}
-            If opt.Checked Then strHead &= " (" & opt.Text & ")"
+            If opt.Checked AndAlso opt.Text <> "" Then strHead &= " (" & opt.Text & ")"
         Next
         lblHeader.Text = strHead
 
@@ -224,15 +224,18 @@ Partial Public Class arShortTermPlan
                 For i = 0 To DAY_CNT - 1
                     Dim lblM As DataDynamics.ActiveReports.Label = CType(Me.PageHeader.Controls("lblM" & (i + 1)), DataDynamics.ActiveReports.Label)
                     Dim lblD As DataDynamics.ActiveReports.Label = CType(Me.PageHeader.Controls("lblD" & (i + 1)), DataDynamics.ActiveReports.Label)
-                    If COL_P1 + i >= frmMain.sprSTP.Sheets(0).ColumnCount Then
+                    If COL_P1 + i >= frmMain.sprSTP.Sheets(0).ColumnCount OrElse Not frmMain.sprSTP.Sheets(0).Columns(COL_P1 + i).Visible Then
+                        ' days past the end of the period
                         lblM.Text = ""
                         lblD.Text = ""
                     ElseIf .RowCount > 1 Then
                         lblM.Text = .Cells(0, COL_P1 + i).Text
                         lblD.Text = .Cells(1, COL_P1 + i).Text
                     Else
-                        lblM.Text = ""
-                        lblD.Text = .Cells(0, COL_P1 + i).Text
+                        ' one header row holds "month" & vbNewLine & "day"
+                        Dim sMD() As String = .Cells(0, COL_P1 + i).Text.Split(New String() {vbNewLine}, StringSplitOptions.None)
+                        lblM.Text = If(sMD.Length > 1, sMD(0), "")
+                        lblD.Text = sMD(sMD.Length - 1)
                     End If
                 Next i
             End With
@@ -273,7 +276,7 @@ Partial Public Class arShortTermPlan
 
                 ReDim arField(arFCnt).Pln(DAY_CNT)
                 For i = 0 To DAY_CNT - 1
-                    If COL_P1 + i < .ColumnCount Then arField(arFCnt).Pln(i) = .Cells(row, COL_P1 + i).Text Else arField(arFCnt).Pln(i) = ""
+                    If COL_P1 + i < .ColumnCount AndAlso .Columns(COL_P1 + i).Visible Then arField(arFCnt).Pln(i) = .Cells(row, COL_P1 + i).Text Else arField(arFCnt).Pln(i) = ""
                 Next i
                 arFCnt += 1
             Next row

@@ -96,7 +96,7 @@ Public Class frmShipEdit
                 ' 船舶コードの重複チェック
                 setCommandObj(cmSYS, cnSYS, "SELECT COUNT(*) FROM M_SHIP WHERE COMPANY_ID=@COMPANY_ID AND SHIP_CODE=@SHIP_CODE;")
                 cmSYS.Parameters.AddWithValue("@COMPANY_ID", glbCompanyID)
-                cmSYS.Parameters.AddWithValue("@SHIP_CODE", Trim(txtCode.Text))
+                cmSYS.Parameters.AddWithValue("@SHIP_CODE", UCase(Trim(txtCode.Text)))
                 If NULLToZERO(cmSYS.ExecuteScalar) > 0 Then
                     glbMSG = setIfLangText("The ship code is already registered.", "この船舶コードは既に登録されています。")
                     gclsMessageBox.Show(glbMSG, glbAppInfo.TITLE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -110,7 +110,7 @@ Public Class frmShipEdit
                               "VALUES (@COMPANY_ID, @SHIP_NAME, @SHIP_CODE, @SHIP_DELIV, @SYSTEM_FLAG1, @SYSTEM_FLAG10, @RUN_RATE_OR_HOUR);")
                 cmSYS.Parameters.AddWithValue("@COMPANY_ID", glbCompanyID)
                 cmSYS.Parameters.AddWithValue("@SHIP_NAME", Trim(txtName.Text))
-                cmSYS.Parameters.AddWithValue("@SHIP_CODE", Trim(txtCode.Text))
+                cmSYS.Parameters.AddWithValue("@SHIP_CODE", UCase(Trim(txtCode.Text)))
                 cmSYS.Parameters.AddWithValue("@SHIP_DELIV", dtpDeliv.Value.Date)
                 cmSYS.Parameters.AddWithValue("@SYSTEM_FLAG1", True)
                 cmSYS.Parameters.AddWithValue("@SYSTEM_FLAG10", False)
@@ -120,7 +120,7 @@ Public Class frmShipEdit
 
                 ' MDB: each ship has its own database file, made from the empty one.
                 If glbAppInfo.DB_TYPE = 0 Then
-                    shipDB = glbAppInfo.DB_PATH + Replace(FILENAME_DBPMSC, "xxx", Trim(txtCode.Text))
+                    shipDB = glbAppInfo.DB_PATH + Replace(FILENAME_DBPMSC, "xxx", UCase(Trim(txtCode.Text)))
                     If File.Exists(shipDB) = False Then
                         File.Copy(glbAppInfo.DB_PATH + FILENAME_DBPMSC, shipDB)
                     End If
