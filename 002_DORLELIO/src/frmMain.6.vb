@@ -26,12 +26,12 @@ Partial Public Class frmMain
         With Me.tabMain
             ' Tab pages are addressed by index, so the designer order of tabMain must stay: menu,
             ' plan, progress, history, running hours, notice.
-            setJText((.TabPages(0)), "メニュー", True, 0!)
-            setJText((.TabPages(1)), "作業計画", True, 0!)
-            setJText((.TabPages(2)), "作業進捗", True, 0!)
-            setJText((.TabPages(3)), "作業履歴", True, 0!)
-            setJText((.TabPages(4)), "機器運転時間", True, 0!)
-            setJText((.TabPages(5)), "準備通知", True, 0!)
+            setJText(.TabPages(0), "メニュー", True, 0!)
+            setJText(.TabPages(1), "作業計画", True, 0!)
+            setJText(.TabPages(2), "作業進捗", True, 0!)
+            setJText(.TabPages(3), "作業履歴", True, 0!)
+            setJText(.TabPages(4), "機器運転時間", True, 0!)
+            setJText(.TabPages(5), "準備通知", True, 0!)
         End With
 
         ' SYSMODE picks which of the three parallel menu layouts is captioned: 0 = SBS, 1 = HQS, 2
@@ -109,9 +109,9 @@ Partial Public Class frmMain
 
                 'Tabコントロール. タブページ
                 With Me.tabIEH_SBS
-                    setJText((.TabPages(0)), "作業報告", True, 0!)
-                    setJText((.TabPages(1)), "作業計画", True, 0!)
-                    setJText((.TabPages(2)), "未実施作業", True, 0!)
+                    setJText(.TabPages(0), "作業報告", True, 0!)
+                    setJText(.TabPages(1), "作業計画", True, 0!)
+                    setJText(.TabPages(2), "未実施作業", True, 0!)
                 End With
 
                 'スプレッドコントロール
@@ -247,14 +247,14 @@ Partial Public Class frmMain
 
                 'Tabコントロール. タブページ
                 With Me.tabIEH_HQS
-                    setJText((.TabPages(0)), "作業報告", True, 0.5!)
+                    setJText(.TabPages(0), "作業報告", True, 0.5!)
 
                     ' lblIEH_HQS is a form label, not a tab page. It sits inside this With block
                     ' but does not use the tab control.
                     setJText(lblIEH_HQS, "作業報告", True, -0.5!)
 
-                    setJText((.TabPages(1)), "作業計画", True, 0.5!)
-                    setJText((.TabPages(2)), "未実施作業", True, 0.5!)
+                    setJText(.TabPages(1), "作業計画", True, 0.5!)
+                    setJText(.TabPages(2), "未実施作業", True, 0.5!)
                 End With
 
                 'スプレッドコントロール
@@ -378,8 +378,8 @@ Partial Public Class frmMain
                 With Me.tabIEH_PICS
                     ' The PICS history tab has no work-report page, so index 0 here is the work
                     ' plan. Unlike SBS and HQS, tab indexes are shifted down by one.
-                    setJText((.TabPages(0)), "作業計画", True, 0!)
-                    setJText((.TabPages(1)), "未実施作業", True, 0!)
+                    setJText(.TabPages(0), "作業計画", True, 0!)
+                    setJText(.TabPages(1), "未実施作業", True, 0!)
                 End With
 
                 'スプレッドコントロール

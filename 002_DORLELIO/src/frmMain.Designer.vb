@@ -540,7 +540,7 @@ Partial Class frmMain
         Me.btnPreview_STP = New System.Windows.Forms.Button With {.Name = "btnPreview_STP", .Text = "Print Preview", .Location = New Point(671, 60), .Size = New Size(130, 28)}
         Me.btnMenu_STP = New System.Windows.Forms.Button With {.Name = "btnMenu_STP", .Text = "Back to Menu", .Location = New Point(805, 60), .Size = New Size(130, 28)}
         Me.lblReportInput_STP = New System.Windows.Forms.Label With {.Name = "lblReportInput_STP", .Text = "Select the work item(s) to report ==> ", .Location = New Point(6, 93), .Visible = False, .AutoSize = True}
-        Me.dtpWorkDate_STP = New System.Windows.Forms.DateTimePicker With {.Name = "dtpWorkDate_STP", .Location = New Point(300, 90), .Size = New Size(130, 23), .Visible = False}
+        Me.dtpWorkDate_STP = New System.Windows.Forms.DateTimePicker With {.Name = "dtpWorkDate_STP", .Location = New Point(300, 90), .Size = New Size(130, 23), .Visible = False, .Format = DateTimePickerFormat.Short}
         Me.lblFilterSMS = New System.Windows.Forms.Label With {.Name = "lblFilterSMS", .Text = "- Critical -", .Location = New Point(434, 93), .Visible = False, .AutoSize = True}
         Me.optAllItem_STP = New System.Windows.Forms.RadioButton With {.Name = "optAllItem_STP", .Text = "All Items", .AutoSize = True}
         Me.OptOverDue_STP = New System.Windows.Forms.RadioButton With {.Name = "OptOverDue_STP", .Text = "Over Due", .AutoSize = True}
@@ -604,8 +604,8 @@ Partial Class frmMain
         Me.btnPreview_ERH = New System.Windows.Forms.Button With {.Name = "btnPreview_ERH", .Text = "Print Preview", .Location = New Point(810, 30), .Size = New Size(130, 28)}
         Me.btnMenu_ERH = New System.Windows.Forms.Button With {.Name = "btnMenu_ERH", .Text = "Back to Menu", .Location = New Point(944, 30), .Size = New Size(130, 28)}
         Me.lblUpdateon_ERH = New System.Windows.Forms.Label With {.Name = "lblUpdateon_ERH", .Text = "Running hours updated on :", .Location = New Point(6, 63), .AutoSize = True}
-        Me.dtptUpdateon_ERH = New System.Windows.Forms.MaskedTextBox With {.Name = "dtptUpdateon_ERH", .Location = New Point(216, 60), .Size = New Size(100, 23)}
-        Me.dtpUpdateon_ERH = New System.Windows.Forms.DateTimePicker With {.Name = "dtpUpdateon_ERH", .Location = New Point(320, 60), .Size = New Size(130, 23)}
+        Me.dtptUpdateon_ERH = New System.Windows.Forms.MaskedTextBox With {.Name = "dtptUpdateon_ERH", .Location = New Point(216, 60), .Size = New Size(100, 23), .CausesValidation = False}
+        Me.dtpUpdateon_ERH = New System.Windows.Forms.DateTimePicker With {.Name = "dtpUpdateon_ERH", .Location = New Point(320, 60), .Size = New Size(130, 23), .Format = DateTimePickerFormat.Short}
         Me.lblState_ERH = New System.Windows.Forms.Label With {.Name = "lblState_ERH", .Location = New Point(454, 63), .Size = New Size(110, 20)}
         Me.chkRate = New System.Windows.Forms.CheckBox With {.Name = "chkRate", .Text = "Use rate conversion.", .Location = New Point(568, 63), .AutoSize = True}
         Me.rbtnRunH1 = New System.Windows.Forms.RadioButton With {.Name = "rbtnRunH1", .Text = "All Equipment", .Checked = True, .AutoSize = True}
@@ -755,6 +755,8 @@ Partial Class frmMain
             .Cells.Get(1, 6).Value = "Planned"
             .Cells.Get(1, 7).Value = "Value"
             .Cells.Get(14, 0).Value = "Total"
+            .Cells.Get(0, 2).ColumnSpan = 3
+            .Cells.Get(0, 5).ColumnSpan = 3
             .Cells.Get(0, 2).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Non-Critical"}
             .Cells.Get(0, 5).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Critical"}
         End With
@@ -866,6 +868,8 @@ Partial Class frmMain
             .Cells.Get(1, 6).Value = "Planned"
             .Cells.Get(1, 7).Value = "%"
             .Cells.Get(14, 0).Value = "Total"
+            .Cells.Get(0, 2).ColumnSpan = 3
+            .Cells.Get(0, 5).ColumnSpan = 3
             .Cells.Get(0, 2).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Non-Critical"}
             .Cells.Get(0, 5).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Critical"}
         End With
@@ -977,6 +981,8 @@ Partial Class frmMain
             .Cells.Get(1, 6).Value = "Planned"
             .Cells.Get(1, 7).Value = "Value"
             .Cells.Get(14, 0).Value = "Total"
+            .Cells.Get(0, 2).ColumnSpan = 3
+            .Cells.Get(0, 5).ColumnSpan = 3
             .Cells.Get(0, 2).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Non-Critical"}
             .Cells.Get(0, 5).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Critical"}
         End With
@@ -1047,7 +1053,7 @@ Partial Class frmMain
         Me.sprSTP.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprSTP_Sheet1})
         With Me.sprSTP_Sheet1
             .SheetName = "Sheet1"
-            .ColumnCount = 65
+            .ColumnCount = 62
             .RowCount = 0
             .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .ColumnHeader.Rows.Get(0).Height = 34
@@ -1064,9 +1070,6 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 14).Value = "Due Date"
             .ColumnHeader.Cells.Get(0, 15).Value = "Outstanding (*)"
             .ColumnHeader.Cells.Get(0, 16).Value = "OD"
-            .ColumnHeader.Cells.Get(0, 17).Value = "PP"
-            .ColumnHeader.Cells.Get(0, 18).Value = "Done"
-            .ColumnHeader.Cells.Get(0, 19).Value = "Report"
             .ColumnHeader.Cells.Get(0, 5).Value = "PIC"
             .ColumnHeader.Cells.Get(0, 5).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "PIC"}
             .ColumnHeader.Cells.Get(0, 7).Value = "Cat."
@@ -1077,7 +1080,7 @@ Partial Class frmMain
             .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(10).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
-            .Columns.Get(18).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(0).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(0).Width = 20
             .Columns.Get(1).Width = 70
             .Columns.Get(2).Width = 40
@@ -1095,11 +1098,6 @@ Partial Class frmMain
             .Columns.Get(14).Width = 80
             .Columns.Get(15).Width = 70
             .Columns.Get(16).Width = 30
-            .Columns.Get(17).Width = 30
-            .Columns.Get(18).Width = 40
-            .Columns.Get(19).Width = 50
-            .Columns.Get(18).Visible = False
-            .Columns.Get(19).Visible = False
         End With
         Me.sprOuts_STP_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.sprOuts_STP.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprOuts_STP_Sheet1})
@@ -1124,6 +1122,8 @@ Partial Class frmMain
             .Columns.Get(3).Width = 65
             .Columns.Get(4).Width = 65
             .Columns.Get(5).Width = 65
+            .ColumnHeader.Cells.Get(0, 0).ColumnSpan = 3
+            .ColumnHeader.Cells.Get(0, 3).ColumnSpan = 3
         End With
         Me.sprWH_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.sprWH.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprWH_Sheet1})
@@ -1196,7 +1196,7 @@ Partial Class frmMain
             .RowCount = 0
             .ColumnHeader.AutoText = FarPoint.Win.Spread.HeaderAutoText.Blank
             .ColumnHeader.RowCount = 2
-            .ColumnHeader.Rows.Get(0).Height = 34
+            .ColumnHeader.Rows.Get(0).Height = 44
             .ColumnHeader.Cells.Get(0, 0).Value = "Code"
             .ColumnHeader.Cells.Get(0, 1).Value = "Equipment"
             .ColumnHeader.Cells.Get(0, 2).Value = "Average Monthly" & vbCrLf & "Run Hours"
@@ -1216,6 +1216,13 @@ Partial Class frmMain
             .Columns.Get(5).Width = 100
             .Columns.Get(6).Width = 80
             .Columns.Get(7).Width = 80
+            .ColumnHeader.Cells.Get(0, 0).RowSpan = 2
+            .ColumnHeader.Cells.Get(0, 1).RowSpan = 2
+            .ColumnHeader.Cells.Get(0, 2).RowSpan = 2
+            .ColumnHeader.Cells.Get(0, 3).RowSpan = 2
+            .ColumnHeader.Cells.Get(0, 4).RowSpan = 2
+            .ColumnHeader.Cells.Get(0, 5).RowSpan = 2
+            .ColumnHeader.Cells.Get(0, 6).ColumnSpan = 2
         End With
         Me.sprNotice_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.sprNotice.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprNotice_Sheet1})

@@ -29,7 +29,7 @@ Module mdlCommon
 
 #Region "言語"
     'テキスト設定(日本語フォント)  フォームは現在のキャプションに追加する
-    Public Sub setJText(ByRef obj As Object, ByVal text As String, Optional ByVal jpFont As Boolean = True, Optional ByVal sizeDelta As Single = 0)
+    Public Sub setJText(ByVal obj As Object, ByVal text As String, Optional ByVal jpFont As Boolean = True, Optional ByVal sizeDelta As Single = 0)
         If obj Is Nothing Then Exit Sub
         Try
             If TypeOf obj Is Form Then

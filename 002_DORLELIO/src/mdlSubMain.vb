@@ -25,14 +25,21 @@ Module mdlSubMain
 
         log4net.Config.XmlConfigurator.Configure(New FileInfo(Path.Combine(Application.StartupPath, "log4net.config")))
 
+        gclsMessageBox = New clsMessageBox
         ' PMSC.ini のフォルダ: 第1引数、無ければプログラムのフォルダ
         Dim args() As String = Environment.GetCommandLineArgs()
-        If args.Length > 1 AndAlso args(1) <> "" Then
-            glbINIPATH = args(1)
-        Else
-            glbINIPATH = Application.StartupPath
-        End If
-        glbINIPATH = glbINIPATH.TrimEnd("\"c, "/"c)
+        If Not initApp(If(args.Length > 1 AndAlso args(1) <> "", args(1), Application.StartupPath)) Then End
+
+        WriteTraceLog("Start " & Choose(glbAppInfo.SYSMODE + 1, "SBS", "HQS", "PICS") & " : USER=" & Environment.UserName, Nothing)
+        log.InfoFormat("[TRACE] Start : MODE={0} USER={1} SHIP={2}", glbAppInfo.SYSMODE, glbAppInfo.USER, glbAppInfo.SHIP_CODE)
+
+        frmGuide.Show()
+        Application.Run()
+    End Sub
+
+    '設定(PMSC.ini)、接続文字列、会社・ユーザー・現在の船。失敗は False
+    Function initApp(ByVal p_iniPath As String) As Boolean
+        glbINIPATH = p_iniPath.TrimEnd("\"c, "/"c)
 
         glbAppInfo.LANG = Val(GetINIValue("SYSTEM", "LANG", "0"))
         glbAppInfo.SYSMODE = Val(GetINIValue("SYSTEM", "MODE", "0"))
@@ -59,16 +66,10 @@ Module mdlSubMain
         glbAutoExpFlg = (GetINIValue("CONTROL", "EXPORT_TYPE", "") = "1")
         glbFooterTxtOriginalPlan = GetINIValue("CONTROL", "PRINT_FOOTER_ORIGINAL_PLAN", "")
         glbFooterTxtTroubleReport = GetINIValue("CONTROL", "PRINT_FOOTER_TROUBLE_REPORT", "")
-        gclsMessageBox = New clsMessageBox
-
-        If Not loadCompanyUserShip() Then End
-
-        WriteTraceLog("Start " & Choose(glbAppInfo.SYSMODE + 1, "SBS", "HQS", "PICS") & " : USER=" & Environment.UserName, Nothing)
-        log.InfoFormat("[TRACE] Start : MODE={0} USER={1} SHIP={2}", glbAppInfo.SYSMODE, glbAppInfo.USER, glbAppInfo.SHIP_CODE)
-
-        frmGuide.Show()
-        Application.Run()
-    End Sub
+        glbSN2Enable = (GetINIValue("SN2", "ENABLE", "") = "1")
+        glbAppInfo.IMO_NO = GetINIValue("SN2", "IMO_NO", "")
+        Return loadCompanyUserShip()
+    End Function
 
     Private Function mysqlConn(ByVal p_db As String) As String
         Return "Database=" & p_db & ";Data Source=" & glbAppInfo.MYSQL_DS & ";User Id=" & glbAppInfo.MYSQL_UID & ";Password=" & glbAppInfo.MYSQL_PWD

@@ -19,6 +19,7 @@ Public Module Check
 End Module
 
 Public Module Runner
+    <STAThread>
     Public Function Main(ByVal args() As String) As Integer
         Dim passed As Integer = 0, failed As Integer = 0
         For Each t As Type In GetType(Runner).Assembly.GetTypes().OrderBy(Function(x) x.FullName)
