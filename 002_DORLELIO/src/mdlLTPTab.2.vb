@@ -70,9 +70,9 @@ Partial Module mdlLTPTab
 
         ' 年間表に表示する日付を取得
         cnShip = openDatabase(glbCNN_SHPDB)
-        Call setCommandObj(cmdShip, cnShip, "")
+        Call setCommandObj(cmdShip, cnShip)
         cnCopy = openDatabase(glbCNN_SHPDB)
-        Call setCommandObj(cmdCopy, cnCopy, "")
+        Call setCommandObj(cmdCopy, cnCopy)
         strSql = "SELECT Max(TO_DATE) As MX FROM T_WR_IMP_EXP_HISTORY "
         strSql = strSql & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E';"
         ' For INIT_DEPT 0 every department except E is selected. The swap matches only the exact
