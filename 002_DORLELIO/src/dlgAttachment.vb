@@ -11,6 +11,23 @@ Public Class dlgAttachment
     Private cmnShinkou As Short = 0
     Private cmnItemMax As Short = 5
     '------------------------------------------------------------------------------
+    ' dlgAttachment_HQS: the head office's list (cmnAttachment_HQS, files in glbAttachPATH\HQS), edited in HQS mode.
+    Private ReadOnly Property isHQS As Boolean
+        Get
+            Return TypeOf Me Is dlgAttachment_HQS
+        End Get
+    End Property
+    Private ReadOnly Property attachList As String()
+        Get
+            Return If(isHQS, cmnAttachment_HQS, cmnAttachment)
+        End Get
+    End Property
+    Private ReadOnly Property attachFolder As String
+        Get
+            Return glbAttachPATH & If(isHQS, "\HQS\", "\")
+        End Get
+    End Property
+    '------------------------------------------------------------------------------
     Public Sub New()
         log.DebugFormat("[TRACE] BEGIN : {0}", MethodBase.GetCurrentMethod().Name)
 
@@ -66,10 +83,10 @@ Public Class dlgAttachment
             btnRefer.Enabled = False
         End If
 
-        Select Case glbAppInfo.SYSMODE
+        Select Case If(isHQS, glbAppInfo.SYSMODE - 1, glbAppInfo.SYSMODE)
             Case 0, 2
-                ' Edit buttons show only in SYSMODE 0 or 2, for AUTHOR other than 5, when the
-                ' report is not view-only and the edit mode is 1 or 2.
+                ' Edit buttons show only in SYSMODE 0 or 2 (the head office's list: SYSMODE 1), for
+                ' AUTHOR other than 5, when the report is not view-only and the edit mode is 1 or 2.
                 If glbAppInfo.AUTHOR <> 5 And frmWorkRep.ViewOnlyAttachmensts = False AndAlso (frmWorkRep.cmnWorkRepEditMode = 1 Or frmWorkRep.cmnWorkRepEditMode = 2) Then
                     btnAdd.Visible = True
                     btnDelete.Visible = True
@@ -135,7 +152,7 @@ Public Class dlgAttachment
 
         ' Attachments are stored flat under their bare file name, so files of the same name from
         ' other folders or reports share one stored file.
-        destFile = glbAttachPATH & "\" & OpenFileDialog1.SafeFileName
+        destFile = attachFolder & OpenFileDialog1.SafeFileName
 
         ' Names with an apostrophe or comma are refused before anything is copied or listed.
         If OpenFileDialog1.SafeFileName.IndexOf("'") <> -1 Or OpenFileDialog1.SafeFileName.IndexOf(",") <> -1 Then
@@ -225,7 +242,7 @@ Public Class dlgAttachment
             Return
         End If
 
-        tf = glbAttachPATH & "\"
+        tf = attachFolder
 
         glbMSG = setIfLangText("Are you sure to delete this attached file ?", "この添付ファイルを削除します。" & ControlChars.CrLf & "よろしいですか?")
         log.WarnFormat("[MESSAGE] {0}", glbMSG)
@@ -282,8 +299,8 @@ Public Class dlgAttachment
         ' Only the first cmnItemMax slots are read. Empty strings mark unused slots and are
         ' skipped, so gaps close up in the list.
         For i = 0 To cmnItemMax - 1
-            If cmnAttachment(i) <> "" Then
-                lstAttachment.Items.Add(cmnAttachment(i))
+            If attachList(i) <> "" Then
+                lstAttachment.Items.Add(attachList(i))
                 cnt = cnt + 1
             End If
         Next
@@ -303,10 +320,10 @@ Public Class dlgAttachment
         ' The list is written back packed from slot 0. The slots after it, up to cmnItemMax, are
         ' blanked, so the list order becomes the stored order.
         For i = 0 To lstAttachment.Items.Count - 1
-            cmnAttachment(i) = lstAttachment.Items(i)
+            attachList(i) = lstAttachment.Items(i)
         Next
         For i = lstAttachment.Items.Count To cmnItemMax - 1
-            cmnAttachment(i) = ""
+            attachList(i) = ""
         Next
 
         log.DebugFormat("[TRACE] END : {0}", MethodBase.GetCurrentMethod().Name)
@@ -327,7 +344,7 @@ Public Class dlgAttachment
             Return
         End If
 
-        tf = glbAttachPATH & "\"
+        tf = attachFolder
 
         fn = tf & lstAttachment.Items(lstAttachment.SelectedIndex)
         ' The list is not checked against the folder when loaded, so a missing stored file is
