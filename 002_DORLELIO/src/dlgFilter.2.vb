@@ -6,7 +6,7 @@ Imports log4net
 Partial Public Class dlgFilter
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly log As ILog
+    Private Shared ReadOnly log As ILog = LogManager.GetLogger(System.Reflection.MethodBase.GetCurrentMethod().DeclaringType)
 
 #Region "Object Event"
 

@@ -99,6 +99,8 @@ Public Class dlgReportViewer
         If p_preview = False Then
             ' Print and PDF modes work without showing the dialog.
             Me.Visible = False
+            ' Mono's modal loop does not end when the dialog is hidden, so it is closed once this run is done.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End If
 
         'レポートオブジェクトが存在する場合

@@ -112,8 +112,8 @@ Partial Public Class dlgRunHReport
                     log.WarnFormat("[MESSAGE] {0}", glbMSG)
                     gclsMessageBox.Show(glbMSG, glbAppInfo.TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error, CType(-1, MessageBoxDefaultButton))
                     ' Closing from Load does not stop Load by itself. The Return skips filling the
-                    ' combo box and the sheet.
-                    Me.Close()
+                    ' combo box and the sheet. The close is queued: closed (and disposed) inside Load, ShowDialog would go on with a disposed form.
+                    Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                     log.DebugFormat("[TRACE] Return {0} : {1}", 1, System.Reflection.MethodBase.GetCurrentMethod.Name)
                     Return
                 End If

@@ -241,7 +241,7 @@ Partial Public Class frmWorkRep
 			End If
 
 			'''20230118
-			cmnNextDueDate = dtptWorkDate_RM.Text
+			cmnNextDueDate = convStrDate2(dtptWorkDate_RM.Text)
 
 			txtFileNo_RM.Text = DECODE_Str(rsNavi.Item("FILE_NO"), 0)
 			txtFileNo_TR.Text = txtFileNo_RM.Text

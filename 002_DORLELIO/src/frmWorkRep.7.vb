@@ -351,7 +351,7 @@ Partial Public Class frmWorkRep
                     txtPresumedCause_TR.ReadOnly = True
 
                     ' The next due date is unlocked only when its text already parses as a date.
-                    If IsDate(dtptNextDueDate_TR.Text) Then
+                    If IsDate(convStrDate(dtptNextDueDate_TR.Text)) Then
 
                         dtpNextDueDate_TR.Enabled = True
                         dtptNextDueDate_TR.ReadOnly = False
@@ -367,7 +367,7 @@ Partial Public Class frmWorkRep
                     cmbNKWR_TR.Enabled = False
 
                     ' Once a post date has been entered it is locked.
-                    If IsDate(dtptPostDate_PS.Text) Then
+                    If IsDate(convStrDate(dtptPostDate_PS.Text)) Then
                         dtpPostDate_PS.Enabled = False
                         dtptPostDate_PS.ReadOnly = True
                     End If
@@ -629,8 +629,8 @@ Partial Public Class frmWorkRep
         ' due date and run hours are not touched.
         Dim nextDueDate As New DateTime(1900, 1, 1)     'Nothing
         Dim totalRunH As Int64 = 0
-        ' CDate reads the work-date cell text, which SetTRHistoryDate wrote in the display format.
-        recalcNextDueDateandTotalRunH(CDate(sht.Cells(0, EnumTRHistory.SBS_WORKDATE).Text), nextDueDate, totalRunH)
+        ' The work-date cell text is in the display format that SetTRHistoryDate wrote.
+        recalcNextDueDateandTotalRunH(convStrDate2(sht.Cells(0, EnumTRHistory.SBS_WORKDATE).Text), nextDueDate, totalRunH)
 
         If nextDueDate.CompareTo(New DateTime(1900, 1, 1)) <> 0 Then   'Nothing
 

@@ -673,7 +673,7 @@ Partial Public Class frmWorkRep
                 '不具合の直接的原因と推定される事項
                 txtPresumedCause_TR.ReadOnly = False
                 'N/R Next Repair Date
-                If (IsDate(dtptNextDueDate_TR.Text) = True) Then
+                If (IsDate(convStrDate(dtptNextDueDate_TR.Text)) = True) Then
                     dtpNextDueDate_TR.Enabled = True
                     dtptNextDueDate_TR.ReadOnly = False
                 End If
@@ -819,7 +819,7 @@ Partial Public Class frmWorkRep
                         '不具合の直接的原因と推定される事項
                         txtPresumedCause_TR.ReadOnly = False
                         'N/R Next Repair Date
-                        If (IsDate(dtptNextDueDate_TR.Text) = True) Then
+                        If (IsDate(convStrDate(dtptNextDueDate_TR.Text)) = True) Then
                             dtpNextDueDate_TR.Enabled = True
                             dtptNextDueDate_TR.ReadOnly = False
                         End If
@@ -835,7 +835,7 @@ Partial Public Class frmWorkRep
 
                         ''Postpone
                         'Post Date
-                        If (IsDate(dtptPostDate_PS.Text) = True) Then
+                        If (IsDate(convStrDate(dtptPostDate_PS.Text)) = True) Then
                             dtpPostDate_PS.Enabled = True
                             dtptPostDate_PS.ReadOnly = False
                         End If

@@ -228,7 +228,7 @@ Partial Public Class frmWorkRep
         ' Masked text boxes are recognised by "dtpt" in their name and parsed from their text; any
         ' other control is read through its Value as a DateTimePicker.
         If InStr(pObj.Name, "dtpt") > 0 Then
-            If Not IsDate(pObj.Text) Then
+            If Not IsDate(convStrDate(pObj.Text)) Then
                 glbMSG = setIfLangText("Please input the date correctly.", "日付を正しく入力してください。")
                 log.WarnFormat("[MESSAGE] {0}", glbMSG)
                 gclsMessageBox.Show(glbMSG, glbAppInfo.TITLE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, CType(-1, MessageBoxDefaultButton))

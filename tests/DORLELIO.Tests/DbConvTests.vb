@@ -108,7 +108,7 @@ Public Class DbConvTests
         With DBConvDORLELIO.mdlCommonTable.glbAppInfo
             .MYSQL_DS = "127.0.0.1" : .MYSQL_UID = "dorlelio" : .MYSQL_PWD = "dorlelio"
         End With
-        For Each p In {New String() {"ADMAX_DB", "admax_db"}, {"dorlelio_db", "dorlelio_db"}, {"mysql", "mysql"}}
+        For Each p As String() In {New String() {"ADMAX_DB", "admax_db"}, New String() {"dorlelio_db", "dorlelio_db"}, New String() {"information_schema", "information_schema"}}
             Using cn As New MySqlConnection(DBConvDORLELIO.mdlDBCtl.setStrConn(p(0), 1))
                 cn.Open()
                 Check.AreEqual(p(1), CStr(New MySqlCommand("SELECT DATABASE()", cn).ExecuteScalar()), "database for " & p(0))

@@ -29,7 +29,7 @@ Public Module TestEnv
         Dim dir As String = Path.Combine(Path.GetTempPath(), "dorlelio-test-" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(dir)
         Dim ini As String = File.ReadAllText(Path.Combine(Root, "002_DORLELIO", "PMSC.ini"))
-        ini = Text.RegularExpressions.Regex.Replace(ini, "(?m)^MODE=0\r?$", "MODE=" & mode, Text.RegularExpressions.RegexOptions.None)
+        ini = New Text.RegularExpressions.Regex("(?m)^MODE=0\r?$").Replace(ini, "MODE=" & mode, 1)
         ini = Text.RegularExpressions.Regex.Replace(ini, "(?m)^USER=admin\r?$", "USER=" & user)
         ini = Text.RegularExpressions.Regex.Replace(ini, "(?m)^PASS=admin\r?$", "PASS=" & If(pass, user))
         File.WriteAllText(Path.Combine(dir, "PMSC.ini"), ini)

@@ -2,6 +2,7 @@
 Public Class WorkReportTests
     ' frmMain on the Short Term Plan with its rows filled (row 0: E1010000/002, 6-monthly fuel valve job).
     Private Shared Sub OpenSTP(Optional ByVal user As String = "admin")
+        Forms.frmMain = Nothing
         Check.IsTrue(TestEnv.Start(0, user), "start")
         Forms.frmGuide.Show()
         Forms.frmGuide.btnClose.PerformClick()
@@ -30,10 +31,228 @@ Public Class WorkReportTests
                                     f.txtShipsComment_RM.Text = "valves cleaned"
                                     f.btnSave.PerformClick()
                                 End Sub)
-        Console.WriteLine(String.Join(" / ", TestEnv.Messages))
         Check.AreEqual(DialogResult.OK, res, "saved and closed")
         Check.AreEqual(1L, CLng(TestEnv.Scalar("SELECT COUNT(*) FROM M_REPORT WHERE EQUIP_CODE='E1010000' AND ITEM_CODE='002' AND SHIP_ID=1 AND REPORT_TYPE='R' AND SHIPS_COMMENT='valves cleaned' AND WORK_DATE='" & wk.ToString("yyyy-MM-dd") & "'")), "M_REPORT row")
         Check.AreEqual(wk, CDate(TestEnv.Scalar("SELECT LAST_DATE_S FROM M_PLAN WHERE SHIP_ID=1 AND EQUIP_CODE='E1010000' AND ITEM_CODE='002'")).Date, "last done")
         Check.AreEqual(wk.AddMonths(6), CDate(TestEnv.Scalar("SELECT DUE_DATE_S FROM M_PLAN WHERE SHIP_ID=1 AND EQUIP_CODE='E1010000' AND ITEM_CODE='002'")).Date, "next due")
+    End Sub
+
+    Private Shared Sub Raise(ByVal target As Object, ByVal handler As String, ByVal sender As Object, ByVal e As EventArgs)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {sender, e})
+    End Sub
+
+    <Test> Public Sub FutureWorkDateIsRefused()
+        OpenSTP()
+        Dim cancelled As Boolean = False
+        Dim res = OpenReport(0, Sub(f)
+                                    f.dtptWorkDate_RM.Text = convDateStr(Today.AddDays(3))
+                                    Dim e As New ComponentModel.CancelEventArgs
+                                    Raise(f, "dtptWorkDate_Validating", f.dtptWorkDate_RM, e)
+                                    cancelled = e.Cancel
+                                    f.btnCancel.PerformClick()
+                                End Sub)
+        Check.IsTrue(cancelled, "validation cancelled")
+        Check.IsTrue(TestEnv.Messages.Any(Function(m) m.StartsWith("Future date can't be entered.")), "user told")
+        Check.AreEqual(DialogResult.Abort, res, "cancelled report")
+        Check.AreEqual(1L, CLng(TestEnv.Scalar("SELECT COUNT(*) FROM M_REPORT WHERE SHIP_ID=1 AND EQUIP_CODE='E1010000' AND ITEM_CODE='002'")), "only the seed's report")
+    End Sub
+
+    <Test> Public Sub FreeReportNeedsANameThenSaves()
+        OpenSTP()
+        Dim firstTry As Boolean = True
+        Dim res = OpenReport(1, Sub(f)
+                                    Check.AreEqual("F00", f.txtlItemCode_RM.Text, "free item")
+                                    f.btnSave.PerformClick()
+                                    firstTry = f.Visible
+                                    f.txtlItem_RM.Text = "Bilge pump overhaul"
+                                    f.btnSave.PerformClick()
+                                End Sub)
+        Check.IsTrue(firstTry, "form stays open without an item name")
+        Check.IsTrue(TestEnv.Messages.Contains("Item name is not input."), "user told")
+        Check.AreEqual(DialogResult.OK, res, "saved")
+        Check.AreEqual(1L, CLng(TestEnv.Scalar("SELECT COUNT(*) FROM M_REPORT WHERE SHIP_ID=1 AND ITEM_CODE='F00' AND REPORT_TYPE='FR' AND FREE_NAME='Bilge pump overhaul'")), "free report row")
+    End Sub
+
+    <Test> Public Sub TroubleReportHistoryGetsANewEntryAfterTheOfficeAnswers()
+        OpenSTP()
+        TestEnv.Exec("UPDATE M_OPTION SET OPTION_FLAG17=1", "admax_db")
+        Dim res = OpenReport(0, Sub(f)
+                                    f.optTrouble.Checked = True
+                                    f.btnSave.PerformClick()
+                                End Sub)
+        Check.AreEqual(DialogResult.OK, res, "saved")
+        Dim id As Long = CLng(TestEnv.Scalar("SELECT MAX(REPORT_ID) FROM M_REPORT WHERE SHIP_ID=1 AND EQUIP_CODE='E1010000' AND ITEM_CODE='002' AND REPORT_TYPE='T'"))
+        Dim json As String = CStr(TestEnv.Scalar("SELECT TR_HISTORY FROM M_REPORT WHERE REPORT_ID=" & id))
+        Dim trh As New TRHManager
+        trh.FromJson(json)
+        Check.AreEqual(1, trh.GetHistoryCount(), "first history entry")
+        ' The head office answers the entry; a modify from the work history then opens a new one.
+        TestEnv.Exec("UPDATE M_REPORT SET TR_HISTORY=REPLACE(TR_HISTORY, '""hqs_input_date"":""""', '""hqs_input_date"":""2026/12/01""') WHERE REPORT_ID=" & id)
+        Forms.frmMain.Show()
+        Forms.frmMain.tabMain.SelectedIndex = 3
+        setWorkHistory()
+        With Forms.frmMain.sprWH.Sheets(0)
+            For r = 0 To .RowCount - 1
+                If CLng(.GetValue(r, WH_COL.REPORT_ID)) = id Then .ActiveRowIndex = r
+            Next
+        End With
+        TestEnv.Messages.Clear()
+        TestEnv.OnDialogs(Sub(f)
+                              CType(f, frmWorkRep).btnSave.PerformClick()
+                              CType(f, frmWorkRep).btnClose.PerformClick()
+                          End Sub)
+        Forms.frmMain.btnModify_WH.PerformClick()
+        Forms.frmMain.Hide()
+        Check.IsTrue(TestEnv.Messages.Any(Function(m) m.StartsWith("The head office has answered")), "user asked")
+        trh = New TRHManager
+        trh.FromJson(CStr(TestEnv.Scalar("SELECT TR_HISTORY FROM M_REPORT WHERE REPORT_ID=" & id)))
+        Check.AreEqual(2, trh.GetHistoryCount(), "new history entry")
+    End Sub
+
+    <Test> Public Sub ApproverApprovesAReport()
+        OpenSTP("approver")
+        Forms.frmMain.tabMain.SelectedIndex = 3
+        setWorkHistory()
+        Forms.frmMain.sprWH.Sheets(0).ActiveRowIndex = 2
+        glbWorkRepOpenMode = E_OPENMODE.APPROVE
+        glbWorkReportType = 0
+        TestEnv.OnDialogs(Sub(f)
+                              Dim w = CType(f, frmWorkRep)
+                              Check.AreEqual("E2010000", w.txtlEquipCode_RM.Text, "report of the row")
+                              w.chkApprovedBy_RM.Checked = True
+                              w.btnNext.PerformClick()
+                              w.btnClose.PerformClick()
+                          End Sub)
+        Forms.frmWorkRep.ShowDialog()
+        Forms.frmMain.Hide()
+        Check.AreEqual("approver", CStr(TestEnv.Scalar("SELECT APPROVE_USER FROM M_REPORT WHERE REPORT_ID=2")), "approved by")
+        Check.IsTrue(CBool(TestEnv.Scalar("SELECT APPROVE_FLAG FROM M_REPORT WHERE REPORT_ID=2")), "approved")
+        ' An approved report is no longer opened for modify.
+        Forms.frmMain.Show()
+        Forms.frmMain.tabMain.SelectedIndex = 3
+        setWorkHistory()
+        Forms.frmMain.sprWH.Sheets(0).ActiveRowIndex = 2
+        Dim opened As Boolean = False
+        Dim guard = OnDialog(Function(x) TypeOf x Is frmWorkRep, Sub(f)
+                                                                   opened = True
+                                                                   f.Close()
+                                                               End Sub)
+        Forms.frmMain.btnModify_WH.PerformClick()
+        guard.Stop()
+        Forms.frmMain.Hide()
+        Check.IsTrue(Not opened, "not opened")
+        Check.IsTrue(TestEnv.Messages.Contains("The approved report cannot be modified."), "user told")
+    End Sub
+
+    <Test> Public Sub AttachmentIsCopiedAndListed()
+        OpenSTP()
+        Dim src As String = Path.Combine(Path.GetTempPath(), "valve-photo.txt")
+        File.WriteAllText(src, "photo")
+        File.Delete(Path.Combine(glbAttachPATH.Replace("\", "/"), "valve-photo.txt"))
+        Dim res = OpenReport(0, Sub(f)
+                                    OnDialog(Function(x) TypeOf x Is dlgAttachment,
+                                             Sub(d)
+                                                 OnDialog(Function(x) x.GetType().Namespace = "System.Windows.Forms", Sub(fd) PickFile(fd, src))
+                                                 CType(d, dlgAttachment).btnAdd.PerformClick()
+                                                 CType(d, dlgAttachment).btnClose.PerformClick()
+                                             End Sub)
+                                    f.btnAttachment_SBS_RM.PerformClick()
+                                    Check.IsTrue(f.chkAttach_SBS_RM.Checked, "attachment marked")
+                                    f.btnSave.PerformClick()
+                                End Sub)
+        Check.AreEqual(DialogResult.OK, res, "saved")
+        Check.IsTrue(File.Exists(Path.Combine(glbAttachPATH.Replace("\", "/"), "valve-photo.txt")), "copied into the attachment folder")
+        Check.AreEqual("valve-photo.txt,", CStr(TestEnv.Scalar("SELECT ATTACHMENT FROM M_REPORT WHERE SHIP_ID=1 AND EQUIP_CODE='E1010000' AND ITEM_CODE='002' ORDER BY REPORT_ID DESC LIMIT 1")), "listed")
+    End Sub
+
+    ' Hands the first shown modal form that matches to act (the nested dialogs of a dialog).
+    Friend Shared Function OnDialog(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form)) As Timer
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso match(x))
+                                If f Is Nothing Then Exit Sub
+                                tm.Stop() : tm.Dispose()
+                                act(f)
+                            End Sub
+        tm.Start()
+        Return tm
+    End Function
+
+    ' Mono's open-file dialog: the file name box (the empty combo) and its Open button.
+    Friend Shared Sub PickFile(ByVal fd As Form, ByVal file As String)
+        fd.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = file
+        fd.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+    End Sub
+
+End Class
+
+' Work procedures (frmWorkProc) on the Long Term Plan, opened by frmMain's LTP buttons.
+Public Class WorkProcTests
+    Private Shared Sub OpenLTP(ByVal row As Integer)
+        Forms.frmMain = Nothing
+        Check.IsTrue(TestEnv.Start(0, "admin"), "start")
+        TestEnv.Exec("UPDATE M_OPTION SET OPTION_FLAG7=1", "admax_db")
+        Forms.frmGuide.Show()
+        Forms.frmGuide.btnClose.PerformClick()
+        Application.DoEvents()
+        Forms.frmMain.tabMain.SelectedIndex = 1
+        setLTPTab()
+        Forms.frmMain.sprLTP.Sheets(0).ActiveRowIndex = row
+    End Sub
+
+    Private Shared Function Plan(ByVal col As String, ByVal item As String) As Object
+        Return TestEnv.Scalar("SELECT " & col & " FROM M_PLAN WHERE SHIP_ID=1 AND EQUIP_CODE='E1010000' AND ITEM_CODE='" & item & "'")
+    End Function
+
+    <Test> Public Sub ModifySavesThePlanRow()
+        OpenLTP(1)
+        TestEnv.OnDialogs(Sub(f)
+                              Dim w = CType(f, frmWorkProc)
+                              Check.AreEqual("Main engine fuel valve inspection", w.txtItemName.Text, "plan shown")
+                              Check.IsTrue(w.btnSave.Visible, "opened for modify")
+                              w.txtItemName.Text = "Fuel valve overhaul"
+                              w.txtInterval.Text = "4"
+                              w.btnSave.PerformClick()
+                              w.btnClose.PerformClick()
+                          End Sub)
+        Forms.frmMain.btnModify_LTP.PerformClick()
+        Forms.frmMain.Hide()
+        Check.AreEqual("Fuel valve overhaul", CStr(Plan("ITEM_NAME", "002")), "name saved")
+        Check.AreEqual(4, CInt(Plan("INTERV", "002")), "interval saved")
+        Check.AreEqual("M", CStr(Plan("APPLICATION_FLAG", "002")), "marked modified")
+    End Sub
+
+    <Test> Public Sub AppendRefusesReservedCodesThenAddsThePlan()
+        OpenLTP(1)
+        TestEnv.OnDialogs(Sub(d) CType(d, dlgSelectJobMode).btnOK.PerformClick(),
+                          Sub(f)
+                              Dim w = CType(f, frmWorkProc)
+                              w.txtItemCode.Text = "H05"
+                              w.txtItemName.Text = "Fuel pump check"
+                              w.btnSave.PerformClick()
+                              w.txtItemCode.Text = "003"
+                              w.btnSave.PerformClick()
+                              w.btnClose.PerformClick()
+                          End Sub)
+        Forms.frmMain.btnAppend_LTP.PerformClick()
+        Forms.frmMain.Hide()
+        Check.IsTrue(TestEnv.Messages.Any(Function(m) m.Contains("reserved for HQ job")), "H code refused")
+        Check.IsTrue(Plan("ITEM_NAME", "H05") Is Nothing, "no H05 row")
+        Check.AreEqual("Fuel pump check", CStr(Plan("ITEM_NAME", "003")), "plan added")
+        Check.AreEqual("A", CStr(Plan("APPLICATION_FLAG", "003")), "marked added")
+    End Sub
+
+    <Test> Public Sub DeleteMarksThePlanAndSecondDeleteRestoresIt()
+        OpenLTP(1)
+        TestEnv.OnDialogs(Sub(f)
+                              Dim w = CType(f, frmWorkProc)
+                              w.btnDelete.PerformClick()
+                              Check.AreEqual("D", CStr(Plan("APPLICATION_FLAG", "002")), "marked deleted")
+                              w.btnDelete.PerformClick()
+                              w.btnClose.PerformClick()
+                          End Sub)
+        Forms.frmMain.btnWP_LTP.PerformClick()
+        Forms.frmMain.Hide()
+        Check.AreEqual("", CStr(Plan("APPLICATION_FLAG", "002")), "restored")
     End Sub
 End Class
