@@ -51,7 +51,7 @@ Partial Class dlgPlanUpdate1
         Me.lblGuide.Name = "lblGuide"
         Me.lblGuide.Size = New System.Drawing.Size(327, 75)
         Me.lblGuide.TabIndex = 0
-        Me.lblGuide.Text = "If [OK] is selected, the original plan is updated and the figures below" & vbCrLf & "are fixed; they can no longer be changed. If work reports are missing," & vbCrLf & "select [Cancel] and enter them first."
+        Me.lblGuide.Text = resources.GetString("lblGuide.Text")
         '
         'lblStatusOn
         '

@@ -219,6 +219,17 @@ Public Class TabTests
         CloseMain()
     End Sub
 
+    <Test> Public Sub HeadOfficeConfirmsTheShipsReports()
+        Dim m = OpenMain(1, "admin")
+        m.btnCfmWR_HQS.PerformClick()          ' HQS menu: confirm -> WH tab in confirm mode
+        Application.DoEvents()
+        Dim sv = m.sprWH.Sheets(0)
+        Check.IsTrue(m.btnQuit_WH.Visible AndAlso CBool(sv.GetValue(FindRow(sv, 2, "E1010000", "002"), 0)), "confirm mode, column 0 = confirmed")
+        ClickCell(m.sprWH, FindRow(sv, 2, "E2010000", "001"), 0)
+        Check.AreEqual("1admin0", CStr(TestEnv.Scalar("SELECT CONCAT(CONFIRM_FLAG,CONFIRM_USER,APPROVE_FLAG) FROM M_REPORT WHERE SHIP_ID=1 AND EQUIP_CODE='E2010000'")), "confirmed, approval untouched")
+        CloseMain()
+    End Sub
+
     ' Types into the cell's editor; pressing a button takes the focus from the grid, which ends the edit first.
     Private Shared Sub TypeAndPress(ByVal m As frmMain, ByVal text As String, ByVal btn As Button)
         If text IsNot Nothing Then

@@ -34,6 +34,9 @@ Public Module TestEnv
         ini = Text.RegularExpressions.Regex.Replace(ini, "(?m)^PASS=admin\r?$", "PASS=" & If(pass, user))
         File.WriteAllText(Path.Combine(dir, "PMSC.ini"), ini)
         Messages.Clear() : Answers.Clear()
+        ' A fresh main window and its state, as in a new process.
+        Forms.frmMain = Nothing
+        glbBrinkMode = 0 : glbTimerCnt = 0 : glbTabChangeAction = 0 : glbLTP_UP = 0
         gclsMessageBox = New TestMessageBox
         Return mdlSubMain.initApp(dir)
     End Function
