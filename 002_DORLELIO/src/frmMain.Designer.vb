@@ -1156,6 +1156,8 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 7).Value = "Cat."
             .ColumnHeader.Cells.Get(0, 7).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Cat."}
             .Columns.Get(0).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(0).Locked = True
+            .Columns.Get(1).Locked = True
             .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(12).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(13).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
@@ -1249,6 +1251,7 @@ Partial Class frmMain
             .ColumnHeader.Cells.Get(0, 7).Value = "Cat."
             .ColumnHeader.Cells.Get(0, 7).CellType = New FarPoint.Win.Spread.CellType.ButtonCellType With {.Text = "Cat."}
             .Columns.Get(0).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(0).Locked = True
             .Columns.Get(4).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
