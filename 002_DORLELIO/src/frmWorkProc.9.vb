@@ -14,7 +14,7 @@ Partial Public Class frmWorkProc
         cnn = openDatabase(glbCNN_SYSDB)
         Call setCommandObj(cmd, cnn, "")
         sSQL = "SELECT EQUIP_CODE, EQUIP_NAME FROM M_EQUIPMENT "
-        sSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
+        sSQL &= "WHERE COMPANY_ID=" & sqlParam(cmd, "COMPANY_ID", glbCompanyID) & " AND SHIP_ID=" & sqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID) & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
         sSQL &= "ORDER BY EQUIP_CODE;"
         If glbAppInfo.INIT_DEPT = 0 Then sSQL = Replace(sSQL, "='E'", "<>'E'")
         Call setCommandObj(cmd, Nothing, sSQL)
@@ -41,7 +41,8 @@ Partial Public Class frmWorkProc
         Else
             sSQL = "SELECT SMS_CODE, CONCAT(SMS_CODE, ' | ', SMS_CATEGORY) AS CLST FROM M_SMS "
         End If
-        sSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " ORDER BY SMS_CODE;"
+        cmd.Parameters.Clear()
+        sSQL &= "WHERE COMPANY_ID=" & sqlParam(cmd, "COMPANY_ID", glbCompanyID) & " ORDER BY SMS_CODE;"
         Call setCommandObj(cmd, Nothing, sSQL)
         Call subDispose(setDataAdapter(cmd, cmbDT2))
         If cmbDT2 Is Nothing Then cmbDT2 = New DataTable
@@ -78,7 +79,8 @@ Partial Public Class frmWorkProc
         cmbPIC.Items.Clear()
         cmbPIC.Items.Add("")
         cnn = openDatabase(glbCNN_SHPDB)
-        sSQL = "SELECT DISTINCT PIC_CODE FROM M_PIC WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " ORDER BY PIC_CODE;"
+        cmd.Parameters.Clear()
+        sSQL = "SELECT DISTINCT PIC_CODE FROM M_PIC WHERE COMPANY_ID=" & sqlParam(cmd, "COMPANY_ID", glbCompanyID) & " AND SHIP_ID=" & sqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID) & " ORDER BY PIC_CODE;"
         Call setCommandObj(cmd, cnn, sSQL)
         Dim rd As Object = setDataReader(cmd)
         Do While rd.Read
@@ -102,12 +104,15 @@ Partial Public Class frmWorkProc
         Call GetOrgCode(pEcode, pIcode, strE, strI)
         Dim cnn As Object = openDatabase(glbCNN_SHPDB)
         Dim cmd As Object = Nothing
-        Dim sSQL As String = "SELECT * FROM M_PLAN WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
-        sSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & " AND ITEM_CODE=" & tabSqlParam("ITEM_CODE") & ";"
+        Dim sSQL As String = "SELECT * FROM M_PLAN WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
+        sSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & ";"
         If glbAppInfo.INIT_DEPT = 0 Then sSQL = Replace(sSQL, "='E'", "<>'E'")
         Call setCommandObj(cmd, cnn, sSQL)
-        Call tabAddParam(cmd, "EQUIP_CODE", strE)
-        Call tabAddParam(cmd, "ITEM_CODE", strI)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+        Call addSqlParam(cmd, "EQUIP_CODE", strE)
+
+        Call addSqlParam(cmd, "ITEM_CODE", strI)
         Dim dt As DataTable = Nothing
         Call subDispose(setDataAdapter(cmd, dt))
         Call closeDatabase(cnn)

@@ -25,8 +25,8 @@ Partial Public Class frmWorkRep
                 If .ActiveRowIndex < 0 Then Return CanNextTRHistoryResult.CanNotCreate
                 Dim cn As Object = openDatabase(glbCNN_SHPDB)
                 Dim cmd As Object = Nothing
-                Call setCommandObj(cmd, cn, "SELECT TR_HISTORY FROM M_REPORT WHERE REPORT_ID=" & tabSqlParam("REPORT_ID") & ";")
-                Call tabAddParam(cmd, "REPORT_ID", CLng(Val(.GetValue(.ActiveRowIndex, WH_COL.REPORT_ID))))
+                Call setCommandObj(cmd, cn, "SELECT TR_HISTORY FROM M_REPORT WHERE REPORT_ID=" & sqlParamName("REPORT_ID") & ";")
+                Call addSqlParam(cmd, "REPORT_ID", CLng(Val(.GetValue(.ActiveRowIndex, WH_COL.REPORT_ID))))
                 trh.FromJson(DECODE_Str(cmd.ExecuteScalar, 0))
                 Call closeDatabase(cn)
                 Call subDispose(cmd)
@@ -180,12 +180,14 @@ Partial Public Class frmWorkRep
     Private Sub recalcNextDueDateandTotalRunH(ByVal pWkDate As Date, ByRef pNextDue As Date, ByRef pTotalRunH As Long)
         Dim cn As Object = openDatabase(glbCNN_SHPDB)
         Dim cmd As Object = Nothing
-        Dim strSQL As String = "SELECT * FROM M_PLAN WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
-        strSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & " AND ITEM_CODE=" & tabSqlParam("ITEM_CODE") & ";"
+        Dim strSQL As String = "SELECT * FROM M_PLAN WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
+        strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & ";"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         Call setCommandObj(cmd, cn, strSQL)
-        Call tabAddParam(cmd, "EQUIP_CODE", orgEquipCode)
-        Call tabAddParam(cmd, "ITEM_CODE", orgItemCode)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+        Call addSqlParam(cmd, "EQUIP_CODE", orgEquipCode)
+        Call addSqlParam(cmd, "ITEM_CODE", orgItemCode)
         Dim rd As Object = setDataReader(cmd)
         If rd.Read Then
             pNextDue = getNextDueDate(0, rd, convDate(pWkDate, 1))
@@ -200,16 +202,18 @@ Partial Public Class frmWorkRep
     Private Function chkAlreadyWorkDate(ByVal pDate As Date) As Boolean
         Dim cn As Object = openDatabase(glbCNN_SHPDB)
         Dim cmd As Object = Nothing
-        Dim strSQL As String = "SELECT COUNT(*) FROM M_REPORT WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
-        strSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & " AND ITEM_CODE=" & tabSqlParam("ITEM_CODE") & " AND REPORT_ID<>" & tabSqlParam("REPORT_ID") & " "
+        Dim strSQL As String = "SELECT COUNT(*) FROM M_REPORT WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " "
+        strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & " AND REPORT_ID<>" & sqlParamName("REPORT_ID") & " "
         strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
-        strSQL &= "AND WORK_DATE>=" & tabSqlParam("DATE_F") & " AND WORK_DATE<=" & tabSqlParam("DATE_T") & ";"
+        strSQL &= "AND WORK_DATE>=" & sqlParamName("DATE_F") & " AND WORK_DATE<=" & sqlParamName("DATE_T") & ";"
         Call setCommandObj(cmd, cn, strSQL)
-        Call tabAddParam(cmd, "EQUIP_CODE", orgEquipCode)
-        Call tabAddParam(cmd, "ITEM_CODE", orgItemCode)
-        Call tabAddParam(cmd, "REPORT_ID", m_ReportID)
-        Call tabAddParam(cmd, "DATE_F", convDate(pDate, 1))
-        Call tabAddParam(cmd, "DATE_T", convDate(pDate, 3))
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+        Call addSqlParam(cmd, "EQUIP_CODE", orgEquipCode)
+        Call addSqlParam(cmd, "ITEM_CODE", orgItemCode)
+        Call addSqlParam(cmd, "REPORT_ID", m_ReportID)
+        Call addSqlParam(cmd, "DATE_F", convDate(pDate, 1))
+        Call addSqlParam(cmd, "DATE_T", convDate(pDate, 3))
         Dim cnt As Long = CLng(NULLToZERO(cmd.ExecuteScalar))
         Call closeDatabase(cn)
         Call subDispose(cmd)
@@ -304,11 +308,13 @@ Partial Public Class frmWorkRep
         If cn Is Nothing Then Return ret
         If isExistsTable(cn, "CSMD_List") Then
             Dim cmd As Object = Nothing
-            Dim strSQL As String = "SELECT CSMD_List_ID FROM CSMD_List WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
-            strSQL &= "AND Maintenance_Code=" & tabSqlParam("MCODE") & ";"
+            Dim strSQL As String = "SELECT CSMD_List_ID FROM CSMD_List WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
+            strSQL &= "AND Maintenance_Code=" & sqlParamName("MCODE") & ";"
             If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
             Call setCommandObj(cmd, cn, strSQL)
-            Call tabAddParam(cmd, "MCODE", pEcode & pIcode)
+            Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+            Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+            Call addSqlParam(cmd, "MCODE", pEcode & pIcode)
             ret = DECODE_Str(cmd.ExecuteScalar, 0)
             Call subDispose(cmd)
         End If
@@ -339,15 +345,18 @@ Partial Public Class frmWorkRep
         strSQL &= "LEFT JOIN CODE_CONV ON CSMD_History.COMPANY_ID=CODE_CONV.COMPANY_ID AND CSMD_History.SHIP_ID=CODE_CONV.SHIP_ID "
         strSQL &= "AND CSMD_History.DEPT_CODE=CODE_CONV.DEPT_CODE AND CSMD_History.EQUIP_CODE=CODE_CONV.EQUIP_CODE "
         strSQL &= "AND CSMD_History." & key & "=CODE_CONV." & key & " "
-        strSQL &= "WHERE CSMD_List.COMPANY_ID=" & glbCompanyID & " AND CSMD_List.SHIP_ID=" & glbAppInfo.SHIP_ID & " AND CSMD_List.DEPT_CODE='E' "
-        strSQL &= "AND CSMD_List.Maintenance_Code=" & tabSqlParam("MCODE") & " AND Consumed_Date=" & tabSqlParam("CDATE") & " "
+        strSQL &= "WHERE CSMD_List.COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND CSMD_List.SHIP_ID=" & sqlParamName("SHIP_ID") & " AND CSMD_List.DEPT_CODE='E' "
+        strSQL &= "AND CSMD_List.Maintenance_Code=" & sqlParamName("MCODE") & " AND Consumed_Date=" & sqlParamName("CDATE") & " "
         strSQL &= "ORDER BY CSMD_History.EQUIP_CODE, CSMD_History." & key & ";"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
 
         Dim cmd As Object = Nothing
         Call setCommandObj(cmd, cn, strSQL)
-        Call tabAddParam(cmd, "MCODE", orgEquipCode & orgItemCode)
-        Call tabAddParam(cmd, "CDATE", convDate(dtpWorkDate_RM.Value, 1))
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+        Call addSqlParam(cmd, "MCODE", orgEquipCode & orgItemCode)
+
+        Call addSqlParam(cmd, "CDATE", convDate(dtpWorkDate_RM.Value, 1))
         Dim dt As DataTable = Nothing
         Call subDispose(setDataAdapter(cmd, dt))
         Call closeDatabase(cn)

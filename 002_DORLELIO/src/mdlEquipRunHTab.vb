@@ -66,21 +66,25 @@ Module mdlEquipRunHTab
         Dim bolSkip As Boolean = glbSkipEvnt
 
         strSQL = "SELECT * FROM M_EQUIPMENT "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
         strSQL &= "ORDER BY EQUIP_CODE;"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         cnS = openDatabase(glbCNN_SYSDB)
         Call setCommandObj(cmd, cnS, strSQL)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         Call subDispose(setDataAdapter(cmd, dtE))
         Call closeDatabase(cnS)
         If dtE Is Nothing Then dtE = New DataTable
 
         cnP = openDatabase(glbCNN_SHPDB)
         strSQL = "SELECT DISTINCT EQUIP_CODE FROM M_PLAN "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
         strSQL &= "AND UNIT='H' AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL);"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         Call setCommandObj(cmdP, cnP, strSQL)
+        Call addSqlParam(cmdP, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmdP, "SHIP_ID", glbAppInfo.SHIP_ID)
         Call subDispose(setDataAdapter(cmdP, dtH))
         If dtH Is Nothing Then dtH = New DataTable
         For Each dr As DataRow In dtH.Rows
@@ -89,10 +93,13 @@ Module mdlEquipRunHTab
 
         ' The latest work report per equipment (by work date) gives the total of column 10.
         strSQL = "SELECT EQUIP_CODE, TOTAL_RUN_HOURS_REP FROM M_REPORT "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " "
         strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) AND TOTAL_RUN_HOURS_REP>0 "
         strSQL &= "ORDER BY WORK_DATE, REPORT_ID;"
         Call setCommandObj(cmdP, Nothing, strSQL)
+        cmdP.Parameters.Clear()
+        Call addSqlParam(cmdP, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmdP, "SHIP_ID", glbAppInfo.SHIP_ID)
         Call subDispose(setDataAdapter(cmdP, dtR))
         Call closeDatabase(cnP)
         If dtR Is Nothing Then dtR = New DataTable
@@ -245,8 +252,8 @@ Module mdlEquipRunHTab
         Dim strSQL As String
 
         frmMain.sprERH.StopCellEditing()
-        strSet = "ACTUAL_RUN_HOURS=" & tabSqlParam("ACT") & ", TOTAL_RUN_HOURS=" & tabSqlParam("TOTAL") & ", "
-        strSet &= "EXPECTED_HOURS=" & tabSqlParam("EXP") & ", RUN_HOURS_UPDATE=" & tabSqlParam("UPD") & " "
+        strSet = "ACTUAL_RUN_HOURS=" & sqlParamName("ACT") & ", TOTAL_RUN_HOURS=" & sqlParamName("TOTAL") & ", "
+        strSet &= "EXPECTED_HOURS=" & sqlParamName("EXP") & ", RUN_HOURS_UPDATE=" & sqlParamName("UPD") & " "
 
         cnS = openDatabase(glbCNN_SYSDB)
         Call setCommandObj(cmdS, cnS, "")
@@ -261,18 +268,21 @@ Module mdlEquipRunHTab
                 For k As Integer = 0 To 1
                     Dim cmd As Object = IIf(k = 0, cmdS, cmdP)
                     strSQL = "UPDATE " & IIf(k = 0, "M_EQUIPMENT", "M_PLAN") & " SET " & strSet
-                    If k = 0 Then strSQL = Replace(strSQL, "RUN_HOURS_UPDATE=", "RUN_RATE=" & tabSqlParam("RATE") & ", RUN_HOURS_UPDATE=")
-                    strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
-                    strSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & ";"
+                    If k = 0 Then strSQL = Replace(strSQL, "RUN_HOURS_UPDATE=", "RUN_RATE=" & sqlParamName("RATE") & ", RUN_HOURS_UPDATE=")
+                    strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
+                    strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & ";"
                     If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
                     cmd.Parameters.Clear()
                     Call setCommandObj(cmd, Nothing, strSQL)
-                    tabAddParam(cmd, "ACT", NULLToZERO(sv.GetValue(r, 2)))
-                    tabAddParam(cmd, "TOTAL", NULLToZERO(sv.GetValue(r, 3)))
-                    tabAddParam(cmd, "EXP", dblExp)
-                    If k = 0 Then tabAddParam(cmd, "RATE", NULLToZERO(sv.GetValue(r, 2)) <> 0)
-                    tabAddParam(cmd, "UPD", dteUpd)
-                    tabAddParam(cmd, "EQUIP_CODE", CStr(sv.GetValue(r, ERH_C_ORG)))
+                    addSqlParam(cmd, "ACT", NULLToZERO(sv.GetValue(r, 2)))
+                    addSqlParam(cmd, "TOTAL", NULLToZERO(sv.GetValue(r, 3)))
+                    addSqlParam(cmd, "EXP", dblExp)
+                    If k = 0 Then addSqlParam(cmd, "RATE", NULLToZERO(sv.GetValue(r, 2)) <> 0)
+                    addSqlParam(cmd, "UPD", dteUpd)
+                    addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+                    addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+
+                    addSqlParam(cmd, "EQUIP_CODE", CStr(sv.GetValue(r, ERH_C_ORG)))
                     log.InfoFormat("[DB] {0}", strSQL)
                     cmd.ExecuteNonQuery()
                 Next

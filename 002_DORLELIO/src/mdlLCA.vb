@@ -32,13 +32,16 @@ Module mdlLCA
         Dim strSQL As String
 
         strSQL = "SELECT EQUIP_CODE, ITEM_CODE, ITEM_NAME, INTERV, UNIT, LAST_DATE_S, DUE_DATE_S, TOTAL_RUN_HOURS FROM M_PLAN "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
         strSQL &= "AND ITEM_CODE<>'F00' AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
         strSQL &= "ORDER BY EQUIP_CODE, ITEM_CODE;"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         cn = openDatabase(glbCNN_SHPDB)
         Call setCommandObj(cmd, cn, strSQL)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         Call subDispose(setDataAdapter(cmd, dt))
+
         Call closeDatabase(cn)
         If dt Is Nothing Then dt = New DataTable
 

@@ -20,20 +20,6 @@ Partial Module mdlLTPTab
         Dim C_SMS_CODE_Exists As Boolean
     End Structure
 
-    ''' <summary>SQL placeholder: "?" for OLEDB (bound by order), "@name" for MySQL.</summary>
-    Friend Function tabSqlParam(ByVal pName As String) As String
-        If glbAppInfo.DB_TYPE = 0 Then Return "?"
-        Return "@" & pName
-    End Function
-
-    ''' <summary>Adds a parameter to the command; call in the order the placeholders appear.</summary>
-    Friend Sub tabAddParam(ByVal pCommand As Object, ByVal pName As String, ByVal pValue As Object)
-        Dim mParam As Object = pCommand.CreateParameter()
-        mParam.ParameterName = "@" & pName
-        mParam.Value = IIf(pValue Is Nothing, DBNull.Value, pValue)
-        pCommand.Parameters.Add(mParam)
-    End Sub
-
     ''' <summary>DateAdd with a VB interval string ("h","d","ww","m"); an empty class returns the date.</summary>
     Public Function DateAdd2(ByVal p_Class As String, ByVal p_Num As Double, ByVal p_Date As Date) As Date
         If Trim(p_Class) = "" Then Return p_Date
@@ -65,17 +51,19 @@ Partial Module mdlLTPTab
         Dim bolCritical As Boolean
 
         strSQL = "SELECT EQUIP_CODE, ITEM_CODE, SMS_CODE, DUE_DATE_S, APPLICATION_FLAG FROM M_PLAN "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
         strSQL &= "AND ITEM_CODE<>'F00' AND (EXT_JOB_TYPE IS NULL OR EXT_JOB_TYPE='') "
-        If p_ECode <> "" Then strSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & " "
-        If p_ICode <> "" Then strSQL &= "AND ITEM_CODE=" & tabSqlParam("ITEM_CODE") & " "
+        If p_ECode <> "" Then strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " "
+        If p_ICode <> "" Then strSQL &= "AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & " "
         strSQL &= "ORDER BY EQUIP_CODE, ITEM_CODE;"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
 
         Call setCommandObj(cmd, p_conn, strSQL)
         If p_tran IsNot Nothing Then cmd.Transaction = p_tran
-        If p_ECode <> "" Then tabAddParam(cmd, "EQUIP_CODE", p_ECode)
-        If p_ICode <> "" Then tabAddParam(cmd, "ITEM_CODE", p_ICode)
+        addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+        If p_ECode <> "" Then addSqlParam(cmd, "EQUIP_CODE", p_ECode)
+        If p_ICode <> "" Then addSqlParam(cmd, "ITEM_CODE", p_ICode)
         da = setDataAdapter(cmd, dt)
 
         If dt Is Nothing Then dt = New DataTable
@@ -120,14 +108,17 @@ Partial Module mdlLTPTab
         Dim strSQL As String
 
         strSQL = "SELECT EQUIP_CODE, ITEM_CODE FROM M_PLAN "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
         strSQL &= "AND ITEM_CODE<>'F00' AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
         strSQL &= "ORDER BY EQUIP_CODE, ITEM_CODE;"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
 
         cnn = openDatabase(glbCNN_SHPDB)
         Call setCommandObj(cmd, cnn, strSQL)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         da = setDataAdapter(cmd, dt)
+
         Call closeDatabase(cnn)
         If dt Is Nothing Then dt = New DataTable
 

@@ -38,10 +38,12 @@ Module mdlNoticeTab
 
         cn = openDatabase(glbCNN_SHPDB)
         strSQL = "SELECT UPDATE_DATE FROM T_LTP_IMP_EXP_HISTORY "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
         strSQL &= "ORDER BY UPDATE_DATE DESC;"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         Call setCommandObj(cmd, cn, strSQL)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         rd = setDataReader(cmd)
         frmMain.lblUpdatedOn_Notice.Text = ""
         If rd.Read AndAlso Not IsDBNull(rd("UPDATE_DATE")) Then
@@ -52,13 +54,16 @@ Module mdlNoticeTab
 
         strSQL = "SELECT M_PLAN.* FROM M_PLAN "
         strSQL &= "LEFT JOIN M_CODE_CONV ON (M_PLAN.COMPANY_ID = M_CODE_CONV.COMPANY_ID) AND (M_PLAN.SHIP_ID = M_CODE_CONV.SHIP_ID) AND (M_PLAN.DEPT_CODE = M_CODE_CONV.DEPT_CODE) AND (M_PLAN.EQUIP_CODE = M_CODE_CONV.EQUIP_CODE) AND (M_PLAN.ITEM_CODE = M_CODE_CONV.ITEM_CODE) "
-        strSQL &= "WHERE M_PLAN.COMPANY_ID=" & glbCompanyID & " AND M_PLAN.SHIP_ID=" & glbAppInfo.SHIP_ID & " AND M_PLAN.DEPT_CODE='E' "
+        strSQL &= "WHERE M_PLAN.COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND M_PLAN.SHIP_ID=" & sqlParamName("SHIP_ID") & " AND M_PLAN.DEPT_CODE='E' "
         strSQL &= "AND M_PLAN.ITEM_CODE<>'F00' AND (M_PLAN.APPLICATION_FLAG<>'D' OR M_PLAN.APPLICATION_FLAG IS NULL) "
         strSQL &= "AND (M_PLAN.NOTICE_FLAG='N' OR M_PLAN.NOTICE_FLAG='A') "
         If glbFilter.Enable = True Then strSQL &= "AND " & glbFilter.StrWhere & " "
         strSQL &= "ORDER BY M_PLAN.EQUIP_CODE, M_PLAN.ITEM_CODE;"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "M_PLAN.DEPT_CODE='E'", "M_PLAN.DEPT_CODE<>'E'")
         Call setCommandObj(cmd, Nothing, strSQL)
+        cmd.Parameters.Clear()
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         Call subDispose(setDataAdapter(cmd, dt))
         Call closeDatabase(cn)
 
@@ -130,15 +135,18 @@ Module mdlNoticeTab
         Dim strSQL As String
 
         Call GetOrgCode(CStr(sv.GetValue(p_Row, 1)), CStr(sv.GetValue(p_Row, 2)), strE, strI)
-        strSQL = "UPDATE M_PLAN SET NOTICE_FLAG=" & tabSqlParam("FLAG") & " "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
-        strSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & " AND ITEM_CODE=" & tabSqlParam("ITEM_CODE") & ";"
+        strSQL = "UPDATE M_PLAN SET NOTICE_FLAG=" & sqlParamName("FLAG") & " "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
+        strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & ";"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         cn = openDatabase(glbCNN_SHPDB)
         Call setCommandObj(cmd, cn, strSQL)
-        tabAddParam(cmd, "FLAG", IIf(bolAck, "A", "N"))
-        tabAddParam(cmd, "EQUIP_CODE", strE)
-        tabAddParam(cmd, "ITEM_CODE", strI)
+        addSqlParam(cmd, "FLAG", IIf(bolAck, "A", "N"))
+        addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+
+        addSqlParam(cmd, "EQUIP_CODE", strE)
+        addSqlParam(cmd, "ITEM_CODE", strI)
         log.InfoFormat("[DB] {0}", strSQL)
         cmd.ExecuteNonQuery()
         Call closeDatabase(cn)

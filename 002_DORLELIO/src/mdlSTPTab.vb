@@ -60,10 +60,12 @@ Module mdlSTPTab
     Private Sub getSTPPeriod(ByVal p_cmd As Object)
         Dim rd As Object
         Dim strSQL As String = "SELECT PERIOD_FROM, PERIOD_TO FROM M_PERIOD "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E';"
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E';"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         Call setCommandObj(p_cmd, Nothing, strSQL)
         p_cmd.Parameters.Clear()
+        addSqlParam(p_cmd, "COMPANY_ID", glbCompanyID)
+        addSqlParam(p_cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         m_PeriodFrom = DateSerial(Year(Today), Month(Today), 1)
         m_PeriodTo = DateAdd(DateInterval.Day, -1, DateAdd(DateInterval.Month, 1, m_PeriodFrom))
         rd = setDataReader(p_cmd)
@@ -94,22 +96,24 @@ Module mdlSTPTab
 
         strSQL = "SELECT M_PLAN.* FROM M_PLAN "
         strSQL &= "LEFT JOIN M_CODE_CONV ON (M_PLAN.COMPANY_ID = M_CODE_CONV.COMPANY_ID) AND (M_PLAN.SHIP_ID = M_CODE_CONV.SHIP_ID) AND (M_PLAN.DEPT_CODE = M_CODE_CONV.DEPT_CODE) AND (M_PLAN.EQUIP_CODE = M_CODE_CONV.EQUIP_CODE) AND (M_PLAN.ITEM_CODE = M_CODE_CONV.ITEM_CODE) "
-        strSQL &= "WHERE M_PLAN.COMPANY_ID=" & glbCompanyID & " AND M_PLAN.SHIP_ID=" & glbAppInfo.SHIP_ID & " AND M_PLAN.DEPT_CODE='E' "
+        strSQL &= "WHERE M_PLAN.COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND M_PLAN.SHIP_ID=" & sqlParamName("SHIP_ID") & " AND M_PLAN.DEPT_CODE='E' "
         strSQL &= "AND M_PLAN.ITEM_CODE<>'F00' AND (M_PLAN.APPLICATION_FLAG<>'D' OR M_PLAN.APPLICATION_FLAG IS NULL) "
         cmd.Parameters.Clear()
+        addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         With frmMain
             If .OptOverDue_STP.Checked Then
-                strSQL &= "AND M_PLAN.DUE_DATE_S>" & tabSqlParam("NODATE") & " AND M_PLAN.DUE_DATE_S<" & tabSqlParam("TODAY") & " "
-                tabAddParam(cmd, "NODATE", #1/1/1900 11:59:59 PM#)
-                tabAddParam(cmd, "TODAY", Today)
+                strSQL &= "AND M_PLAN.DUE_DATE_S>" & sqlParamName("NODATE") & " AND M_PLAN.DUE_DATE_S<" & sqlParamName("TODAY") & " "
+                addSqlParam(cmd, "NODATE", #1/1/1900 11:59:59 PM#)
+                addSqlParam(cmd, "TODAY", Today)
             ElseIf .optManthlyPlan_STP.Checked Then
-                strSQL &= "AND M_PLAN.DUE_DATE_S BETWEEN " & tabSqlParam("PFROM") & " AND " & tabSqlParam("PTO") & " "
-                tabAddParam(cmd, "PFROM", m_PeriodFrom)
-                tabAddParam(cmd, "PTO", convDate(m_PeriodTo, 3))
+                strSQL &= "AND M_PLAN.DUE_DATE_S BETWEEN " & sqlParamName("PFROM") & " AND " & sqlParamName("PTO") & " "
+                addSqlParam(cmd, "PFROM", m_PeriodFrom)
+                addSqlParam(cmd, "PTO", convDate(m_PeriodTo, 3))
             ElseIf .optOutStanding_STP.Checked Then
-                strSQL &= "AND M_PLAN.DUE_DATE_S>" & tabSqlParam("NODATE") & " AND M_PLAN.DUE_DATE_S<=" & tabSqlParam("PTO") & " "
-                tabAddParam(cmd, "NODATE", #1/1/1900 11:59:59 PM#)
-                tabAddParam(cmd, "PTO", convDate(m_PeriodTo, 3))
+                strSQL &= "AND M_PLAN.DUE_DATE_S>" & sqlParamName("NODATE") & " AND M_PLAN.DUE_DATE_S<=" & sqlParamName("PTO") & " "
+                addSqlParam(cmd, "NODATE", #1/1/1900 11:59:59 PM#)
+                addSqlParam(cmd, "PTO", convDate(m_PeriodTo, 3))
             ElseIf .optPostpone_STP.Checked Then
                 strSQL &= "AND EXISTS (SELECT R.REPORT_ID FROM M_REPORT AS R WHERE R.COMPANY_ID=M_PLAN.COMPANY_ID AND R.SHIP_ID=M_PLAN.SHIP_ID "
                 strSQL &= "AND R.EQUIP_CODE=M_PLAN.EQUIP_CODE AND R.ITEM_CODE=M_PLAN.ITEM_CODE AND R.REPORT_TYPE='P' "
@@ -186,13 +190,15 @@ Module mdlSTPTab
     Private Function getPostponeTable(ByVal p_cmd As Object, ByVal p_ECode As String, ByVal p_ICode As String) As DataTable
         Dim dtP As DataTable = Nothing
         Dim strSQL As String = "SELECT EQUIP_CODE, ITEM_CODE, DUE_DATE FROM M_REPORT "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND REPORT_TYPE='P' "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND REPORT_TYPE='P' "
         strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
         p_cmd.Parameters.Clear()
+        addSqlParam(p_cmd, "COMPANY_ID", glbCompanyID)
+        addSqlParam(p_cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         If p_ECode <> "" Then
-            strSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & " AND ITEM_CODE=" & tabSqlParam("ITEM_CODE") & " "
-            tabAddParam(p_cmd, "EQUIP_CODE", p_ECode)
-            tabAddParam(p_cmd, "ITEM_CODE", p_ICode)
+            strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & " "
+            addSqlParam(p_cmd, "EQUIP_CODE", p_ECode)
+            addSqlParam(p_cmd, "ITEM_CODE", p_ICode)
         End If
         Call setCommandObj(p_cmd, Nothing, strSQL)
         Call subDispose(setDataAdapter(p_cmd, dtP))
@@ -262,17 +268,19 @@ Module mdlSTPTab
         Dim k As Integer
         For k = 0 To 1
             strSQL = "SELECT SUM(pln_00), SUM(cnt_00) FROM M_PLAN "
-            strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+            strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
             strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
             If k = 0 Then
-                strSQL &= "AND (SMS_CODE<>" & tabSqlParam("SMS") & " OR SMS_CODE IS NULL);"
+                strSQL &= "AND (SMS_CODE<>" & sqlParamName("SMS") & " OR SMS_CODE IS NULL);"
             Else
-                strSQL &= "AND SMS_CODE=" & tabSqlParam("SMS") & ";"
+                strSQL &= "AND SMS_CODE=" & sqlParamName("SMS") & ";"
             End If
             If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
             p_cmd.Parameters.Clear()
             Call setCommandObj(p_cmd, Nothing, strSQL)
-            tabAddParam(p_cmd, "SMS", strCrit)
+            addSqlParam(p_cmd, "COMPANY_ID", glbCompanyID)
+            addSqlParam(p_cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+            addSqlParam(p_cmd, "SMS", strCrit)
             Dim rd As Object = setDataReader(p_cmd)
             If rd.Read Then
                 lngPln(k) = NULLToZERO(rd(0))
@@ -311,21 +319,23 @@ Module mdlSTPTab
         Dim r As Integer, i As Integer, rFirst As Integer, rLast As Integer
 
         strSQL = "SELECT EQUIP_CODE, ITEM_CODE, WORK_DATE, REPORT_TYPE FROM M_REPORT "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " "
         strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
-        strSQL &= "AND WORK_DATE BETWEEN " & tabSqlParam("WFROM") & " AND " & tabSqlParam("WTO") & " "
+        strSQL &= "AND WORK_DATE BETWEEN " & sqlParamName("WFROM") & " AND " & sqlParamName("WTO") & " "
         If pRow >= 0 Then
             Call GetOrgCode(CStr(sv.GetValue(pRow, 1)), CStr(sv.GetValue(pRow, 2)), strE, strI)
-            strSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & " AND ITEM_CODE=" & tabSqlParam("ITEM_CODE") & " "
+            strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & " "
         End If
         strSQL &= "ORDER BY WORK_DATE;"
         cn = openDatabase(glbCNN_SHPDB)
         Call setCommandObj(cmd, cn, strSQL)
-        tabAddParam(cmd, "WFROM", dteFrom)
-        tabAddParam(cmd, "WTO", convDate(dteTo, 3))
+        addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+        addSqlParam(cmd, "WFROM", dteFrom)
+        addSqlParam(cmd, "WTO", convDate(dteTo, 3))
         If pRow >= 0 Then
-            tabAddParam(cmd, "EQUIP_CODE", strE)
-            tabAddParam(cmd, "ITEM_CODE", strI)
+            addSqlParam(cmd, "EQUIP_CODE", strE)
+            addSqlParam(cmd, "ITEM_CODE", strI)
         End If
         Call subDispose(setDataAdapter(cmd, dt))
         Call closeDatabase(cn)
@@ -413,13 +423,16 @@ Module mdlSTPTab
         ' The caller's connection may still hold an open reader, so a connection of its own is used.
         cn = openDatabase(glbCNN_SHPDB)
         strSQL = "SELECT * FROM M_PLAN "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
-        strSQL &= "AND EQUIP_CODE=" & tabSqlParam("EQUIP_CODE") & " AND ITEM_CODE=" & tabSqlParam("ITEM_CODE") & ";"
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
+        strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & ";"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         Call setCommandObj(cmd, cn, strSQL)
-        tabAddParam(cmd, "EQUIP_CODE", p_ECode)
-        tabAddParam(cmd, "ITEM_CODE", p_ICode)
+        addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+        addSqlParam(cmd, "EQUIP_CODE", p_ECode)
+        addSqlParam(cmd, "ITEM_CODE", p_ICode)
         Call subDispose(setDataAdapter(cmd, dt))
+
         dtPost = getPostponeTable(cmd, p_ECode, p_ICode)
         Call setOutstandingSTP(cmd)
         Call closeDatabase(cn)

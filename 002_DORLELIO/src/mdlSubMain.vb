@@ -75,12 +75,6 @@ Module mdlSubMain
         Return "Database=" & p_db & ";Data Source=" & glbAppInfo.MYSQL_DS & ";User Id=" & glbAppInfo.MYSQL_UID & ";Password=" & glbAppInfo.MYSQL_PWD
     End Function
 
-    ' OLEDBは位置で、MySQLは名前でパラメータを受け取る
-    Private Function prm(ByVal p_cmd As Object, ByVal p_name As String, ByVal p_value As Object) As String
-        p_cmd.Parameters.AddWithValue("@" & p_name, p_value)
-        Return IIf(glbAppInfo.DB_TYPE = 0, "?", "@" & p_name)
-    End Function
-
     '会社・ユーザー(M_PERSON)・現在の船(M_SHIP)の取得
     Private Function loadCompanyUserShip() As Boolean
         Dim cn As Object = openDatabase(glbCNN_SYSDB)
@@ -108,8 +102,8 @@ Module mdlSubMain
             End If
             cmd = Nothing
             setCommandObj(cmd, cn, "")
-            cmd.CommandText = "SELECT USER_RIGHT FROM M_PERSON WHERE COMPANY_ID=" & prm(cmd, "cid", glbCompanyID) &
-                " AND USER_NAME=" & prm(cmd, "usr", glbAppInfo.USER) & " AND USER_PASSWORD=" & prm(cmd, "pwd", glbAppInfo.PASS)
+            cmd.CommandText = "SELECT USER_RIGHT FROM M_PERSON WHERE COMPANY_ID=" & sqlParam(cmd, "cid", glbCompanyID) &
+                " AND USER_NAME=" & sqlParam(cmd, "usr", glbAppInfo.USER) & " AND USER_PASSWORD=" & sqlParam(cmd, "pwd", glbAppInfo.PASS)
             rd = cmd.ExecuteReader()
             If Not rd.Read() Then
                 closeDataReader(rd)
@@ -123,7 +117,7 @@ Module mdlSubMain
             Dim lngShipNo As Long = Val(GetINIValue("SYSTEM", "SHIPNO", "0"))
             cmd = Nothing
             setCommandObj(cmd, cn, "")
-            cmd.CommandText = "SELECT SHIP_ID, SHIP_CODE FROM M_SHIP WHERE COMPANY_ID=" & prm(cmd, "cid", glbCompanyID) &
+            cmd.CommandText = "SELECT SHIP_ID, SHIP_CODE FROM M_SHIP WHERE COMPANY_ID=" & sqlParam(cmd, "cid", glbCompanyID) &
                 " AND SYSTEM_FLAG1=TRUE" & IIf(glbAppInfo.SYSMODE = 2, " AND SYSTEM_FLAG10=TRUE", "") & " ORDER BY SHIP_NAME"
             rd = cmd.ExecuteReader()
             Dim idx As Integer = 0

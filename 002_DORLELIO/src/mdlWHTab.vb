@@ -53,7 +53,7 @@ Module mdlWHTab
         strSQL = "SELECT M_REPORT.*, M_PLAN.ITEM_NAME, M_PLAN.DEPT_CODE, M_PLAN.PIC_CODE, M_PLAN.SMS_CODE, M_PLAN.SMS_CODE2, M_PLAN.SMS_CODE3 "
         strSQL &= "FROM M_REPORT INNER JOIN M_PLAN ON (M_REPORT.COMPANY_ID = M_PLAN.COMPANY_ID) AND (M_REPORT.SHIP_ID = M_PLAN.SHIP_ID) "
         strSQL &= "AND (M_REPORT.EQUIP_CODE = M_PLAN.EQUIP_CODE) AND (M_REPORT.ITEM_CODE = M_PLAN.ITEM_CODE) "
-        strSQL &= "WHERE M_REPORT.COMPANY_ID=" & glbCompanyID & " AND M_REPORT.SHIP_ID=" & glbAppInfo.SHIP_ID & " AND M_PLAN.DEPT_CODE='E' "
+        strSQL &= "WHERE M_REPORT.COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND M_REPORT.SHIP_ID=" & sqlParamName("SHIP_ID") & " AND M_PLAN.DEPT_CODE='E' "
         strSQL &= "AND (M_REPORT.APPLICATION_FLAG<>'D' OR M_REPORT.APPLICATION_FLAG IS NULL) "
         If glbFilter.Enable = True Then strSQL &= "AND " & glbFilter.StrWhere & " "
         strSQL &= "ORDER BY M_REPORT.EQUIP_CODE, M_REPORT.ITEM_CODE, M_REPORT.WORK_DATE DESC, M_REPORT.REPORT_ID DESC;"
@@ -61,6 +61,8 @@ Module mdlWHTab
 
         cn = openDatabase(glbCNN_SHPDB)
         Call setCommandObj(cmd, cn, strSQL)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         Call subDispose(setDataAdapter(cmd, dt))
         Call closeDatabase(cn)
 
@@ -160,13 +162,16 @@ Module mdlWHTab
 
     ''' <summary>Runs one UPDATE of M_REPORT flag/user columns for one report.</summary>
     Private Sub updateReportFlag(ByVal p_cmd As Object, ByVal p_FlagCol As String, ByVal p_UserCol As String, ByVal p_Flag As Boolean, ByVal p_ReportID As Long)
-        Dim strSQL As String = "UPDATE M_REPORT SET " & p_FlagCol & "=" & tabSqlParam("FLAG") & ", " & p_UserCol & "=" & tabSqlParam("USR") & " "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND REPORT_ID=" & tabSqlParam("REPORT_ID") & ";"
+        Dim strSQL As String = "UPDATE M_REPORT SET " & p_FlagCol & "=" & sqlParamName("FLAG") & ", " & p_UserCol & "=" & sqlParamName("USR") & " "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND REPORT_ID=" & sqlParamName("REPORT_ID") & ";"
         p_cmd.Parameters.Clear()
         Call setCommandObj(p_cmd, Nothing, strSQL)
-        tabAddParam(p_cmd, "FLAG", p_Flag)
-        tabAddParam(p_cmd, "USR", IIf(p_Flag, glbAppInfo.USER, ""))
-        tabAddParam(p_cmd, "REPORT_ID", p_ReportID)
+        addSqlParam(p_cmd, "FLAG", p_Flag)
+        addSqlParam(p_cmd, "USR", IIf(p_Flag, glbAppInfo.USER, ""))
+        addSqlParam(p_cmd, "COMPANY_ID", glbCompanyID)
+        addSqlParam(p_cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+
+        addSqlParam(p_cmd, "REPORT_ID", p_ReportID)
         log.InfoFormat("[DB] {0} ({1},{2})", strSQL, p_Flag, p_ReportID)
         p_cmd.ExecuteNonQuery()
         p_cmd.Parameters.Clear()
@@ -177,8 +182,8 @@ Module mdlWHTab
         Dim ret(2) As Boolean
         Dim cn As Object = openDatabase(glbCNN_SHPDB)
         Dim cmd As Object = Nothing
-        Call setCommandObj(cmd, cn, "SELECT APPROVE_FLAG, CONFIRM_FLAG, CONFIRM_FLAG2 FROM M_REPORT WHERE REPORT_ID=" & tabSqlParam("REPORT_ID") & ";")
-        tabAddParam(cmd, "REPORT_ID", p_ReportID)
+        Call setCommandObj(cmd, cn, "SELECT APPROVE_FLAG, CONFIRM_FLAG, CONFIRM_FLAG2 FROM M_REPORT WHERE REPORT_ID=" & sqlParamName("REPORT_ID") & ";")
+        addSqlParam(cmd, "REPORT_ID", p_ReportID)
         Dim rd As Object = setDataReader(cmd)
         If rd.Read Then
             ret(0) = CBool(NULLToZERO(rd("APPROVE_FLAG")))

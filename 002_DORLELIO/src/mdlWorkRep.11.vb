@@ -61,7 +61,7 @@ Partial Module mdlWorkRep
     ''' <summary>True when a live report other than pSerial lists the file in its attachments.</summary>
     Public Function checkAttachment(ByVal pFile As String, ByVal pSerial As Long) As Boolean
         Dim strSQL As String = "SELECT ATTACHMENT, ATTACHMENT_HQS FROM M_REPORT "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND REPORT_ID<>" & sqlParamName("REPORT_ID") & " "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND REPORT_ID<>" & sqlParamName("REPORT_ID") & " "
         strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
         strSQL &= "AND (ATTACHMENT LIKE " & sqlParamName("F1") & " OR ATTACHMENT_HQS LIKE " & sqlParamName("F2") & ");"
         For Each lst As String In readAttachmentLists(strSQL, pSerial, "%" & pFile & "%", 2)
@@ -76,7 +76,7 @@ Partial Module mdlWorkRep
     ''' report other than pSerial.</summary>
     Public Function checkAttachmentTRHistory(ByVal pFile As String, ByVal pIsHQS As Boolean, ByVal pSerial As Long) As Boolean
         Dim strSQL As String = "SELECT TR_HISTORY FROM M_REPORT "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND REPORT_ID<>" & sqlParamName("REPORT_ID") & " "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND REPORT_ID<>" & sqlParamName("REPORT_ID") & " "
         strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) AND TR_HISTORY LIKE " & sqlParamName("F1") & ";"
         For Each strJson As String In readAttachmentLists(strSQL, pSerial, "%" & pFile & "%", 1)
             Dim trh As New TRHManager
@@ -94,7 +94,10 @@ Partial Module mdlWorkRep
         Dim cn As Object = openDatabase(glbCNN_SHPDB)
         Dim cmd As Object = Nothing
         Call setCommandObj(cmd, cn, pSQL)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         Call addSqlParam(cmd, "REPORT_ID", pSerial)
+
         For i As Integer = 1 To pLikeCnt
             Call addSqlParam(cmd, "F" & i, pLike)
         Next
@@ -204,15 +207,18 @@ Partial Module mdlWorkRep
 
         If p_Kind = 3 Or p_Kind = 4 Then
             strSQL = "SELECT TEMP_REPAIR, PENDING_REPAIR FROM M_REPORT "
-            strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
+            strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " "
             strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & " "
             strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) "
-            strSQL &= "AND WORK_DATE" & IIf(p_Kind = 3, "<", "<=") & DECODE_Date(p_Date, IIf(p_Kind = 3, 7, 9)) & " "
+            strSQL &= "AND WORK_DATE" & IIf(p_Kind = 3, "<", "<=") & sqlParamName("WORK_DATE") & " "
             strSQL &= "ORDER BY WORK_DATE DESC;"
             Call setCommandObj(cmd, cn, strSQL)
             If p_tran IsNot Nothing Then cmd.Transaction = p_tran
+            Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+            Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
             Call addSqlParam(cmd, "EQUIP_CODE", pEcode)
             Call addSqlParam(cmd, "ITEM_CODE", pIcode)
+            Call addSqlParam(cmd, "WORK_DATE", convDate(p_Date, IIf(p_Kind = 3, 1, 3)))
             Dim rd As Object = setDataReader(cmd)
             If rd.Read Then
                 blnTemp = rd.Item("TEMP_REPAIR")
@@ -222,12 +228,16 @@ Partial Module mdlWorkRep
             cmd.Parameters.Clear()
         End If
 
-        strSQL = "UPDATE M_PLAN SET TEMP_REPAIR=" & IIf(blnTemp, "TRUE", "FALSE") & ", PENDING_REPAIR=" & IIf(blnPend, "TRUE", "FALSE") & " "
-        strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+        strSQL = "UPDATE M_PLAN SET TEMP_REPAIR=" & sqlParamName("TEMP_REPAIR") & ", PENDING_REPAIR=" & sqlParamName("PENDING_REPAIR") & " "
+        strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
         strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & ";"
         If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
         Call setCommandObj(cmd, cn, strSQL)
         If p_tran IsNot Nothing Then cmd.Transaction = p_tran
+        Call addSqlParam(cmd, "TEMP_REPAIR", blnTemp)
+        Call addSqlParam(cmd, "PENDING_REPAIR", blnPend)
+        Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+        Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
         Call addSqlParam(cmd, "EQUIP_CODE", pEcode)
         Call addSqlParam(cmd, "ITEM_CODE", pIcode)
         log.InfoFormat("[DB] {0}", strSQL)
@@ -257,10 +267,12 @@ Partial Module mdlWorkRep
             lines.Add("KIND,EQUIP_CODE,ITEM_CODE,DATE,TYPE,DUE_DATE,TOTAL_RUN_HOURS")
             cn = openDatabase(glbCNN_SHPDB)
             strSQL = "SELECT LAST_DATE_S, DUE_DATE_S, TOTAL_RUN_HOURS FROM M_PLAN "
-            strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+            strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " AND DEPT_CODE='E' "
             strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & ";"
             If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
             Call setCommandObj(cmd, cn, strSQL)
+            Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+            Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
             Call addSqlParam(cmd, "EQUIP_CODE", pEcode)
             Call addSqlParam(cmd, "ITEM_CODE", pIcode)
             rd = setDataReader(cmd)
@@ -272,10 +284,13 @@ Partial Module mdlWorkRep
             cmd.Parameters.Clear()
 
             strSQL = "SELECT WORK_DATE, REPORT_TYPE, NEXT_DUE_DATE, TOTAL_RUN_HOURS_REP FROM M_REPORT "
-            strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
+            strSQL &= "WHERE COMPANY_ID=" & sqlParamName("COMPANY_ID") & " AND SHIP_ID=" & sqlParamName("SHIP_ID") & " "
             strSQL &= "AND EQUIP_CODE=" & sqlParamName("EQUIP_CODE") & " AND ITEM_CODE=" & sqlParamName("ITEM_CODE") & " "
             strSQL &= "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) ORDER BY WORK_DATE DESC;"
             Call setCommandObj(cmd, Nothing, strSQL)
+            Call addSqlParam(cmd, "COMPANY_ID", glbCompanyID)
+            Call addSqlParam(cmd, "SHIP_ID", glbAppInfo.SHIP_ID)
+
             Call addSqlParam(cmd, "EQUIP_CODE", pEcode)
             Call addSqlParam(cmd, "ITEM_CODE", pIcode)
             rd = setDataReader(cmd)

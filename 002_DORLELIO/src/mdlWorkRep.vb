@@ -15,7 +15,7 @@ Partial Module mdlWorkRep
     '
     '   機能：SQLパラメータのプレースホルダ名を返す
     '
-    Private Function sqlParamName(ByVal pName As String) As String
+    Friend Function sqlParamName(ByVal pName As String) As String
         ' DB_TYPE 0 uses positional "?" placeholders, so values bind by the order they were added,
         ' not by name. Every addSqlParam sequence must match the placeholder order in its SQL.
         If glbAppInfo.DB_TYPE = 0 Then Return "?"
@@ -25,7 +25,7 @@ Partial Module mdlWorkRep
     '
     '   機能：コマンドにSQLパラメータを追加する（プレースホルダの出現順に追加すること）
     '
-    Private Sub addSqlParam(ByVal pCommand As Object, ByVal pName As String, ByVal pValue As Object)
+    Friend Sub addSqlParam(ByVal pCommand As Object, ByVal pName As String, ByVal pValue As Object)
         Dim mParam As Object = pCommand.CreateParameter()
         mParam.ParameterName = "@" & pName
         mParam.Value = pValue
