@@ -9,9 +9,10 @@ Public Class dlgAttachment
     ''' Any non-zero OPTION_FLAG11 value raises the limit from 5 to 10 and adds the .3gpp filter.
     ''' </summary>
     Private cmnShinkou As Short = 0
-    Private cmnItemMax As Short = 5
+    Protected cmnItemMax As Short = 5
     '------------------------------------------------------------------------------
-    ' dlgAttachment_HQS: the head office's list (cmnAttachment_HQS, files in glbAttachPATH\HQS), edited in HQS mode.
+    ' dlgAttachment_HQS: the head office's list (cmnAttachment_HQS, files in glbAttachPATH\HQS), edited in HQS mode;
+    ' dlgAttachmentWP overrides the list, the folder and the edit rule for the work procedure.
     Private ReadOnly Property isHQS As Boolean
         Get
             Return TypeOf Me Is dlgAttachment_HQS
@@ -22,7 +23,7 @@ Public Class dlgAttachment
             Return If(isHQS, cmnAttachment_HQS, cmnAttachment)
         End Get
     End Property
-    Private ReadOnly Property attachFolder As String
+    Protected Overridable ReadOnly Property attachFolder As String
         Get
             Return glbAttachPATH & If(isHQS, "\HQS\", "\")
         End Get
@@ -83,28 +84,29 @@ Public Class dlgAttachment
             btnRefer.Enabled = False
         End If
 
-        Select Case If(isHQS, glbAppInfo.SYSMODE - 1, glbAppInfo.SYSMODE)
-            Case 0, 2
-                ' Edit buttons show only in SYSMODE 0 or 2 (the head office's list: SYSMODE 1), for
-                ' AUTHOR other than 5, when the report is not view-only and the edit mode is 1 or 2.
-                If glbAppInfo.AUTHOR <> 5 And frmWorkRep.ViewOnlyAttachmensts = False AndAlso (frmWorkRep.cmnWorkRepEditMode = 1 Or frmWorkRep.cmnWorkRepEditMode = 2) Then
-                    btnAdd.Visible = True
-                    btnDelete.Visible = True
-                    If lstAttachment.Items.Count > 0 Then
-                        btnDelete.Enabled = True
-                    Else
-                        btnDelete.Enabled = False
-                    End If
-                    If lstAttachment.Items.Count < cmnItemMax Then
-                        btnAdd.Enabled = True
-                    Else
-                        btnAdd.Enabled = False
-                    End If
-                End If
-        End Select
+        If canEdit() Then
+            btnAdd.Visible = True
+            btnDelete.Visible = True
+            If lstAttachment.Items.Count > 0 Then
+                btnDelete.Enabled = True
+            Else
+                btnDelete.Enabled = False
+            End If
+            If lstAttachment.Items.Count < cmnItemMax Then
+                btnAdd.Enabled = True
+            Else
+                btnAdd.Enabled = False
+            End If
+        End If
 
         log.DebugFormat("[TRACE] END : {0}", MethodBase.GetCurrentMethod().Name)
     End Sub
+    '------------------------------------------------------------------------------
+    ' Edit buttons show only in SYSMODE 0 or 2 (the head office's list: SYSMODE 1), for AUTHOR other than 5, when
+    ' the report is not view-only and the edit mode is 1 or 2.
+    Protected Overridable Function canEdit() As Boolean
+        Return (glbAppInfo.SYSMODE = 1) = isHQS AndAlso glbAppInfo.AUTHOR <> 5 And frmWorkRep.ViewOnlyAttachmensts = False AndAlso (frmWorkRep.cmnWorkRepEditMode = 1 Or frmWorkRep.cmnWorkRepEditMode = 2)
+    End Function
     '------------------------------------------------------------------------------
     Private Sub dlgAttachment_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         ' Disposing here frees the form even when shown with ShowDialog. The instance cannot be
@@ -248,18 +250,9 @@ Public Class dlgAttachment
         log.WarnFormat("[MESSAGE] {0}", glbMSG)
         If gclsMessageBox.Show(glbMSG, glbAppInfo.TITLE, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             log.WarnFormat("[UI] Click Yes")
-            ' The stored file is renamed or deleted only when checkAttachment returns False for
-            ' this report's ID. The list entry is removed either way.
+            ' The list entry is removed whether or not the stored file goes.
             If File.Exists(tf & lstAttachment.Items(lstAttachment.SelectedIndex)) = True Then
-                If checkAttachment(lstAttachment.Items(lstAttachment.SelectedIndex), frmWorkRep.m_ReportID) = False Then
-                    ' A file already named with the "DEL#_" prefix would make File.Move throw, so
-                    ' in that case the current file is deleted outright instead of renamed.
-                    If File.Exists(tf & "DEL#_" & lstAttachment.Items(lstAttachment.SelectedIndex)) = True Then
-                        File.Delete(tf & lstAttachment.Items(lstAttachment.SelectedIndex))
-                    Else
-                        File.Move(tf & lstAttachment.Items(lstAttachment.SelectedIndex), tf & "DEL#_" & lstAttachment.Items(lstAttachment.SelectedIndex))
-                    End If
-                End If
+                Call removeStoredFile(tf)
             End If
             '
             lstAttachment.Items.RemoveAt(lstAttachment.SelectedIndex)
@@ -286,11 +279,25 @@ Public Class dlgAttachment
         End If
     End Sub
     '------------------------------------------------------------------------------
+    ' The stored file of the selected entry is renamed or deleted only when checkAttachment returns False for this
+    ' report's ID.
+    Protected Overridable Sub removeStoredFile(ByVal tf As String)
+        If checkAttachment(lstAttachment.Items(lstAttachment.SelectedIndex), frmWorkRep.m_ReportID) = False Then
+            ' A file already named with the "DEL#_" prefix would make File.Move throw, so
+            ' in that case the current file is deleted outright instead of renamed.
+            If File.Exists(tf & "DEL#_" & lstAttachment.Items(lstAttachment.SelectedIndex)) = True Then
+                File.Delete(tf & lstAttachment.Items(lstAttachment.SelectedIndex))
+            Else
+                File.Move(tf & lstAttachment.Items(lstAttachment.SelectedIndex), tf & "DEL#_" & lstAttachment.Items(lstAttachment.SelectedIndex))
+            End If
+        End If
+    End Sub
+    '------------------------------------------------------------------------------
     Private Sub lstAttachment_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles lstAttachment.MouseDoubleClick
         OpenAttachment()
     End Sub
     '------------------------------------------------------------------------------
-    Private Sub dispAttachList()
+    Protected Overridable Sub dispAttachList()
         Dim i As Integer
         Dim cnt As Integer = 0
 
@@ -312,7 +319,7 @@ Public Class dlgAttachment
 
     End Sub
     '------------------------------------------------------------------------------
-    Private Sub updateAttachment()
+    Protected Overridable Sub updateAttachment()
         Dim i As Integer
 
         log.DebugFormat("[TRACE] BEGIN : {0}", MethodBase.GetCurrentMethod().Name)

@@ -22,6 +22,8 @@ Public Module Runner
     <STAThread>
     Public Function Main(ByVal args() As String) As Integer
         Dim passed As Integer = 0, failed As Integer = 0
+        ' A failed check inside a dialog's event handler ends that test instead of waiting in an error box.
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
         For Each t As Type In GetType(Runner).Assembly.GetTypes().OrderBy(Function(x) x.FullName)
             For Each m As MethodInfo In t.GetMethods(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static)
                 If m.GetCustomAttributes(GetType(TestAttribute), False).Length = 0 Then Continue For

@@ -165,6 +165,26 @@ Public Class WorkReportTests
         Check.AreEqual("valve-photo.txt,", CStr(TestEnv.Scalar("SELECT ATTACHMENT FROM M_REPORT WHERE SHIP_ID=1 AND EQUIP_CODE='E1010000' AND ITEM_CODE='002' ORDER BY REPORT_ID DESC LIMIT 1")), "listed")
     End Sub
 
+    <Test> Public Sub HeadOfficeAttachmentsAreViewOnlyOnTheShip()
+        OpenSTP()
+        Dim seen As Boolean = False
+        Dim res = OpenReport(0, Sub(f)
+                                    cmnAttachment_HQS(0) = "hq-letter.pdf"
+                                    OnDialog(Function(x) TypeOf x Is dlgAttachment_HQS,
+                                             Sub(d)
+                                                 Dim a = CType(d, dlgAttachment_HQS)
+                                                 Check.AreEqual("hq-letter.pdf", CStr(a.lstAttachment.Items(0)), "head office's list")
+                                                 Check.IsTrue(Not a.btnAdd.Visible, "no adding on the ship")
+                                                 seen = True
+                                                 a.btnClose.PerformClick()
+                                             End Sub)
+                                    f.btnAttachment_HQS_RM.PerformClick()
+                                    f.btnSave.PerformClick()
+                                End Sub)
+        Check.AreEqual(DialogResult.OK, res, "saved")
+        Check.IsTrue(seen, "head office's attachments shown")
+    End Sub
+
     ' Hands the first shown modal form that matches to act (the nested dialogs of a dialog).
     Friend Shared Function OnDialog(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form)) As Timer
         Dim tm As New Timer With {.Interval = 100}
@@ -220,6 +240,29 @@ Public Class WorkProcTests
         Check.AreEqual("Fuel valve overhaul", CStr(Plan("ITEM_NAME", "002")), "name saved")
         Check.AreEqual(4, CInt(Plan("INTERV", "002")), "interval saved")
         Check.AreEqual("M", CStr(Plan("APPLICATION_FLAG", "002")), "marked modified")
+    End Sub
+
+    <Test> Public Sub AttachmentOfTheProcedureIsSavedAtOnce()
+        OpenLTP(1)
+        Dim src As String = Path.Combine(Path.GetTempPath(), "valve-drawing.txt")
+        File.WriteAllText(src, "drawing")
+        TestEnv.OnDialogs(Sub(f)
+                              Dim w = CType(f, frmWorkProc)
+                              WorkReportTests.OnDialog(Function(x) TypeOf x Is dlgAttachmentWP,
+                                                       Sub(d)
+                                                           WorkReportTests.OnDialog(Function(x) x.GetType().Namespace = "System.Windows.Forms", Sub(fd) WorkReportTests.PickFile(fd, src))
+                                                           CType(d, dlgAttachmentWP).btnAdd.PerformClick()
+                                                           CType(d, dlgAttachmentWP).btnClose.PerformClick()
+                                                       End Sub)
+                              w.btnAttach.PerformClick()
+                              Check.IsTrue(w.chkAttach.Checked, "attachment marked")
+                              w.btnSave.PerformClick()
+                              w.btnClose.PerformClick()
+                          End Sub)
+        Forms.frmMain.btnModify_LTP.PerformClick()
+        Forms.frmMain.Hide()
+        Check.AreEqual("valve-drawing.txt", CStr(Plan("ATTACHMENT", "002")), "listed in the plan")
+        Check.IsTrue(File.Exists(Path.Combine(glbAttachPATH.Replace("\", "/"), "WP", "valve-drawing.txt")), "copied into the procedure's folder")
     End Sub
 
     <Test> Public Sub AppendRefusesReservedCodesThenAddsThePlan()
