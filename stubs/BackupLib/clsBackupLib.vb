@@ -1,7 +1,6 @@
 ' Stand-in for the maker's BackupLib (not in the tree): backs up the program's MySQL/MariaDB databases and its
 ' settings file (PMSC.ini) to a folder the user picks, or restores such a backup, handing on to mysqldump / mysql.
 Imports System.IO
-Imports System.Diagnostics
 
 Namespace Global.BackupLib
 

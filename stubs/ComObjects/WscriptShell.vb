@@ -1,6 +1,5 @@
 ' Stand-in for the Windows script shell object that CreateObject("Wscript.Shell") returns: Run starts a program
 ' (or opens a document through the desktop's opener) from CurrentDirectory, optionally waiting for its exit code.
-Imports System.Diagnostics
 Imports System.IO
 Imports System.Runtime.InteropServices
 

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Drawing
 Imports FarPoint.Win.Spread
 
 ' The main window's menu page (frmMain.2.vb, frmMain.3.vb, mdlMenuTab.vb) in the three modes: rights, ship list,

@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports MySql.Data.MySqlClient
 
 ' The program as its start leaves it, for the tests: fresh seed data, a PMSC.ini of the test's own, message boxes
