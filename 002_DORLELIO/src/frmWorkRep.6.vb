@@ -430,7 +430,7 @@ Partial Public Class frmWorkRep
                             Case "1"   'procedure
                                 m_checkS_ORG = ""
                                 m_checkS_CUR = ""
-                                If Not chkUseDoc(txtlEquipCode_RM.Text, txtlItemCode_RM.Text) Then
+                                If chkUseDoc(txtlEquipCode_RM.Text, txtlItemCode_RM.Text) = 0 Then
                                     btnCheckS.Enabled = False
                                 Else
                                     btnCheckS.Enabled = True
