@@ -69,7 +69,7 @@ Public Class dlgSMS
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 

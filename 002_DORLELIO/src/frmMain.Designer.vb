@@ -299,47 +299,47 @@ Partial Class frmMain
         Me.grpIHE_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpIHE_SBS", .Text = "Data Import/Export History", .Dock = DockStyle.Fill}
         Me.grpIHE_SBS.Controls.AddRange(New Control() {Me.tabIEH_SBS})
         Me.Panel2 = New System.Windows.Forms.Panel With {.Name = "Panel2", .Dock = DockStyle.Left, .Width = 510, .AutoScroll = True}
-        Me.lblGuide1_SBS = New System.Windows.Forms.Label With {.Name = "lblGuide1_SBS", .Text = "How to use the system    [ ] shows the authority.", .Location = New Point(6, 8), .AutoSize = True}
-        Me.lblGuide2_SBS = New System.Windows.Forms.Label With {.Name = "lblGuide2_SBS", .Text = "[A]:Administrator [B]:Approver [C]:Data Input [D]:Viewer", .Location = New Point(6, 30), .AutoSize = True}
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox1", .Location = New Point(10, 20), .Size = New Size(24, 24)}
-        Me.btnChkSTP_SBS = New System.Windows.Forms.Button With {.Name = "btnChkSTP_SBS", .Text = "Check Work Progress  [D]", .Location = New Point(40, 18), .Size = New Size(420, 28)}
-        Me.lblSagyou = New System.Windows.Forms.Label With {.Name = "lblSagyou", .Text = "Carry out maintenance and repair work", .Location = New Point(40, 54), .AutoSize = True}
-        Me.PictureBox2 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox2", .Location = New Point(10, 76), .Size = New Size(24, 24)}
-        Me.btnInpWR_SBS = New System.Windows.Forms.Button With {.Name = "btnInpWR_SBS", .Text = "Input Work Report  [C]", .Location = New Point(40, 74), .Size = New Size(420, 28)}
-        Me.PictureBox3 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox3", .Location = New Point(10, 108), .Size = New Size(24, 24)}
-        Me.btnApvWR_SBS = New System.Windows.Forms.Button With {.Name = "btnApvWR_SBS", .Text = "Approve Work Report  [B]", .Location = New Point(40, 106), .Size = New Size(420, 28)}
-        Me.btnIndicatedItem_SBS = New System.Windows.Forms.Button With {.Name = "btnIndicatedItem_SBS", .Text = "Indicated Items", .Location = New Point(40, 138), .Size = New Size(420, 28), .Visible = False}
-        Me.grpEveryday_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpEveryday_SBS", .Text = "Daily Work", .Location = New Point(6, 50), .Size = New Size(490, 176)}
+        Me.lblGuide1_SBS = New System.Windows.Forms.Label With {.Name = "lblGuide1_SBS", .Text = "How to use the system    [ ] shows the authority.", .Location = New Point(6, 6), .AutoSize = True}
+        Me.lblGuide2_SBS = New System.Windows.Forms.Label With {.Name = "lblGuide2_SBS", .Text = "[A]:Administrator [B]:Approver [C]:Data Input [D]:Viewer", .Location = New Point(6, 24), .AutoSize = True}
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox1", .Location = New Point(10, 18), .Size = New Size(24, 24)}
+        Me.btnChkSTP_SBS = New System.Windows.Forms.Button With {.Name = "btnChkSTP_SBS", .Text = "Check Work Progress  [D]", .Location = New Point(40, 16), .Size = New Size(420, 28)}
+        Me.lblSagyou = New System.Windows.Forms.Label With {.Name = "lblSagyou", .Text = "Carry out maintenance and repair work", .Location = New Point(40, 48), .AutoSize = True}
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox2", .Location = New Point(10, 68), .Size = New Size(24, 24)}
+        Me.btnInpWR_SBS = New System.Windows.Forms.Button With {.Name = "btnInpWR_SBS", .Text = "Input Work Report  [C]", .Location = New Point(40, 66), .Size = New Size(420, 28)}
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox3", .Location = New Point(10, 98), .Size = New Size(24, 24)}
+        Me.btnApvWR_SBS = New System.Windows.Forms.Button With {.Name = "btnApvWR_SBS", .Text = "Approve Work Report  [B]", .Location = New Point(40, 96), .Size = New Size(420, 28)}
+        Me.btnIndicatedItem_SBS = New System.Windows.Forms.Button With {.Name = "btnIndicatedItem_SBS", .Text = "Indicated Items", .Location = New Point(40, 126), .Size = New Size(420, 28), .Visible = False}
+        Me.grpEveryday_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpEveryday_SBS", .Text = "Daily Work", .Location = New Point(6, 44), .Size = New Size(490, 160)}
         Me.grpEveryday_SBS.Controls.AddRange(New Control() {Me.PictureBox1, Me.btnChkSTP_SBS, Me.lblSagyou, Me.PictureBox2, Me.btnInpWR_SBS, Me.PictureBox3, Me.btnApvWR_SBS, Me.btnIndicatedItem_SBS})
-        Me.PictureBox4 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox4", .Location = New Point(10, 20), .Size = New Size(24, 24)}
-        Me.btUpdRH_SBS = New System.Windows.Forms.Button With {.Name = "btUpdRH_SBS", .Text = "Update Running Hours  [C]", .Location = New Point(40, 18), .Size = New Size(420, 28)}
-        Me.PictureBox5 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox5", .Location = New Point(10, 52), .Size = New Size(24, 24)}
-        Me.btnUpdLTP_SBS = New System.Windows.Forms.Button With {.Name = "btnUpdLTP_SBS", .Text = "Update Work Plan  [B]", .Location = New Point(40, 50), .Size = New Size(420, 28)}
-        Me.PictureBox6 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox6", .Location = New Point(10, 84), .Size = New Size(24, 24)}
-        Me.btnModMI_SBS = New System.Windows.Forms.Button With {.Name = "btnModMI_SBS", .Text = "Modify Maintenance Item Data  [C]", .Location = New Point(40, 82), .Size = New Size(420, 28)}
-        Me.lblIfNess = New System.Windows.Forms.Label With {.Name = "lblIfNess", .Text = "( When necessary )", .Location = New Point(40, 118), .AutoSize = True}
-        Me.btnEXP_SBS = New System.Windows.Forms.Button With {.Name = "btnEXP_SBS", .Text = "Create Export File  [C]", .Location = New Point(40, 138), .Size = New Size(420, 28)}
-        Me.grpFistDay_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpFistDay_SBS", .Text = "Beginning of the Month", .Location = New Point(6, 232), .Size = New Size(490, 176)}
+        Me.PictureBox4 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox4", .Location = New Point(10, 18), .Size = New Size(24, 24)}
+        Me.btUpdRH_SBS = New System.Windows.Forms.Button With {.Name = "btUpdRH_SBS", .Text = "Update Running Hours  [C]", .Location = New Point(40, 16), .Size = New Size(420, 28)}
+        Me.PictureBox5 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox5", .Location = New Point(10, 48), .Size = New Size(24, 24)}
+        Me.btnUpdLTP_SBS = New System.Windows.Forms.Button With {.Name = "btnUpdLTP_SBS", .Text = "Update Work Plan  [B]", .Location = New Point(40, 46), .Size = New Size(420, 28)}
+        Me.PictureBox6 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox6", .Location = New Point(10, 78), .Size = New Size(24, 24)}
+        Me.btnModMI_SBS = New System.Windows.Forms.Button With {.Name = "btnModMI_SBS", .Text = "Modify Maintenance Item Data  [C]", .Location = New Point(40, 76), .Size = New Size(420, 28)}
+        Me.lblIfNess = New System.Windows.Forms.Label With {.Name = "lblIfNess", .Text = "( When necessary )", .Location = New Point(40, 108), .AutoSize = True}
+        Me.btnEXP_SBS = New System.Windows.Forms.Button With {.Name = "btnEXP_SBS", .Text = "Create Export File  [C]", .Location = New Point(40, 126), .Size = New Size(420, 28)}
+        Me.grpFistDay_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpFistDay_SBS", .Text = "Beginning of the Month", .Location = New Point(6, 208), .Size = New Size(490, 160)}
         Me.grpFistDay_SBS.Controls.AddRange(New Control() {Me.PictureBox4, Me.btUpdRH_SBS, Me.PictureBox5, Me.btnUpdLTP_SBS, Me.PictureBox6, Me.btnModMI_SBS, Me.lblIfNess, Me.btnEXP_SBS})
-        Me.btnIMP_SBS = New System.Windows.Forms.Button With {.Name = "btnIMP_SBS", .Text = "Import Data  [C]", .Location = New Point(40, 18), .Size = New Size(420, 28)}
-        Me.grpRecv_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpRecv_SBS", .Text = "When Data is Received from the Head Office", .Location = New Point(6, 414), .Size = New Size(490, 56)}
+        Me.btnIMP_SBS = New System.Windows.Forms.Button With {.Name = "btnIMP_SBS", .Text = "Import Data  [C]", .Location = New Point(40, 16), .Size = New Size(420, 28)}
+        Me.grpRecv_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpRecv_SBS", .Text = "When Data is Received from the Head Office", .Location = New Point(6, 372), .Size = New Size(490, 50)}
         Me.grpRecv_SBS.Controls.AddRange(New Control() {Me.btnIMP_SBS})
-        Me.PictureBox11 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox11", .Location = New Point(10, 20), .Size = New Size(24, 24)}
-        Me.btnPassWD_SBS = New System.Windows.Forms.Button With {.Name = "btnPassWD_SBS", .Text = "Change Password  [A]", .Location = New Point(40, 18), .Size = New Size(420, 28)}
-        Me.btnCtrl_SBS = New System.Windows.Forms.Button With {.Name = "btnCtrl_SBS", .Text = "Option Settings  [B]", .Location = New Point(40, 50), .Size = New Size(420, 28)}
-        Me.btnBkupRest_SBS = New System.Windows.Forms.Button With {.Name = "btnBkupRest_SBS", .Text = "Database Backup and Restore  [C]", .Location = New Point(40, 82), .Size = New Size(420, 28)}
-        Me.btnRunHRep_SBS = New System.Windows.Forms.Button With {.Name = "btnRunHRep_SBS", .Text = "Daily Running Report", .Location = New Point(40, 114), .Size = New Size(420, 28), .Visible = False}
-        Me.btnUpload = New System.Windows.Forms.Button With {.Name = "btnUpload", .Text = "Upload", .Location = New Point(40, 146), .Size = New Size(420, 28), .Visible = False}
-        Me.btnLCA = New System.Windows.Forms.Button With {.Name = "btnLCA", .Text = "LC-A", .Location = New Point(40, 178), .Size = New Size(420, 28), .Visible = False}
-        Me.grpNecessary_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpNecessary_SBS", .Text = "When Necessary", .Location = New Point(6, 476), .Size = New Size(490, 216)}
+        Me.PictureBox11 = New System.Windows.Forms.PictureBox With {.Name = "PictureBox11", .Location = New Point(10, 18), .Size = New Size(24, 24)}
+        Me.btnPassWD_SBS = New System.Windows.Forms.Button With {.Name = "btnPassWD_SBS", .Text = "Change Password  [A]", .Location = New Point(40, 16), .Size = New Size(420, 28)}
+        Me.btnCtrl_SBS = New System.Windows.Forms.Button With {.Name = "btnCtrl_SBS", .Text = "Option Settings  [B]", .Location = New Point(40, 46), .Size = New Size(420, 28)}
+        Me.btnBkupRest_SBS = New System.Windows.Forms.Button With {.Name = "btnBkupRest_SBS", .Text = "Database Backup and Restore  [C]", .Location = New Point(40, 76), .Size = New Size(420, 28)}
+        Me.btnRunHRep_SBS = New System.Windows.Forms.Button With {.Name = "btnRunHRep_SBS", .Text = "Daily Running Report", .Location = New Point(40, 106), .Size = New Size(420, 28), .Visible = False}
+        Me.btnUpload = New System.Windows.Forms.Button With {.Name = "btnUpload", .Text = "Upload", .Location = New Point(40, 136), .Size = New Size(420, 28)}
+        Me.btnLCA = New System.Windows.Forms.Button With {.Name = "btnLCA", .Text = "LC-A", .Location = New Point(40, 166), .Size = New Size(420, 28), .Visible = False}
+        Me.grpNecessary_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpNecessary_SBS", .Text = "When Necessary", .Location = New Point(6, 426), .Size = New Size(490, 200)}
         Me.grpNecessary_SBS.Controls.AddRange(New Control() {Me.PictureBox11, Me.btnPassWD_SBS, Me.btnCtrl_SBS, Me.btnBkupRest_SBS, Me.btnRunHRep_SBS, Me.btnUpload, Me.btnLCA})
-        Me.optDeptDECK_SBS = New System.Windows.Forms.RadioButton With {.Name = "optDeptDECK_SBS", .Text = "Deck", .Location = New Point(12, 21), .Checked = True, .AutoSize = True}
-        Me.optDeptENG_SBS = New System.Windows.Forms.RadioButton With {.Name = "optDeptENG_SBS", .Text = "Engine", .Location = New Point(112, 21), .AutoSize = True}
-        Me.grpDEPT_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpDEPT_SBS", .Text = "Department", .Location = New Point(6, 698), .Size = New Size(490, 52)}
+        Me.optDeptDECK_SBS = New System.Windows.Forms.RadioButton With {.Name = "optDeptDECK_SBS", .Text = "Deck", .Location = New Point(12, 18), .Checked = True, .AutoSize = True}
+        Me.optDeptENG_SBS = New System.Windows.Forms.RadioButton With {.Name = "optDeptENG_SBS", .Text = "Engine", .Location = New Point(112, 18), .AutoSize = True}
+        Me.grpDEPT_SBS = New System.Windows.Forms.GroupBox With {.Name = "grpDEPT_SBS", .Text = "Department", .Location = New Point(6, 630), .Size = New Size(200, 46)}
         Me.grpDEPT_SBS.Controls.AddRange(New Control() {Me.optDeptDECK_SBS, Me.optDeptENG_SBS})
-        Me.btnMenuPrv_SBS = New System.Windows.Forms.Button With {.Name = "btnMenuPrv_SBS", .Text = "Print Preview", .Location = New Point(6, 756), .Size = New Size(120, 28)}
-        Me.btnMenuPRT_SBS = New System.Windows.Forms.Button With {.Name = "btnMenuPRT_SBS", .Text = "Print", .Location = New Point(130, 756), .Size = New Size(120, 28)}
-        Me.btnEnd_SBS = New System.Windows.Forms.Button With {.Name = "btnEnd_SBS", .Text = "End", .Location = New Point(254, 756), .Size = New Size(120, 28)}
+        Me.btnMenuPrv_SBS = New System.Windows.Forms.Button With {.Name = "btnMenuPrv_SBS", .Text = "Print Preview", .Location = New Point(212, 642), .Size = New Size(90, 28)}
+        Me.btnMenuPRT_SBS = New System.Windows.Forms.Button With {.Name = "btnMenuPRT_SBS", .Text = "Print", .Location = New Point(306, 642), .Size = New Size(90, 28)}
+        Me.btnEnd_SBS = New System.Windows.Forms.Button With {.Name = "btnEnd_SBS", .Text = "End", .Location = New Point(400, 642), .Size = New Size(90, 28)}
         Me.Panel2.Controls.AddRange(New Control() {Me.lblGuide1_SBS, Me.lblGuide2_SBS, Me.grpEveryday_SBS, Me.grpFistDay_SBS, Me.grpRecv_SBS, Me.grpNecessary_SBS, Me.grpDEPT_SBS, Me.btnMenuPrv_SBS, Me.btnMenuPRT_SBS, Me.btnEnd_SBS})
         Me.pnlMenu1_SBS = New System.Windows.Forms.Panel With {.Name = "pnlMenu1_SBS", .Dock = DockStyle.Top, .Height = 60}
         Me.pnlMenu1_SBS.Controls.AddRange(New Control() {Me.sprSHIP_SBS})
@@ -669,6 +669,7 @@ Partial Class frmMain
             .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60
@@ -782,6 +783,7 @@ Partial Class frmMain
             .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60
@@ -895,6 +897,7 @@ Partial Class frmMain
             .Columns.Get(1).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60

@@ -192,6 +192,15 @@ Public Class DialogTests
         End Using
     End Sub
 
+    <Test> Public Sub SmsDialogClosesBackToTheMainWindow()
+        OpenMain(1)
+        TestEnv.OnDialogs(Sub(d) CType(d, dlgSMS).btnClose.PerformClick())
+        Forms.dlgSMS.ShowDialog(Forms.frmMain)
+        Application.DoEvents()
+        Check.IsTrue(Forms.frmMain.Enabled, "main window usable again")
+        Forms.frmMain.Hide()
+    End Sub
+
     <Test> Public Sub FilterLimitsTheLongTermPlan()
         OpenMain()
         Forms.frmMain.tabMain.SelectedIndex = 1

@@ -48,6 +48,20 @@ Public Class MenuTests
         f.Hide()
     End Sub
 
+    <Test> Public Sub SbsMenuFitsTheWindowAndOffersUpload()
+        Dim f = OpenMain(0, "admin")
+        Check.IsTrue(f.grpDEPT_SBS.Bottom <= f.Panel2.ClientSize.Height AndAlso f.btnEnd_SBS.Bottom <= f.Panel2.ClientSize.Height, "department, print and end within the window")
+        Check.IsTrue(TypeOf f.sprSHIP_SBS.Sheets(0).Columns(9).CellType Is CellType.CheckBoxCellType, "Sel is a check box")
+        Dim opened As String = Nothing
+        TestEnv.OnDialogs(Sub(d)
+                              opened = d.Name
+                              d.Close()
+                          End Sub)
+        f.btnUpload.PerformClick()
+        Check.AreEqual("dlgFtpSend", opened, "Upload opens the FTP dialog")
+        f.Hide()
+    End Sub
+
     <Test> Public Sub ShipListFollowsMode()
         Dim f = OpenMain(0, "admin")
         Check.AreEqual("OPR", Col(f.sprSHIP_SBS, COL_SHIP_ABR), "SBS: only the first ship by name")
