@@ -180,13 +180,6 @@ Public Class frmInstDB
         End If
 
         '
-        btnBrowse1.Enabled = False
-        ' The buttons stay disabled during the long copy and conversion, so that a second click
-        ' cannot start a second run.
-        btnBrowse2.Enabled = False
-        btnStart.Enabled = False
-        btnExit.Enabled = False
-        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         Dim blnRet As Boolean
 
@@ -209,6 +202,13 @@ Public Class frmInstDB
                 Exit Sub
             End Try
         End If
+        btnBrowse1.Enabled = False
+        ' The buttons stay disabled during the long copy and conversion, so that a second click
+        ' cannot start a second run.
+        btnBrowse2.Enabled = False
+        btnStart.Enabled = False
+        btnExit.Enabled = False
+        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         SetFolderAccess(txtOutDBPath.Text)
         oDirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(txtOutDBPath.Text)
         ' Clears a read-only flag on the output folder itself.
@@ -347,9 +347,6 @@ Public Class frmInstDB
                         System.IO.File.SetAttributes(txtOutDBPath.Text & "\" & oFiles(i).Name, attributes)
                     End If
                 Next
-                ' This replaces the result of the mode branch above. When this block runs, the
-                ' final message reflects the CSV copy.
-                blnRet = True
             Catch ex As Exception
                 blnRet = False
             End Try

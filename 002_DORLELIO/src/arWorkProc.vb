@@ -758,6 +758,10 @@ Public Class arWorkProc
             If glbAppInfo.INIT_DEPT = 0 Then
                 cSQL = Replace(cSQL, "='E'", "<>'E'")
             End If
+            ' DB_TYPE 0 joins text with "&" and formats with Format; other database types use CONCAT and FORMAT(x, 0).
+            If glbAppInfo.DB_TYPE <> 0 Then
+                cSQL = cSQL.Replace("EQUIP_CODE & ITEM_CODE", "CONCAT(EQUIP_CODE, ITEM_CODE)").Replace("Format(INTERV, '#,##0') & UNIT", "CONCAT(FORMAT(INTERV, 0), UNIT)").Replace("DEPT_CODE & PIC_CODE", "CONCAT(DEPT_CODE, PIC_CODE)")
+            End If
 
             setCommandObj(cmd, Nothing, cSQL)
 

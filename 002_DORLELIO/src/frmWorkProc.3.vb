@@ -191,6 +191,7 @@ Partial Public Class frmWorkProc
         End If
         Call Set_WorkProc_View()        '旧データに戻す
         Call Set_WorkRep_View()         '旧データに戻す
+        EditMode = 0
 
         If glbAppInfo.SPICS_LINK Then
             Call set_Csmd_View(-1)

@@ -100,8 +100,8 @@ Partial Public Class frmWorkProc
         ' If the item row is not found, no last, due or plan date columns are added. The update
         ' then only sets the totals and the run-hours update date.
         If rd.Read Then
-            LAST_DATE_S_In = DECODE_Date(rd.Item("LAST_DATE_S"), 2)
-            LAST_DATE_L_In = DECODE_Date(rd.Item("LAST_DATE_L"), 2)
+            If Not IsDBNull(rd.Item("LAST_DATE_S")) Then LAST_DATE_S_In = DECODE_Date(rd.Item("LAST_DATE_S"), 2)
+            If Not IsDBNull(rd.Item("LAST_DATE_L")) Then LAST_DATE_L_In = DECODE_Date(rd.Item("LAST_DATE_L"), 2)
 
             If Me.m_HQSJobEditable Then
                 LAST_DATE_S_In = dtpDueDate.Value

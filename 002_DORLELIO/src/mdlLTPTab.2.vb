@@ -151,7 +151,7 @@ Partial Module mdlLTPTab
         rdCopy = setDataReader(cmdShip)
         If rdCopy.Read Then
             frmMain.lblApplovedBy_LTP.Text = DECODE_Str(rdCopy("APPROVE_USER"))
-            frmMain.lblApplovedOn_LTP.Text = Format(DECODE_Date(rdCopy("APPROVE_DATE")), glbAppOpt.strDATE_FMT)
+            frmMain.lblApplovedOn_LTP.Text = DECODE_Date(rdCopy("APPROVE_DATE"), 5)
 
         Else
             frmMain.lblApplovedBy_LTP.Text = ""

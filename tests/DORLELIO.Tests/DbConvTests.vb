@@ -77,6 +77,33 @@ Public Class DbConvTests
         Check.IsTrue(Not File.Exists(userIni), "the user's PMSC.ini of the SBS mode removed")
     End Sub
 
+    ' A folder that can't be made leaves the form usable; a failed conversion is reported as such, CSV copy or not.
+    <Test> Public Sub InstallFailuresAreReportedAndLeaveTheFormUsable()
+        TestEnv.Start()
+        Dim root As String = NewDirs("/nowhere")
+        File.WriteAllText(Path.Combine(Tool.g_InstDir, "Database", "ConvertTable.csv"), "a,b")
+        Dim old As String = Path.Combine(root, "old")
+        Directory.CreateDirectory(old)
+        File.WriteAllText(Path.Combine(old, "ADMAXC_DB.mdb"), "old system db")
+        Dim cwd As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = root      ' the C:\PMSwithLCA folders are made here
+        Using f As New DBConvDORLELIO.frmInstDB
+            f.Show()
+            f.txtOutDBPath.Text = Path.Combine(Tool.g_InstDir, "PMSC.ini", "db")
+            TestEnv.OnDialogs(Yes, OK)
+            f.btnStart.PerformClick()
+            Check.AreEqual("Can not make new DB folder.", Tool.g_strMsg, "folder under a file refused")
+            Check.IsTrue(f.btnStart.Enabled AndAlso f.btnExit.Enabled AndAlso f.btnBrowse2.Enabled, "buttons usable again")
+            f.rbtnREPLDB.Checked = True
+            f.txtInDBPath.Text = old
+            f.txtOutDBPath.Text = Path.Combine(root, "db")
+            TestEnv.OnDialogs(Yes, OK)
+            f.btnStart.PerformClick()
+            Check.AreEqual("The database was not able to be set.", Tool.g_strMsg, "failed conversion reported")
+        End Using
+        Environment.CurrentDirectory = cwd
+    End Sub
+
     ' frmTool with the database type of the tool's PMSC.ini (TYPE=1): refusals, then the conversion as far as it runs
     ' here (no source .mdb: Create_CompanyREC returns False); Create_DORLELIO_DB's MySQL patch runs on MariaDB first.
     <Test> Public Sub ToolMySqlConversion()

@@ -99,6 +99,7 @@ Public Class TabTests
         Dim judge As String = New Date(Today.Year, Today.Month, 1).AddDays(-1).ToString("yyyy-MM-dd")   ' end of last month
         Check.AreEqual("1|2|0|0", CStr(TestEnv.Scalar("SELECT CONCAT(OVERDUE_E,'|',ALLITEM_E,'|',C_OVERDUE_E,'|',C_ALLITEM_E) FROM T_OVERDUE_RATE WHERE SHIP_ID=1 AND DEPT_CODE='E' AND DATE(EXPORT_DATE)='" & judge & "'")), "rate row of the judge date")
         Check.AreEqual("admin", m.lblUpdatedBy_LTP.Text, "updated by")
+        Check.AreEqual("", m.lblApplovedOn_LTP.Text, "not approved yet")
         Dim hist As Long = CLng(TestEnv.Scalar("SELECT COUNT(*) FROM T_LTP_IMP_EXP_HISTORY WHERE SHIP_ID=1 AND DEPT_CODE='E'"))
         Check.AreEqual(2L, hist, "update history row added")
         Check.IsTrue(Not m.btnUpdatePlan_LTP.Enabled, "one update a month")

@@ -283,6 +283,33 @@ Public Class WorkProcTests
         Check.IsTrue(Plan("ITEM_NAME", "H05") Is Nothing, "no H05 row")
         Check.AreEqual("Fuel pump check", CStr(Plan("ITEM_NAME", "003")), "plan added")
         Check.AreEqual("A", CStr(Plan("APPLICATION_FLAG", "003")), "marked added")
+        Check.AreEqual(#3/20/2015#, CDate(Plan("LAST_DATE_S", "003")).Date, "last done: the ship's delivery")
+    End Sub
+
+    <Test> Public Sub CancelLeavesModifyAndPreviewPrintsIntervalAndPic()
+        OpenLTP(0)
+        Dim fields As String = Nothing
+        Dim saveShown As Boolean
+        TestEnv.OnDialogs(Sub(f)
+                              Dim w = CType(f, frmWorkProc)
+                              w.btnModify.PerformClick()
+                              w.btnCancel.PerformClick()
+                              w.btnNext.PerformClick()
+                              saveShown = w.btnSave.Visible
+                              If saveShown Then w.btnCancel.PerformClick()
+                              WorkReportTests.OnDialog(Function(x) TypeOf x Is dlgReportViewer,
+                                                       Sub(v)
+                                                           Dim r = CType(v, dlgReportViewer).p_targetReport
+                                                           fields = r.Fields("INTERVALUNIT").Value & "|" & r.Fields("DEPTPIC").Value
+                                                           v.Close()
+                                                       End Sub)
+                              w.btnPreview.PerformClick()
+                              w.btnClose.PerformClick()
+                          End Sub)
+        Forms.frmMain.btnWP_LTP.PerformClick()
+        Forms.frmMain.Hide()
+        Check.IsTrue(Not saveShown, "after Cancel, Next shows the next plan for viewing, not modify")
+        Check.AreEqual("6M|E2", fields, "interval and PIC of the plan")
     End Sub
 
     <Test> Public Sub DeleteMarksThePlanAndSecondDeleteRestoresIt()
