@@ -272,7 +272,7 @@ Namespace Global.DataDynamics.ActiveReports.Document
                     idx = Math.Max(0, pd.PrinterSettings.FromPage - 1)
                     last = Math.Min(last, pd.PrinterSettings.ToPage - 1)
                 End If
-                AddHandler pd.QueryPageSettings, Sub(s, e)
+                Dim pageSetup As QueryPageSettingsEventHandler = Sub(s, e)
                                                      Dim p As Page = Pages(idx)
                                                      e.PageSettings.Landscape = p.Width > p.Height
                                                      Dim w As Integer = CInt(Math.Min(p.Width, p.Height) * 100), h As Integer = CInt(Math.Max(p.Width, p.Height) * 100)
@@ -280,9 +280,13 @@ Namespace Global.DataDynamics.ActiveReports.Document
                                                          e.PageSettings.PaperSize = New PaperSize("Report", w, h)
                                                      End If
                                                  End Sub
+                AddHandler pd.QueryPageSettings, pageSetup
+                ' Mono's printing takes orientation and paper only from the default page settings: set them from the first page
+                pageSetup(pd, New QueryPageSettingsEventArgs(pd.DefaultPageSettings))
                 AddHandler pd.PrintPage, Sub(s, e)
-                                             e.Graphics.PageUnit = GraphicsUnit.Pixel
-                                             Dim sc As Single = e.Graphics.DpiX
+                                             ' in points: Mono's print surface places and sizes text wrongly (or drops it) in pixels
+                                             e.Graphics.PageUnit = GraphicsUnit.Point
+                                             Dim sc As Single = 72
                                              Dim hx As Single = e.PageSettings.HardMarginX / 100.0! * sc
                                              Dim hy As Single = e.PageSettings.HardMarginY / 100.0! * sc
                                              Pages(idx).Draw(e.Graphics, sc, -hx, -hy)

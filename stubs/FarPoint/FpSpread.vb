@@ -329,6 +329,14 @@ Namespace Global.FarPoint.Win.Spread
             Next
             If row < 0 Then Return HitArea.None
             If p.X < rw Then Return HitArea.RowHeader
+            ' a click anywhere in a span hits the span's anchor cell, as the painter draws it
+            Dim r0 = row, c0 = col, hr = rows.FindIndex(Function(k) k.Key = r0), hc = cols.FindIndex(Function(k) k.Key = c0)
+            For a = 0 To hr
+                For b = 0 To hc
+                    Dim cell = sh.Cells(rows(a).Key, cols(b).Key)
+                    If a + cell.RowSpan > hr AndAlso b + cell.ColumnSpan > hc Then row = rows(a).Key : col = cols(b).Key : Return HitArea.Cell
+                Next
+            Next
             Return If(col >= 0, HitArea.Cell, HitArea.None)
         End Function
 

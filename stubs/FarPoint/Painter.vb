@@ -176,7 +176,7 @@ Namespace Global.FarPoint.Win.Spread
         End Sub
     End Module
 
-    ' Prints a sheet page by page (rows that fit on a page, columns cut at the page width), through the preview dialog when one was set.
+    ' Prints a sheet page by page (rows that fit on a page, columns cut at the page width), through the preview dialog when PrintInfo.Preview is set and one was given.
     Friend Class SheetPrinter
         Private ReadOnly spread As FpSpread
         Private ReadOnly sheet As SheetView
@@ -197,7 +197,7 @@ Namespace Global.FarPoint.Win.Spread
                 If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then Throw New System.Drawing.Printing.InvalidPrinterException(doc.PrinterSettings)
                 AddHandler doc.BeginPrint, Sub() p.nextRow = 0
                 AddHandler doc.PrintPage, AddressOf p.PrintPage
-                If spread.PreviewDialog IsNot Nothing Then
+                If pi.Preview AndAlso spread.PreviewDialog IsNot Nothing Then
                     spread.PreviewDialog.Document = doc
                     spread.PreviewDialog.ShowDialog()
                 ElseIf pi.ShowPrintDialog Then

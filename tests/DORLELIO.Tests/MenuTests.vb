@@ -161,7 +161,7 @@ Public Class MenuTests
                               total = v0.GetValue(12, 29) & "/" & v0.GetValue(12, 30) & " " & v0.GetValue(14, 29)
                               o.btnClose.PerformClick()
                           End Sub)
-        ClickCell(f.sprIEHOS_SBS, 0, COLOUTSTDG_EXP)
+        ClickCell(f.sprIEHOS_SBS, 0, COLOUTSTDG_EXP + 2)   ' the third column of the button's span
         Check.AreEqual(1, sheet, "critical button opens the critical sheet")
         Check.AreEqual("E1010000,E1010000,E1020000", critical, "critical sheet: the critical equipment's jobs")
         Check.AreEqual("1/5 20", total, "October total of the non-critical sheet: 1 outstanding of 5 planned")

@@ -82,4 +82,29 @@ Public Class ReportViewerTests
         Check.IsTrue(text.Contains("Main engine fuel valve inspection"), "the plan's rows")
         Check.IsTrue(TestEnv.Messages.Contains("PDF was output normally."), "user told")
     End Sub
+
+    ' The raw PDF that the printer "PDF" (cups-pdf, ~/PDF) writes for a job sent after since; "" if none within 30 s.
+    Friend Shared Function PrintedPdf(ByVal since As Date) As String
+        Dim dir As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        For i = 1 To 60
+            Threading.Thread.Sleep(500)
+            Dim f = If(Directory.Exists(dir), New DirectoryInfo(dir).GetFiles("*.pdf").FirstOrDefault(Function(x) x.LastWriteTime >= since), Nothing)
+            If f IsNot Nothing AndAlso File.ReadAllText(f.FullName).TrimEnd().EndsWith("%%EOF") Then Return File.ReadAllText(f.FullName)
+        Next
+        Return ""
+    End Function
+
+    <Test> Public Sub LongTermPlanPrintsLandscapeWithText()
+        ShowMain(0)
+        Forms.frmMain.tabMain.SelectedIndex = 1
+        setLTPTab()
+        Dim since = Date.Now.AddSeconds(-1)
+        TestEnv.OnDialogs(Sub(d) CType(d.AcceptButton, Button).PerformClick())   ' the print dialog's OK
+        Forms.frmMain.btnPrint_LTP.PerformClick()
+        Forms.frmMain = Nothing
+        Dim pdf = PrintedPdf(since)
+        Dim box = Text.RegularExpressions.Regex.Match(pdf, "/MediaBox \[0 0 (\d+) (\d+)\]")
+        Check.IsTrue(box.Success AndAlso CInt(box.Groups(1).Value) > CInt(box.Groups(2).Value), "landscape page printed")
+        Check.IsTrue(pdf.Contains("/Type/Font"), "the page carries text")
+    End Sub
 End Class
