@@ -202,8 +202,8 @@ Public Class frmEquipDetail
         Dim bef As Integer, aft As Integer
 
         If True = saveMaster() Then
-            Call setEquipCombo()
             m_EditMode = 0
+            Call setEquipCombo()
             Call setEquipRunHour(frmMain.rbtnRunH2.Checked, False)
             Call setDispMode()
             sprObj = frmMain.sprERH
@@ -241,6 +241,7 @@ Public Class frmEquipDetail
         Call cmb_DrawItemSub(sender, e, 2, haba1)
     End Sub
     Private Sub cmbEquip_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbEquip.SelectedIndexChanged
+        If m_EditMode <> 2 Then Exit Sub
         txtCode.Text = cmbEquip.SelectedValue
         txtName.Text = cmbEquip.Text
         Call getEquipData(txtCode.Text)

@@ -119,7 +119,7 @@ Partial Public Class frmWorkRep
         If info IsNot Nothing Then
             Dim lst As List(Of String) = IIf(isHQS, info.hqs_attachments, info.sbs_attachments)
             For i As Integer = 0 To arr.Length - 1
-                arr(i) = IIf(lst IsNot Nothing AndAlso i < lst.Count, lst(i), "")
+                arr(i) = If(lst IsNot Nothing AndAlso i < lst.Count, lst(i), "")
             Next
         End If
         ViewOnlyAttachmensts = True

@@ -299,7 +299,7 @@ Partial Public Class frmWorkRep
         Else
             btnModify.Visible = True
 
-            ' Ashore, an HQS job hides both Modify and Delete. On board, Delete is hidden and
+            ' On board, an HQS job hides both Modify and Delete. Ashore, Delete is hidden and
             ' Modify stays visible. A SYSMODE other than ALL, HEAD or VESSEL leaves btnDelete as
             ' it was.
             Select Case (glbAppInfo.SYSMODE)
@@ -404,7 +404,7 @@ Partial Public Class frmWorkRep
                 TroubleTabP3.BackColor = System.Drawing.Color.PaleGreen
                 PostponeTabP1.BackColor = System.Drawing.Color.PaleGreen
 
-                ' The report type can be switched during a modify only ashore. On board the option
+                ' The report type can be switched during a modify only on board. Ashore the option
                 ' buttons keep the AutoCheck value they already had, which setDefaultView sets to
                 ' False.
                 Select Case (glbAppInfo.SYSMODE)
@@ -866,7 +866,7 @@ Partial Public Class frmWorkRep
                             cmbNKWR_TR2.Enabled = True
                         End If
 
-                    ' On board, a modify explicitly re-locks the equipment code and item, because
+                    ' Ashore, a modify explicitly re-locks the equipment code and item, because
                     ' this method does not reset them and an earlier call may have left them
                     ' unlocked.
                     Case Else
@@ -884,7 +884,7 @@ Partial Public Class frmWorkRep
                             txtlItem_TR.ReadOnly = True
                         End If
 
-                        ' In this branch only an HQS job on board unlocks fields, and almost all
+                        ' In this branch only an HQS job ashore unlocks fields, and almost all
                         ' of them are on the repair tab. The trouble and postpone tabs keep their
                         ' read-only state, apart from the two trouble fields below.
                         If (glbHQSJob = True) And (glbAppInfo.SYSMODE = AppSysMode.VESSEL) Then

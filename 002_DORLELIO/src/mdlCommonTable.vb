@@ -231,8 +231,8 @@ Module mdlCommonTable
         _MANILA = 2
     End Enum
     Public Enum AppSysMode
-        VESSEL = 0
-        HEAD = 1
+        VESSEL = 1
+        HEAD = 0
         ALL = 2
     End Enum
     Public Enum APPMODE
@@ -357,8 +357,8 @@ Module mdlCommonTable
         FreeReport = 1
     End Enum
     Public Enum DorlelioWorkRepType
-        Repair = 0
-        FreeRepair = 1
+        Repair = 1
+        FreeRepair = 0
     End Enum
     Public Enum EnumWorkRepTab
         Repair = 0

@@ -129,6 +129,7 @@ Namespace Global.FarPoint.Win.Spread
 
         ' ---- layout ----
         Friend Sub SheetChanged(ByVal sheet As SheetView)
+            If sheet Is editSheet AndAlso editRow >= sheet.RowCount Then CancelCellEditing()   ' the edited row is gone with its editor
             If sheet Is ActiveSheet Then RefreshView()
         End Sub
         Public Shadows Sub SuspendLayout()

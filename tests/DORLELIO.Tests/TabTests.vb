@@ -272,13 +272,36 @@ Public Class TabTests
         CloseMain()
     End Sub
 
+    ' The equipment detail's Modify and Save writes the model and shows the saved row again.
+    <Test> Public Sub EquipmentDetailSaveShowsTheSavedRow()
+        Dim m = OpenMain(0, "admin")
+        TestEnv.Exec("UPDATE M_OPTION SET OPTION_FLAG7=1", "admax_db")
+        m.tabMain.SelectedIndex = 4
+        Application.DoEvents()
+        m.sprERH.Sheets(0).ActiveRowIndex = 1
+        Dim shown As String = Nothing
+        TestEnv.OnDialogs(Sub(f)
+                              Dim d = CType(f, frmEquipDetail)
+                              d.btnModify.PerformClick()
+                              d.txtModel.Text = "6DK-28"
+                              d.btnSave.PerformClick()
+                              shown = d.txtCode.Text & "|" & d.txtModel.Text & "|" & CStr(m.sprERH.Sheets(0).GetValue(m.sprERH.Sheets(0).ActiveRowIndex, 0))
+                              d.btnClose.PerformClick()
+                          End Sub)
+        m.btnDetail_ERH.PerformClick()
+        Check.AreEqual("6DK-28", Equip("E1020000", "EQUIP_MODEL"), "model saved")
+        Check.AreEqual("E1020000|6DK-28|E1020000", shown, "saved row shown")
+        CloseMain()
+    End Sub
+
     <Test> Public Sub RunHoursFromSeaNavi()
         Dim m = OpenMain(0, "admin")
         m.tabMain.SelectedIndex = 4
         Application.DoEvents()
         m.btnUpdate_ERH.PerformClick()
         Check.IsTrue(m.btnSN2Link.Visible, "Sea-Navi button in edit mode")
-        TypeAndPress(m, Nothing, m.btnSN2Link)
+        CType(m.sprERH.EditingControl, TextBox).Text = "600"      ' the month typed in the open editor, then the load
+        m.btnSN2Link.PerformClick()
         Dim t As Long = (New DateTimeOffset(m.dtpUpdateon_ERH.Value.Date, glbUtcOffset).ToUnixTimeSeconds() \ 3600) * 3600
         Dim expected As Long = CLng(Math.Floor(52000 + 18 * (t - New DateTimeOffset(2024, 1, 1, 0, 0, 0, TimeSpan.Zero).ToUnixTimeSeconds()) / 86400.0))
         TypeAndPress(m, Nothing, m.btnSave_ERH)

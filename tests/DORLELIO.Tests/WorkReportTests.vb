@@ -28,6 +28,7 @@ Public Class WorkReportTests
         Forms.frmMain.dtpWorkDate_STP.Value = wk
         Dim res = OpenReport(0, Sub(f)
                                     Check.AreEqual("E1010000", f.txtlEquipCode_RM.Text, "equipment of the row")
+                                    Check.IsTrue(f.optPostpone.Visible AndAlso Not f.lblFreeRepTitle.Visible, "postpone offered, no free-report title")
                                     f.txtShipsComment_RM.Text = "valves cleaned"
                                     f.btnSave.PerformClick()
                                 End Sub)
@@ -107,6 +108,49 @@ Public Class WorkReportTests
         trh = New TRHManager
         trh.FromJson(CStr(TestEnv.Scalar("SELECT TR_HISTORY FROM M_REPORT WHERE REPORT_ID=" & id)))
         Check.AreEqual(2, trh.GetHistoryCount(), "new history entry")
+    End Sub
+
+    ' On board a Modify from the work history opens the ship's comments for editing, not the company's.
+    <Test> Public Sub ShipsCommentIsSavedOnBoard()
+        OpenSTP()
+        Forms.frmMain.tabMain.SelectedIndex = 3
+        setWorkHistory()
+        Forms.frmMain.sprWH.Sheets(0).ActiveRowIndex = TabTests.FindRow(Forms.frmMain.sprWH.Sheets(0), 2, "E2010000", "001")
+        TestEnv.OnDialogs(Sub(f)
+                              Dim w = CType(f, frmWorkRep)
+                              Check.IsTrue(w.txtCompanyComment_RM.ReadOnly, "company's comment locked")
+                              If Not w.txtShipsComment_RM.ReadOnly Then w.txtShipsComment_RM.Text = "Boiler blown down twice."
+                              w.btnSave.PerformClick()
+                              w.btnClose.PerformClick()
+                          End Sub)
+        Forms.frmMain.btnModify_WH.PerformClick()
+        Forms.frmMain.Hide()
+        Check.AreEqual("Boiler blown down twice.", CStr(TestEnv.Scalar("SELECT SHIPS_COMMENT FROM M_REPORT WHERE REPORT_ID=2")), "ship's comment saved")
+    End Sub
+
+    ' The Attach button of an earlier trouble-history row lists that entry's files, view only.
+    <Test> Public Sub AttachOfAnEarlierHistoryRowListsItsFiles()
+        OpenSTP()
+        TestEnv.Exec("UPDATE M_OPTION SET OPTION_FLAG17=1", "admax_db")
+        TestEnv.Exec("UPDATE M_REPORT SET TR_HISTORY='[{""history_id"":""h2"",""seq"":2,""sbs_input_date"":""2026/10/20"",""sbs_attachments"":[],""hqs_attachments"":[]}," &
+                     "{""history_id"":""h1"",""seq"":1,""sbs_input_date"":""2026/10/02"",""sbs_attachments"":[""leak.jpg""],""hqs_attachments"":[]}]', APPROVE_FLAG=0 WHERE REPORT_ID=3")
+        Forms.frmMain.tabMain.SelectedIndex = 3
+        setWorkHistory()
+        Forms.frmMain.sprWH.Sheets(0).ActiveRowIndex = TabTests.FindRow(Forms.frmMain.sprWH.Sheets(0), 2, "E1020000", "001")
+        Dim listed As String = Nothing
+        TestEnv.OnDialogs(Sub(f)
+                              Dim w = CType(f, frmWorkRep)
+                              OnDialog(Function(x) TypeOf x Is dlgAttachment, Sub(d)
+                                                                                  listed = CStr(CType(d, dlgAttachment).lstAttachment.Items(0))
+                                                                                  d.Close()
+                                                                              End Sub)
+                              w.tabWR.SelectedTab = w.TroubleTabP2_2
+                              TabTests.ClickCell(w.sprCSP_TR2, 1, EnumTRHistory.SBS_ATTACHMENT)
+                              w.Close()
+                          End Sub)
+        Forms.frmMain.btnModify_WH.PerformClick()
+        Forms.frmMain.Hide()
+        Check.AreEqual("leak.jpg", listed, "earlier entry's file listed")
     End Sub
 
     <Test> Public Sub ApproverApprovesAReport()
