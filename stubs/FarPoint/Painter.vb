@@ -169,9 +169,12 @@ Namespace Global.FarPoint.Win.Spread
                 sf.LineAlignment = If(va = CellVerticalAlignment.Top, StringAlignment.Near, If(va = CellVerticalAlignment.Bottom, StringAlignment.Far, StringAlignment.Center))
                 sf.Trimming = StringTrimming.Character
                 If singleLine AndAlso Not s.Contains(vbLf) Then sf.FormatFlags = StringFormatFlags.NoWrap
+                ' the printer draws in points scaled by 0.72 (SheetPrinter): the font is enlarged to keep its size
+                Dim f As Font = If(g.PageUnit = GraphicsUnit.Point, New Font(font.FontFamily, font.SizeInPoints / 0.72F, font.Style, GraphicsUnit.Point), font)
                 Using b As New SolidBrush(fore)
-                    g.DrawString(s, font, b, New RectangleF(rect.X + 2, rect.Y + 1, rect.Width - 4, rect.Height - 2), sf)
+                    g.DrawString(s, f, b, New RectangleF(rect.X + 2, rect.Y + 1, rect.Width - 4, rect.Height - 2), sf)
                 End Using
+                If f IsNot font Then f.Dispose()
             End Using
         End Sub
     End Module
@@ -214,6 +217,9 @@ Namespace Global.FarPoint.Win.Spread
             Dim pi = sheet.PrintInfo
             Dim st = e.Graphics.Save()
             Dim zoom = If(pi.ZoomFactor > 0, pi.ZoomFactor, 1.0F)
+            ' in points scaled back to 1/100 inch: Mono's print surface drops or misplaces text in 1/100 inch (DrawText enlarges the fonts)
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
             e.Graphics.TranslateTransform(e.MarginBounds.X, e.MarginBounds.Y)
             e.Graphics.ScaleTransform(zoom, zoom)
             Dim area As New Rectangle(0, 0, CInt(e.MarginBounds.Width / zoom), CInt(e.MarginBounds.Height / zoom))
