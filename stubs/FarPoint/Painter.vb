@@ -169,8 +169,8 @@ Namespace Global.FarPoint.Win.Spread
                 sf.LineAlignment = If(va = CellVerticalAlignment.Top, StringAlignment.Near, If(va = CellVerticalAlignment.Bottom, StringAlignment.Far, StringAlignment.Center))
                 sf.Trimming = StringTrimming.Character
                 If singleLine AndAlso Not s.Contains(vbLf) Then sf.FormatFlags = StringFormatFlags.NoWrap
-                ' the printer draws in points scaled by 0.72 (SheetPrinter): the font is enlarged to keep its size
-                Dim f As Font = If(g.PageUnit = GraphicsUnit.Point, New Font(font.FontFamily, font.SizeInPoints / 0.72F, font.Style, GraphicsUnit.Point), font)
+                ' the printer draws in points scaled back to 1/100 inch (SheetPrinter): the font is enlarged to keep its size
+                Dim f As Font = If(g.PageUnit = GraphicsUnit.Point, New Font(font.FontFamily, font.SizeInPoints / SheetPrinter.PointsPerUnit, font.Style, GraphicsUnit.Point), font)
                 Using b As New SolidBrush(fore)
                     g.DrawString(s, f, b, New RectangleF(rect.X + 2, rect.Y + 1, rect.Width - 4, rect.Height - 2), sf)
                 End Using
@@ -181,6 +181,8 @@ Namespace Global.FarPoint.Win.Spread
 
     ' Prints a sheet page by page (rows that fit on a page, columns cut at the page width), through the preview dialog when PrintInfo.Preview is set and one was given.
     Friend Class SheetPrinter
+        ' points in the 1/100 inch that the page layout is measured in
+        Friend Const PointsPerUnit As Single = 0.72F
         Private ReadOnly spread As FpSpread
         Private ReadOnly sheet As SheetView
         Private nextRow As Integer
@@ -219,7 +221,7 @@ Namespace Global.FarPoint.Win.Spread
             Dim zoom = If(pi.ZoomFactor > 0, pi.ZoomFactor, 1.0F)
             ' in points scaled back to 1/100 inch: Mono's print surface drops or misplaces text in 1/100 inch (DrawText enlarges the fonts)
             e.Graphics.PageUnit = GraphicsUnit.Point
-            e.Graphics.ScaleTransform(0.72F, 0.72F)
+            e.Graphics.ScaleTransform(PointsPerUnit, PointsPerUnit)
             e.Graphics.TranslateTransform(e.MarginBounds.X, e.MarginBounds.Y)
             e.Graphics.ScaleTransform(zoom, zoom)
             Dim area As New Rectangle(0, 0, CInt(e.MarginBounds.Width / zoom), CInt(e.MarginBounds.Height / zoom))
