@@ -670,6 +670,8 @@ Partial Class frmMain
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(8).Locked = True
+            .Columns.Get(9).Locked = True
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60
@@ -784,6 +786,8 @@ Partial Class frmMain
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(8).Locked = True
+            .Columns.Get(9).Locked = True
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60
@@ -898,6 +902,8 @@ Partial Class frmMain
             .Columns.Get(3).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType()
             .Columns.Get(8).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             .Columns.Get(9).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            .Columns.Get(8).Locked = True
+            .Columns.Get(9).Locked = True
             .Columns.Get(0).Width = 30
             .Columns.Get(1).Width = 200
             .Columns.Get(2).Width = 60

@@ -90,6 +90,9 @@ Public Class MenuTests
         Check.IsTrue(Not f.btnIMP_HQS.Enabled AndAlso Not f.btnEXP_HQS.Enabled AndAlso f.tabIEH_HQS.SelectedIndex = 1, "PST has data check: exchange closed")
         ClickCell(f.sprSHIP_HQS, 0, COLSHIP_SELCHK)
         Check.AreEqual("PST", GetINIValue("SHIPDISP", "SEL", ""), "unticked OPR left out of SHIPDISP/SEL")
+        Check.IsTrue(Not CBool(f.sprSHIP_HQS.Sheets(0).GetValue(0, COLSHIP_SELCHK)), "OPR's box stays empty")
+        f.rbtnSHIPdisp2_HQS.Checked = True
+        Check.AreEqual("PST", Col(f.sprSHIP_HQS, COL_SHIP_ABR), "Selected Ships: the ticked ship alone")
         f.Hide()
     End Sub
 
