@@ -1070,7 +1070,7 @@ Partial Public Class clsDBConv
                                 ' arrStrHoge into the next slots. For example, with critical
                                 ' code "C", a plan code of "BCD" gives 'A', then "BD" becomes
                                 ' 'H' and 'J'.
-                                If strWork.IndexOf(strCriticalCode) >= 0 Then
+                                If strCriticalCode <> "" AndAlso strWork.IndexOf(strCriticalCode) >= 0 Then
                                     strWork = Replace(strWork, strCriticalCode, "")
                                     INSTR = INSTR & "'A',"
                                 Else
@@ -1766,9 +1766,9 @@ Partial Public Class clsDBConv
 
             CMD.ExecuteNonQuery()
 
-            ' The table is looked for in ADMAXC_DB.mdb in the input folder, but it is read
-            ' through DBACCESS, which may be DORLELIO_SystemDB.mdb.
-            If MDBTableExists(m_InPath & "\ADMAXC_DB.mdb", "M_EQUIP_CONV") = True Then
+            ' The table is looked for in the same system database file that DBACCESS was
+            ' opened on, and it is read through DBACCESS.
+            If MDBTableExists(If(File.Exists(m_InPath & "\DORLELIO_SystemDB.mdb"), m_InPath & "\DORLELIO_SystemDB.mdb", m_InPath & "\ADMAXC_DB.mdb"), "M_EQUIP_CONV") = True Then
 
                 lngCntl = 0
 
@@ -1945,8 +1945,11 @@ Partial Public Class clsDBConv
             End If
 
 
-            ' Each ship's source file is closed before the next ship is opened.
+            ' Each ship's source file and output connection are closed before the next ship is opened.
             Call closeDatabaseOLEDB(DBFlagAccess)
+
+            Call closeDatabase(CMDP)
+            CMDP = Nothing
 
             WriteTraceLog("Create_DORLELIO_DB : [" & strShipCode & "] End " & Format(Now, "yyyy/MM/dd HH:mm:ss"), Nothing)
 
