@@ -26,7 +26,7 @@ Partial Public Class clsDBConv
                     End If
                     ' The equipment code is always quoted as text, whether or not it was
                     ' converted.
-                    strLine = strLine & "'" & chkEscapeString(convEquipCode(p_dr.GetValue(i), m_CONVF, m_BOOK, m_TCOL)) & "'"
+                    strLine = strLine & "'" & chkEscapeString(If(IsDBNull(p_dr.GetValue(i)), "", convEquipCode(p_dr.GetValue(i).ToString, m_CONVF, m_BOOK, m_TCOL))) & "'"
                     c = c + 1
                 Case Else
                     '値を連結する
