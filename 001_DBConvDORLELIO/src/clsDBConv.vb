@@ -69,6 +69,7 @@ Partial Public Class clsDBConv
 
         conn = openDatabaseOLEDB(strConn)
 
+        Try
         setCommandObjOLEDB(command, conn, "")
 
         sql = "SELECT * FROM M_COMPANY;"
@@ -84,10 +85,12 @@ Partial Public Class clsDBConv
                 wCOMPANY_CODE = reader.Item("COMPANY_CODE")
             End If
         End If
-        Call closeDataReaderOLEDB(reader)
-        Call closeDatabaseOLEDB(conn)
+        Finally
+            If reader IsNot Nothing Then Call closeDataReaderOLEDB(reader)
+            Call closeDatabaseOLEDB(conn)
 
-        subDispose(command)
+            subDispose(command)
+        End Try
 
         If g_DBType = 0 Then
             ' The template is copied only when no target file exists, so an existing database is
