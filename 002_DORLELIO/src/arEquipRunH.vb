@@ -8,6 +8,7 @@ Public Class arEquipRunH
     Dim arFCnt As Long
     Dim arField() As S_AFLD
     Dim wH As Single
+    Dim wBaseH As Single = 0
     Dim wE As String = "        "
 
     Private Structure S_AFLD 'セクション内固定項目
@@ -138,7 +139,9 @@ Public Class arEquipRunH
     ''' </summary>
     Private Sub makeHeight()
         wH = txtName.Height
-        If wH > txtCode.Height Then
+        If wBaseH = 0 Then wBaseH = txtCode.Height
+        If wH < wBaseH Then wH = wBaseH
+        If wH <> txtCode.Height Then
             txtCode.Height = wH
             txtAverageH.Height = wH
             txtTotalH.Height = wH
