@@ -151,11 +151,11 @@ Public Class arEquipRunH2
 
     ''' <summary>
     ''' txtName may grow to fit a long name. Stretching the other cells to its height keeps the row
-    ''' borders aligned. Cells are only raised here, never lowered.
+    ''' borders aligned. Cells follow its height on every row, so they also shrink back.
     ''' </summary>
     Private Sub makeHeight()
         wH = txtName.Height
-        If wH > txtCode.Height Then
+        If wH <> txtCode.Height Then
             txtCode.Height = wH
             txtActualH.Height = wH
             txtDiffTRH.Height = wH
