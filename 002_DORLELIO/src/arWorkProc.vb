@@ -412,7 +412,7 @@ Public Class arWorkProc
         '
         'chkPH
         '
-        Me.chkPH.DataField = "Worker_P"
+        Me.chkPH.DataField = "Worker_L"
         Me.chkPH.Height = 0.1889764!
         Me.chkPH.Left = 8.696851!
         Me.chkPH.Name = "chkPH"
@@ -720,6 +720,7 @@ Public Class arWorkProc
         ' One connection and one command serve every query in the loop. Only the SQL text changes
         ' per row.
         ds = openDatabase(glbCNN_SHPDB)
+        Try
         setCommandObj(cmd, ds, "")
 
         ' The sheet rows glbStartNo to glbEndNo are inclusive, e.g. 3 to 5 gives three items.
@@ -752,11 +753,11 @@ Public Class arWorkProc
                  & " AND DEPT_CODE='E'" _
                  & " AND EQUIP_CODE='" & Replace(sCode, "'", "''") & "'" _
                  & " AND ITEM_CODE='" & Replace(sItem, "'", "''") & "';"
-            ' Replace changes every "='E'" in the statement, so that literal must appear only in
-            ' the DEPT_CODE condition. With INIT_DEPT 0 the query then selects every department
+            ' Replace targets the whole DEPT_CODE condition, so the code conditions stay as they
+            ' are. With INIT_DEPT 0 the query then selects every department
             ' except 'E'.
             If glbAppInfo.INIT_DEPT = 0 Then
-                cSQL = Replace(cSQL, "='E'", "<>'E'")
+                cSQL = Replace(cSQL, " AND DEPT_CODE='E'", " AND DEPT_CODE<>'E'")
             End If
             ' DB_TYPE 0 joins text with "&" and formats with Format; other database types use CONCAT and FORMAT(x, 0).
             If glbAppInfo.DB_TYPE <> 0 Then
@@ -792,12 +793,14 @@ Public Class arWorkProc
             arFCnt += 1
         Next i
 
+        Finally
         closeDatabase(ds)
 
         subDispose(dt)
         subDispose(da)
         subDispose(cmd)
         subDispose(ds)
+        End Try
     End Sub
 
 End Class
