@@ -1042,7 +1042,7 @@ Class arWorkRepSubR
         Me.TextBox1.Border.LeftStyle = DataDynamics.ActiveReports.BorderLineStyle.Solid
         Me.TextBox1.Border.RightStyle = DataDynamics.ActiveReports.BorderLineStyle.Solid
         Me.TextBox1.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.Solid
-        Me.TextBox1.DataField = "WR_CODE"
+        Me.TextBox1.DataField = "WK_CODE"
         Me.TextBox1.Height = 0.1889764!
         Me.TextBox1.Left = 6.031497!
         Me.TextBox1.MultiLine = False
@@ -1359,7 +1359,7 @@ Class arWorkRepSubR
 
     Private Sub arWorkRepSubR_PageStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.PageStart
 
-        If Microsoft.VisualBasic.Right(txtCODE.Text, 3) = "F00" Then
+        If Microsoft.VisualBasic.Right(arField.Code, 3) = "F00" Then
             lblFree.Visible = True
         Else
             lblFree.Visible = False
@@ -1483,6 +1483,7 @@ Class arWorkRepSubR
         Dim varITCD As String = ""
 
         varCnn = openDatabase(glbCNN_SHPDB)  'CHG 2009/10/22 () OPEN
+        Try
 
         Call setCommandObj(varCmd, varCnn, "")
 
@@ -1551,6 +1552,7 @@ Class arWorkRepSubR
         arField.PR = CBool(tblWork.Rows(0).Item("PENDING_REPAIR"))
         arField.WK_CODE = getNKCODE(1, tblWork.Rows(0).Item("WORK_RESULT_CODE"))
 
+        Finally
         'DBクローズ
         closeDatabase(varCnn)       'ADD 2009/10/22 () CLOSE
 
@@ -1558,6 +1560,7 @@ Class arWorkRepSubR
         Call subDispose(tblWork)
         Call subDispose(varDtr)
         Call subDispose(varCmd)
+        End Try
 
         arFCnt = 1
     End Sub
