@@ -184,10 +184,10 @@ Public Class arWorkRepSubT
     '機能：フリーレポートの時ラベル書き換え
     '*************************************************************************
     'フリーレポートの処理 2009.04.15
-    If Right(txtCODE.Text, 3) = "F00" Then
+    If Right(arField.Code, 3) = "F00" Then
       ' A code whose last three characters are "F00" is treated as a free report. It shows the
-      ' free-report label and hides the next due date pair. The check reads whatever txtCODE holds
-      ' when each page starts.
+      ' free-report label and hides the next due date pair. The check reads the report's code,
+      ' which is set before the first page starts.
       lblFree.Visible = True
       lblNextDate.Visible = False
       txtNextDate.Visible = False
@@ -363,6 +363,7 @@ Public Class arWorkRepSubT
     Dim stritem As String = ""
 
     cnn = openDatabase(glbCNN_SHPDB)                            'SHIPDBの場合
+    Try
     setCommandObj(cmd, cnn, "")                                 'SQLCMD作成
 
     'CODE、ITEM取得
@@ -442,7 +443,8 @@ Public Class arWorkRepSubT
     arField.MeReductionH = dTbl.Rows(0)("ME_REDUC_HOUR")        '主機減速時間
     arField.DelayH = dTbl.Rows(0)("DELAY_HOUR")                 '修理による遅延時間
     arField.CargoDelayH = dTbl.Rows(0)("CARGO_DELAY_HOUR")      '荷役による遅延時間
-
+    arField.TroubleParts = DECODE_Str(dTbl.Rows(0)("TROUBLE_PARTS"), 0)        '故障部品
+    arField.TroublePoint = DECODE_Str(dTbl.Rows(0)("TROUBLE_POINT"), 0)        '故障点
     arField.OutlineTrouble = DECODE_Str(dTbl.Rows(0)("OUTLINE_TROUBLE"), 0)    '故障状況の概要
     arField.PresumedCause = DECODE_Str(dTbl.Rows(0)("PRESUMED_CAUSE"), 0)       '推定原因
     arField.ConterMeasure = DECODE_Str(dTbl.Rows(0)("COUNTERMEASURES"), 0)      '対策及び処置
@@ -462,10 +464,12 @@ Public Class arWorkRepSubT
     arField.NK_DPCODE = getNKCODE(4, dTbl.Rows(0)("NK_DISPOSAL_CODE"))
     arField.NK_WRCODE = getNKCODE(5, dTbl.Rows(0)("NK_WORKRESULT_CODE"))
 
+    Finally
     closeDatabase(cnn)                                          'DBの切断
     Call subDispose(dTbl)                                       'DataTable破棄
     Call subDispose(adp)                                        'DataAdapter破棄
     Call subDispose(cmd)                                        'SQLCMD破棄
+    End Try
 
     ' Set only at the very end, after every field of arField is filled. FetchData compares its
     ' record counter to this value, so the report yields exactly one record, and none before this
