@@ -82,7 +82,7 @@ Partial Public Class dlgFilter
             ' Both bounds must be filled and numeric; if either is missing or not a number, no
             ' interval condition is added at all.
             If Not txtIntvF_PLN.Text = "" And Not txtIntvT_PLN.Text = "" And IsNumeric(txtIntvF_PLN.Text) And IsNumeric(txtIntvT_PLN.Text) Then
-                glbFilter.StrWhere &= " AND M_PLAN.INTERV BETWEEN " & txtIntvF_PLN.Text & " AND " & txtIntvT_PLN.Text
+                glbFilter.StrWhere &= " AND M_PLAN.INTERV BETWEEN " & CDbl(txtIntvF_PLN.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND " & CDbl(txtIntvT_PLN.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             End If
         End If
 
