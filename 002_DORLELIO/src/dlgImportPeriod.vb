@@ -34,6 +34,7 @@ Public Class dlgImportPeriod
         Dim sSQL As String
 
         cn = openDatabaseOLEDB(glbCNN_IMPDB)
+        Try
 
         ' TOP 1 with descending EXECUTE_DATE picks the most recent history row.
         sSQL = "SELECT TOP 1 * FROM T_WR_IMP_EXP_HISTORY "
@@ -50,12 +51,13 @@ Public Class dlgImportPeriod
             Me.PeriodFrom.Text = convDateStr(rs.Item("FROM_DATE"))
             Me.PeriodTo.Text = convDateStr(rs.Item("TO_DATE"))
         End If
+        Finally
+            If rs IsNot Nothing Then closeDataReaderOLEDB(rs)
+            closeDatabaseOLEDB(cn)
 
-        closeDataReaderOLEDB(rs)
-        closeDatabaseOLEDB(cn)
-
-        subDispose(rs)
-        subDispose(cm)
+            subDispose(rs)
+            subDispose(cm)
+        End Try
 
         log.DebugFormat("[TRACE] END : {0}", System.Reflection.MethodInfo.GetCurrentMethod.Name)
     End Sub
