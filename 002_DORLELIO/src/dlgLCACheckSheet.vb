@@ -196,6 +196,9 @@ Public Class dlgLCACheckSheet
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
+        If (ListBox.SelectedIndex < 0) Then
+            Return
+        End If
         Dim fname As String
         fname = ListBox.SelectedItem
         fname = fname.Substring((fname.IndexOf("[")) + 1)
@@ -230,11 +233,11 @@ Public Class dlgLCACheckSheet
     Private Sub OpenCheckS()
 
         'プロセス
-        Dim ps As New System.Diagnostics.Process()
+        Using ps As New System.Diagnostics.Process()
         'アプリケーションパス
         ps.StartInfo.FileName = "excel.exe"
         '実行する文字列(コマンドラインパラメータ)
-        ps.StartInfo.Arguments = m_ORGFNAME
+        ps.StartInfo.Arguments = """" & m_ORGFNAME & """"
         ' ウィンドウスタイルを指定する
         ps.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
 
@@ -313,6 +316,7 @@ Public Class dlgLCACheckSheet
 
             End If
         Loop
+        End Using
 
     End Sub
 
@@ -397,6 +401,7 @@ Public Class dlgLCACheckSheet
         '★EXCELを終了する
         xlApp.Quit()
 
+        releaseComObj(xlSheet)
         releaseComObj(xlBook)
         releaseComObj(xlBooks)
         releaseComObj(xlApp)
