@@ -633,16 +633,19 @@ Public Class dlgOption
             Exit Sub
         End If
 
-        ' The mail type buttons stay enabled here. Only the user number and the settings button
-        ' follow the check box.
+        ' The user number, the settings button and the mail type buttons follow the check box.
         If chkEM.Checked = True Then
             SetINIValue("EMAIL", "USE", "1")
             numtxtUID.Enabled = True
             btnEM.Enabled = True
+            rbtnMailType1.Enabled = True
+            rbtnMailType2.Enabled = True
         Else
             SetINIValue("EMAIL", "USE", "0")
             numtxtUID.Enabled = False
             btnEM.Enabled = False
+            rbtnMailType1.Enabled = False
+            rbtnMailType2.Enabled = False
         End If
     End Sub
     '//----------------------------------------------------------------------------------------------------------------
