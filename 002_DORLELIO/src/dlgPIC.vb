@@ -256,6 +256,11 @@ Public Class dlgPIC
 
             tran.Rollback()
 
+            gclsMessageBox.Show(ex.Message, glbAppInfo.TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Call closeDatabase(cnDB)
+            Call subDispose(cmd)
+            Exit Sub
+
         End Try
 
         '/*------------------------------------------------------------------*/
