@@ -200,8 +200,9 @@ Public Class dlgPeriod
         'トランザクションの開始
         objTRN = setTransaction(objCNN, objCMD)
 
-        ' If the statement fails it is rolled back and only logged; the code below still rebuilds
-        ' the plan and closes the dialog without a message.
+        ' If the statement fails it is rolled back and logged; the user is shown a message and the
+        ' dialog stays open without rebuilding the plan.
+        Dim blnSaved As Boolean = False
         Try
             'SQL文の実行
             setCommandObj(objCMD, Nothing, strSQL)
@@ -210,6 +211,7 @@ Public Class dlgPeriod
 
             'コミット
             objTRN.Commit()
+            blnSaved = True
 
         Catch ex As Exception
 
@@ -229,6 +231,13 @@ Public Class dlgPeriod
         'オブジェクトの開放
         subDispose(objDR1)
         subDispose(objCMD)
+
+        If Not blnSaved Then
+            glbMSG = setIfLangText("The period could not be saved.", "期間を保存できませんでした。")
+            log.WarnFormat("[MESSAGE] {0}", glbMSG)
+            gclsMessageBox.Show(glbMSG, glbAppInfo.TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         ' Wait cursors cover the plan rebuild on both forms and are reset once it returns.
         Me.Cursor = Cursors.WaitCursor
