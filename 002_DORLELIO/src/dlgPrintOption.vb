@@ -84,9 +84,13 @@ Public Class dlgPrintOption
         ElseIf opt2.Checked Then
             'ページ指定
 
+            If Not IsNumeric(txtStartNo.Text) OrElse Not IsNumeric(txtEndNo.Text) Then
+                Exit Sub
+            End If
+
             glbPrintMode = 2
             ' The boxes are one-based and the globals are zero-based, so entering 5 stores 4. The
-            ' text must parse as a number for CDbl.
+            ' text must parse as a number.
             glbStartNo = CDbl(txtStartNo.Text) - 1
 
 
