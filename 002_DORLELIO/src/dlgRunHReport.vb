@@ -296,8 +296,8 @@ Partial Public Class dlgRunHReport
         Dim flist() As System.IO.FileInfo
         Dim mPath As String
         mPath = m_FTPPath
-        ' An empty path falls back to My Documents, matching the fallback in Load for mode 0.
-        If mPath = "" Then
+        ' An empty or missing path falls back to My Documents, as the browse button does.
+        If mPath = "" OrElse Not Directory.Exists(mPath) Then
             mPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         End If
         flist = My.Computer.FileSystem.GetDirectoryInfo(mPath).GetFiles("*.xml")
