@@ -143,6 +143,11 @@ Public Class dlgSMS
 
             Trans.Rollback()
 
+            Call closeDatabase(cnn)
+            Call subDispose(cmd)
+            gclsMessageBox.Show(ex.Message, glbAppInfo.TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+
         End Try
 
 
