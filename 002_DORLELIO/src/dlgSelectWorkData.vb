@@ -279,6 +279,7 @@ Public Class dlgSelectWorkData
 			If convDate(vWorkDate, 1).CompareTo(convDate(postpone_date, 1)) < 0 Then
 				strMSG = "[" & vEquip & vItem & " (" & System.IO.Path.GetFileName(p_Fname) & ")] : "
 				strMSG = strMSG & setIfLangText("'Postpone' has been already registered. Please enter Work Data after deleting 'Postpone'.", "延伸日が既に登録されています。延伸報告を削除した後に作業データを取り込んでください。")
+				Call subDispose(CMD1)
 				closeDatabase(CN)
 				log.DebugFormat("[TRACE] Return {0} : {1}", 3, System.Reflection.MethodBase.GetCurrentMethod().Name)
 				Return strMSG
@@ -299,9 +300,6 @@ Public Class dlgSelectWorkData
 			total_run_hour = calcTotalRunHRep(DR, convDate(vWorkDate, 1))
 		End If
 		Call closeDataReader(DR)
-
-		' ｲﾒｰｼﾞﾌｧｲﾙを削除
-		Call subDeleteFile(glbAttachPATH, glbAppInfo.SHIP_CODE & "-" & vEquip & vItem & "-" & vWorkDate.ToString("yyyyMMdd") & "*.*")
 
 		strSQL = "SELECT REPORT_ID FROM M_REPORT "
 		strSQL = strSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
@@ -343,11 +341,16 @@ Public Class dlgSelectWorkData
 			If CMD1.ExecuteScalar Then
 				strMSG = "[" & vEquip & vItem & " (" & System.IO.Path.GetFileName(p_Fname) & ")] : "
 				strMSG = strMSG & setIfLangText("I tried to take the Work data which is already approved in once again.", "承認済みの作業データを再度取り込もうとしました。")
+				Call subDispose(CMD1)
+				Call subDispose(CMD2)
 				closeDatabase(CN)
 				log.DebugFormat("[TRACE] Return {0} : {1}", 4, System.Reflection.MethodBase.GetCurrentMethod().Name)
 				Return strMSG
 			End If
 		End If
+
+		' ｲﾒｰｼﾞﾌｧｲﾙを削除
+		Call subDeleteFile(glbAttachPATH, glbAppInfo.SHIP_CODE & "-" & vEquip & vItem & "-" & vWorkDate.ToString("yyyyMMdd") & "*.*")
 		Dim repNewest As Boolean
 		repNewest = checkReportNewest(vEquip, vItem, curID)
 
@@ -528,6 +531,7 @@ Public Class dlgSelectWorkData
 		Call subDispose(DR)
 		Call subDispose(CMD1)
 		Call subDispose(CMD2)
+		closeDatabase(CN)
 		clsXML = Nothing
 		log.DebugFormat("[TRACE] END : {0}", System.Reflection.MethodBase.GetCurrentMethod().Name)
 		FetchData = strMSG
