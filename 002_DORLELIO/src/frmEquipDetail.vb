@@ -425,17 +425,24 @@ Public Class frmEquipDetail
         cnn1 = openDatabase(glbCNN_SYSDB)
         Call setCommandObj(cmm1, cnn1, Sql)
         dr1 = setDataReader(cmm1)
-        dr1.Read()
+        Dim hasRow As Boolean = dr1.Read()
         cmbEquip.SelectedValue = sprObj.Sheets(0).GetValue(labelRow, 0)
         If cmbEquip.SelectedValue Is Nothing Then
             cmbEquip.SelectedValue = orgEquipCode
         End If
         txtCode.Text = sprObj.Sheets(0).GetValue(labelRow, 0)
         m_PreCode = sprObj.Sheets(0).GetValue(labelRow, 0)
-        txtName.Text = DECODE_Str(dr1.Item("EQUIP_NAME"), 0)
-        txtType.Text = DECODE_Str(dr1.Item("EQUIP_TYPE"), 0)
-        txtModel.Text = DECODE_Str(dr1.Item("EQUIP_MODEL"), 0)
-        txtMaker.Text = DECODE_Str(dr1.Item("Maker_Name"), 0)
+        If hasRow Then
+            txtName.Text = DECODE_Str(dr1.Item("EQUIP_NAME"), 0)
+            txtType.Text = DECODE_Str(dr1.Item("EQUIP_TYPE"), 0)
+            txtModel.Text = DECODE_Str(dr1.Item("EQUIP_MODEL"), 0)
+            txtMaker.Text = DECODE_Str(dr1.Item("Maker_Name"), 0)
+        Else
+            txtName.Text = ""
+            txtType.Text = ""
+            txtModel.Text = ""
+            txtMaker.Text = ""
+        End If
         closeDataReader(dr1)
         closeDatabase(cnn1)
         subDispose(cmm1)
@@ -517,6 +524,8 @@ Public Class frmEquipDetail
                         End If
                     Loop
                     closeDataReader(dr1)
+                    closeDatabase(cnn1)
+                    subDispose(cnn1)
 
                     If codeDup = True Then
                         ' 既に存在する場合
@@ -586,7 +595,6 @@ Public Class frmEquipDetail
         Try
             log.InfoFormat("[DB] {0}", Sql)
             cmm1.ExecuteNonQuery()
-            trn1.Commit()
             If cascadeFlg = True Then
                 Sql = "UPDATE M_EQUIPMENT SET EQUIPMENTS_Master_ID=EQUIP_ID "
                 Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
@@ -594,10 +602,11 @@ Public Class frmEquipDetail
                 If glbAppInfo.INIT_DEPT = 0 Then
                     Sql = Replace(Sql, "='E'", "<>'E'")
                 End If
-                Call setCommandObj(cmm1, cnn1, Sql)
+                Call setCommandObj(cmm1, Nothing, Sql)
                 log.InfoFormat("[DB] {0}", Sql)
                 cmm1.ExecuteNonQuery()
             End If
+            trn1.Commit()
             Select Case m_EditMode
                 Case 1
                     ' コードが変わっているか
@@ -857,9 +866,11 @@ DELETE_END:
         cmbEquip.DataSource = cmbDT1
         cmbEquip.DrawMode = DrawMode.OwnerDrawFixed
 
-        haba1(0) = Me.CreateGraphics.MeasureString(StrDup(8, "W"), cmbEquip.Font)
+        Using g As Graphics = Me.CreateGraphics()
+            haba1(0) = g.MeasureString(StrDup(8, "W"), cmbEquip.Font)
+            haba1(1) = g.MeasureString(StrDup(50, "#"), cmbEquip.Font)
+        End Using
         haba1(0).Width += 4
-        haba1(1) = Me.CreateGraphics.MeasureString(StrDup(50, "#"), cmbEquip.Font)
         haba1(1).Width += 4
         cmbEquip.DropDownWidth = upGetHabaTotal(2, haba1) ' ドロップダウンの幅
 
