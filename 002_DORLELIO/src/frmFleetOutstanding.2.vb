@@ -83,6 +83,7 @@ Partial Public Class frmFleetOutstanding
             Catch ex As Exception
                 log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
                 log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", ex.StackTrace)
+                If r > 5 Then v.RemoveRows(r, 1)
             Finally
                 closeDatabase(obj_SHPDB_Connection)
                 subDispose(obj_SHPDB_Command)
@@ -352,6 +353,7 @@ Partial Public Class frmFleetOutstanding
                 Catch ex As Exception
                     log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
                     log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", ex.StackTrace)
+                    If r > 6 Then .RemoveRows(r, 1)
                 Finally
                     '会社のデータベースを閉じる
                     closeDatabase(obj_SHPDB_Connection)
@@ -368,7 +370,7 @@ Partial Public Class frmFleetOutstanding
                 Next
                 ' The averages go one row below the last ship, and the divisor is the number of
                 ' ships written.
-                .SetValue(r + 1, c, dbl / (r - 6))
+                If r > 6 Then .SetValue(r + 1, c, dbl / (r - 6))
             Next
 
         End With
