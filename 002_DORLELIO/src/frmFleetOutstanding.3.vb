@@ -77,6 +77,9 @@ Partial Public Class frmFleetOutstanding
 
                 Catch ex As Exception
 
+                    If idxSpr > 6 Then
+                        .RemoveRows(idxSpr, 1)
+                    End If
                     log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
                     log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", ex.StackTrace)
 
@@ -98,9 +101,8 @@ Partial Public Class frmFleetOutstanding
                 Next
 
                 ' The average goes one row below the last ship, leaving a blank row. The divisor
-                ' is the number of rows filled. With none filled it is 0/0, which for Double gives
-                ' NaN rather than an exception.
-                .SetValue(idxSpr + 1, idxElement, (iTotal / (idxSpr - 6)))
+                ' is the number of rows filled. With none filled no average is written.
+                If idxSpr > 6 Then .SetValue(idxSpr + 1, idxElement, (iTotal / (idxSpr - 6)))
 
             Next
 
@@ -133,7 +135,7 @@ Partial Public Class frmFleetOutstanding
 
 
         Dim bSuccess As Boolean
-        Dim dtLast As Date = getLTPUpdateDate(bSuccess, -1)
+        Dim dtLast As Date = getLTPUpdateDate(p_cmd.Connection, bSuccess, p_shipID)
         Dim dtFrom As Date
         Dim dtTo As Date
         If bSuccess Then
@@ -315,11 +317,11 @@ Partial Public Class frmFleetOutstanding
             '2009/04/27 インポートしていれば船から最新のインポート日付を取得
             If glbAppInfo.DB_TYPE = 0 Then
                 buf = "SELECT TOP 1 IMPORT_DATE FROM T_WR_IMP_EXP_HISTORY "
-                buf = buf & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+                buf = buf & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & CLng(aShipID) & " AND DEPT_CODE='E' "
                 buf = buf & "ORDER BY [SERIAL] DESC;"
             Else
                 buf = "SELECT IMPORT_DATE FROM T_WR_IMP_EXP_HISTORY "
-                buf = buf & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+                buf = buf & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & CLng(aShipID) & " AND DEPT_CODE='E' "
                 buf = buf & "ORDER BY SERIAL DESC LIMIT 1;"
             End If
             If aDeptCode = "D" Then
@@ -428,6 +430,9 @@ Partial Public Class frmFleetOutstanding
                     .SetValue(idxSpr, 3, 100 * iNumOverDueLeft1Day / iNumAllPlan)
                 End If
 
+                iNumAllPlan = 0
+                iNumOverDueLeft1Month = 0
+                iNumOverDueLeft1Day = 0
                 getOverDuePlanNum(strShipID, strShipCode, "E", iNumAllPlan, iNumOverDueLeft1Month, iNumOverDueLeft1Day)
                 If iNumAllPlan = 0 Then
                     .SetValue(idxSpr, 5, 0)
