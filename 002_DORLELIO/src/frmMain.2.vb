@@ -522,6 +522,7 @@ Partial Public Class frmMain
                     End If
                     AlterTable()
                     CreateAttacheFolder()
+                    glbAppInfo.SPICS_LINK = chkSPICSLINK()
                     Call SetINIValue("SYSTEM", "SHIPNO", glbAppInfo.SHIP_ID, "")
                 End If
 
@@ -633,6 +634,7 @@ Partial Public Class frmMain
         ' The preview button opens a preview; the print button prints.
         prtPrvForm.p_preview = btnSend.Equals(btnMenuPrv_SBS)
         prtPrvForm.ShowDialog(Me)
+        prtPrvForm.Dispose()
 
     End Sub
 
@@ -669,6 +671,7 @@ Partial Public Class frmMain
         End Select
 
         prtPrvForm.ShowDialog(Me)
+        prtPrvForm.Dispose()
 
     End Sub
 
