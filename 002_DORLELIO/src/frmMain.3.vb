@@ -355,6 +355,7 @@ Partial Public Class frmMain
         ' print otherwise.
         frmReportViewer.p_preview = CType(sender, Button).Equals(btnPreview_LTP)
         frmReportViewer.ShowDialog(Me)
+        frmReportViewer.Dispose()
     End Sub
 
     Private Sub sprLTP_CellClick(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprLTP.CellClick
@@ -603,6 +604,7 @@ Partial Public Class frmMain
             ' folder.
             SetINIValue(INI_SECT_PATH, INI_PATH_PDF, frmReportViewer.p_pdfOUTF)
         End If
+        frmReportViewer.Dispose()
     End Sub
 
     '----- ver1.0.4 Bug No.37 -----
@@ -697,7 +699,7 @@ Partial Public Class frmMain
             End If
 
             If sprSTP.Sheets(0).RowCount > 0 Then                          '2005/08/31 Add.
-                If sprSTP.Sheets(0).RowCount < iRow Then
+                If sprSTP.Sheets(0).RowCount <= iRow Then
                     iRow = sprSTP.Sheets(0).RowCount - 1
                 End If
                 ' The clicked row is made active again after the report change.
