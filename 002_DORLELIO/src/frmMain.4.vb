@@ -347,6 +347,7 @@ Partial Public Class frmMain
                     intC += 1
                 End If
             Next
+            ReDim Preserve Info(intC - 1)
 
             sprWH.Sheets(0).SortRows(0, sprWH.Sheets(0).RowCount, Info)
 
@@ -368,6 +369,7 @@ Partial Public Class frmMain
         }
 
         dlg.ShowDialog(Me)
+        dlg.Dispose()
 
     End Sub
 
@@ -687,6 +689,7 @@ Partial Public Class frmMain
         End If
         dlg.p_preview = wBtn.Equals(btnPreview_ERH)
         dlg.ShowDialog(Me)
+        dlg.Dispose()
     End Sub
 
     Private Sub chkRate_CheckedChanged(sender As Object, e As EventArgs) Handles chkRate.CheckedChanged
@@ -738,6 +741,7 @@ Partial Public Class frmMain
         }
 
         dlg.ShowDialog(Me)
+        dlg.Dispose()
 
     End Sub
     Private Sub sprNotice_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprNotice.CellClick
