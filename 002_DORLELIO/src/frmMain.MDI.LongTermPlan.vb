@@ -34,6 +34,7 @@ Partial Module mdlLTPTab
             log.WarnFormat("[UI] Click Yes")
 
             cnn = openDatabase(glbCNN_SHPDB)
+            Try
             Call setCommandObj(cmd, cnn, "")
 
             '------------------------------------------------------------------------------------------
@@ -115,6 +116,11 @@ Partial Module mdlLTPTab
             '------------------------------------------------------------------------------------------
             ' [ID:0000955] 2013/10/28 対応 -END-
             '------------------------------------------------------------------------------------------
+            Catch ex As Exception
+                Call closeDatabase(cnn)
+                Call subDispose(cmd)
+                Throw
+            End Try
             Call closeDatabase(cnn)
         End If
 
@@ -142,6 +148,7 @@ Partial Module mdlLTPTab
 
         Dim i, j As Integer
         Dim blnOrgCode As Boolean = False ' 1.2.0.1 B 原因・改善中間対応
+        Dim blnRemoveRows As Boolean = False
 
         ' 1.2.3.0 50 ２号機修正
         Dim strStatusFlag As String = ""
@@ -187,7 +194,7 @@ Partial Module mdlLTPTab
 
 
                     ' 1.2.0.1 B 原因・改善中間対応
-                    If Not String.IsNullOrEmpty(strItem_Code) AndAlso strItem_Code(0) = "H" Then blnOrgCode = True
+                    blnOrgCode = (Not String.IsNullOrEmpty(strItem_Code) AndAlso strItem_Code(0) = "H")
 
                     ' The row state is read before any prompt is shown. Answering No leaves both
                     ' the database and the grid mark untouched for this row.
@@ -300,6 +307,7 @@ Partial Module mdlLTPTab
                                     ' "X" is what the bottom-up loop after Commit looks for, to
                                     ' take the row out of the grid.
                                     frmMain.sprLTP.Sheets(0).SetValue(intRow + j, 0, "X")
+                                    blnRemoveRows = True
                                 Else
                                     log.WarnFormat("[UI] Click No")
                                 End If
@@ -359,7 +367,7 @@ Partial Module mdlLTPTab
             frmMain.sprLTP.Sheets(0).ClearSelection()
 
             ' 1.2.0.1 B 原因・改善中間対応
-            If getSystemFlag("SYSTEM_FLAG10") Or blnOrgCode Then
+            If getSystemFlag("SYSTEM_FLAG10") Or blnRemoveRows Then
                 ' Loop文を後ろから処理することで消えた行が 2重選択されないようにする
                 i = frmMain.sprLTP.Sheets(0).RowCount - 1
                 ' Rows are walked from the bottom up, so removing row i does not shift the indexes
