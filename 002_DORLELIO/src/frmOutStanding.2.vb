@@ -135,6 +135,7 @@ Partial Public Class frmOutStanding
         Vwr.p_targetReport = New arOutstandingRateH
         Vwr.p_preview = False
         Vwr.ShowDialog(Me)
+        Vwr.Dispose()
     End Sub
     Private Sub btnPreview_Click(sender As Object, e As EventArgs) Handles btnPreview.Click
 
@@ -151,6 +152,7 @@ Partial Public Class frmOutStanding
         Vwr.p_targetReport = New arOutstandingRateH
         Vwr.p_preview = True
         Vwr.ShowDialog(Me)
+        Vwr.Dispose()
     End Sub
 
     Private Sub btnSaveExcel_Click(sender As Object, e As EventArgs) Handles btnSaveExcel.Click
@@ -232,6 +234,7 @@ Partial Public Class frmOutStanding
         Dim S_DATE As Date = Now
 
         cnn = openDatabase(glbCNN_SHPDB)
+        Try
 
         setCommandObj(cmd, cnn, "")
 
@@ -386,11 +389,13 @@ Partial Public Class frmOutStanding
             Next
         End If
 
+        Finally
         closeDatabase(cnn)
 
         subDispose(dr)
         subDispose(dt)
         subDispose(cmd)
+        End Try
 
         log.DebugFormat("[TRACE] END : {0}", System.Reflection.MethodBase.GetCurrentMethod().Name)
     End Sub
