@@ -97,7 +97,7 @@ Public Class frmShipDelete
             trsSYS = setTransaction(cnSYS, cmSYS)
             Try
                 ' 該当シップのデータを削除
-                SQLcmd = "DELETE FROM M_SHIP WHERE SHIP_CODE='" & Replace(txtCode.Text, "'", "''") & "';"
+                SQLcmd = "DELETE FROM M_SHIP WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_CODE='" & Replace(txtCode.Text, "'", "''") & "';"
                 setCommandObj(cmSYS, Nothing, SQLcmd)
                 log.InfoFormat("[DB] {0}", SQLcmd)
 
