@@ -163,9 +163,10 @@ Partial Public Class frmWorkProc
                 Call log.ErrorFormat("[MESSAGE] An exception occurred and the transaction was rolled back.")
                 Call log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", e1.Message)
                 Call log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", e1.StackTrace)
-                ' The exception is only logged, not rethrown or shown. The grid edits made at 99,
-                ' 123 and 133 happened before the database work, so a rollback does not undo them.
+                ' The exception is only logged, not rethrown. The grid edits made above happened
+                ' before the database work, so the grid is reloaded after the rollback.
                 tcn.Rollback()
+                Call setLongTermPlan()
             End Try
         End If
 
@@ -305,6 +306,7 @@ Partial Public Class frmWorkProc
             dlg.p_targetReport = targetRep
             dlg.p_preview = False
             dlg.ShowDialog()
+            dlg.Dispose()
         End If
 
         targetRep = Nothing
@@ -332,6 +334,7 @@ Partial Public Class frmWorkProc
         dlg.p_targetReport = targetRep
         dlg.p_preview = True
         dlg.ShowDialog()
+        dlg.Dispose()
 
         dlg = Nothing
         targetRep = Nothing
@@ -356,9 +359,6 @@ Partial Public Class frmWorkProc
                 Exit Sub
             Case Keys.Back              'BackSpace
             Case Keys.Escape            'Esc
-            Case Keys.Left              'Left-Arrow
-            Case Keys.Right             'Right-Arrow
-            Case Keys.Delete            'Delete キー
             Case Else
                 Select Case txt.Name
                     Case "txtEquipCode", "txtItemCode"
@@ -507,13 +507,22 @@ Partial Public Class frmWorkProc
 
             ' Only an SPICSC.exe owned by the current user stops the launch; instances run by
             ' other users are ignored. Only the user name is compared, not the domain.
-            For Each mo As ManagementObject In MBC
-                Call mo.InvokeMethod("GetOwner", retO)
-                If CType(retO(0), String) = Environment.UserName Then
-                    ' インスタンスは、現在のユーザで起動中なのでShellは実行しない
-                    Exit Sub
-                End If
-            Next
+            Try
+                For Each mo As ManagementObject In MBC
+                    Try
+                        Call mo.InvokeMethod("GetOwner", retO)
+                        If CType(retO(0), String) = Environment.UserName Then
+                            ' インスタンスは、現在のユーザで起動中なのでShellは実行しない
+                            Exit Sub
+                        End If
+                    Finally
+                        mo.Dispose()
+                    End Try
+                Next
+            Finally
+                MBC.Dispose()
+                query.Dispose()
+            End Try
 
             ' Wait is False, so this returns at once without waiting for the program to exit.
             Shell(SPICSC_Start, AppWinStyle.MinimizedFocus, False, -1)
