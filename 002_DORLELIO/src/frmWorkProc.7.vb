@@ -30,7 +30,13 @@ Partial Public Class frmWorkProc
         cnSHP = openDatabase(glbCNN_SHPDB)
 
         Call setCommandObj(cmSHP, cnSHP, SQL)
-        rsSHP = setDataReader(cmSHP)
+        Try
+            rsSHP = setDataReader(cmSHP)
+        Catch
+            Call closeDatabase(cnSHP)
+            Call subDispose(cmSHP)
+            Throw
+        End Try
 
         If Not rsSHP.Read Then
             SQL = "INSERT INTO M_PLAN "
@@ -121,7 +127,14 @@ Partial Public Class frmWorkProc
         Call closeDataReader(rsSHP)
 
         ' Start the transaction
-        adoTrn = setTransaction(cnSHP, cmSHP)
+        Try
+            adoTrn = setTransaction(cnSHP, cmSHP)
+        Catch
+            Call closeDatabase(cnSHP)
+            Call subDispose(rsSHP)
+            Call subDispose(cmSHP)
+            Throw
+        End Try
         Try
             ' Execute the query and commit the transaction
             Call setCommandObj(cmSHP, Nothing, SQL)
@@ -129,6 +142,7 @@ Partial Public Class frmWorkProc
             cmSHP.ExecuteNonQuery()
 
             adoTrn.Commit()
+            adoTrn = Nothing
 
             If EditMode = 1 Then
                 If OldItemCode <> txtItemCode.Text Then
@@ -147,7 +161,7 @@ Partial Public Class frmWorkProc
             Call WriteTraceLog(Me.Name & " : saveWorkProc()", ex)
 
             ' Roll back the transaction
-            adoTrn.Rollback()
+            If adoTrn IsNot Nothing Then adoTrn.Rollback()
 
             '戻り値にFalseを設定
             saveWorkProc = False
