@@ -17,6 +17,7 @@ Partial Public Class frmWorkProc
         Dim tran As Object = Nothing
 
         con = openDatabase(glbCNN_SHPDB)
+        Try
 
         setCommandObj(cmd, con, "")
 
@@ -159,10 +160,10 @@ Partial Public Class frmWorkProc
             Else
                 '期間単位の変更がなかった場合、
                 '今回の実施日に基づく計画日再設定を行わない
-                strUpdSQL = strUpdSQL & "DUE_DATE_S=" & "Null,"
-                strUpdSQL = strUpdSQL & "PLAN_DATE_S=" & "Null,"
-                strUpdSQL = strUpdSQL & "DUE_DATE_L=" & "Null,"
-                strUpdSQL = strUpdSQL & "PLAN_DATE_L=" & "Null,"
+                strUpdSQL = strUpdSQL & "DUE_DATE_S=" & "DUE_DATE_S,"
+                strUpdSQL = strUpdSQL & "PLAN_DATE_S=" & "PLAN_DATE_S,"
+                strUpdSQL = strUpdSQL & "DUE_DATE_L=" & "DUE_DATE_L,"
+                strUpdSQL = strUpdSQL & "PLAN_DATE_L=" & "PLAN_DATE_L,"
             End If
 
         End If
@@ -216,10 +217,12 @@ Partial Public Class frmWorkProc
                 End If
         End Select
 
-        Call closeDatabase(con)
+        Finally
+            Call closeDatabase(con)
 
-        Call subDispose(rd)
-        Call subDispose(cmd)
+            Call subDispose(rd)
+            Call subDispose(cmd)
+        End Try
 
         log.DebugFormat("[TRACE] END : {0}", System.Reflection.MethodBase.GetCurrentMethod().Name)
 
