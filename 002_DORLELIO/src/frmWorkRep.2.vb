@@ -159,11 +159,12 @@ Partial Public Class frmWorkRep
                     chkConfirmed2By_PS.Visible = False
                     chkConfirmed2By_TR.Visible = False
 
-                    ' Unlike the ship branch, this plain label is set in every language,
-                    ' overwriting any label text set earlier.
-                    lblConfirmedBy_RM.Text = "Confirmed By"
-                    lblConfirmedBy_PS.Text = "Confirmed By"
-                    lblConfirmedBy_TR.Text = "Confirmed By"
+                    ' As in the ship branch, this plain label is set in English only.
+                    If glbAppInfo.LANG = Common.ENGLISH_LANG Then
+                        lblConfirmedBy_RM.Text = "Confirmed By"
+                        lblConfirmedBy_PS.Text = "Confirmed By"
+                        lblConfirmedBy_TR.Text = "Confirmed By"
+                    End If
                 End If
         End Select
 
@@ -265,12 +266,13 @@ Partial Public Class frmWorkRep
         Me.Dispose()
     End Sub
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
-        ' Only modify and comment modes save on close. Approve mode saves when stepping with
-        ' Prev/Next but not here.
+        ' Modify, comment and approve modes save on close, as with Prev/Next. A failed save
+        ' keeps the form open.
         Select Case cmnWorkRepEditMode
             Case EDIT_MODIFY_MODE,
-                EDIT_COMMENT_MODE
-                Call saveWorkRep(m_ReportID)
+                EDIT_COMMENT_MODE,
+                EDIT_APPROVE_MODE
+                If saveWorkRep(m_ReportID) = False Then Exit Sub
         End Select
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
