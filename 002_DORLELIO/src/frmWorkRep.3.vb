@@ -282,6 +282,7 @@ Partial Public Class frmWorkRep
             ofrmReportViewer.p_targetReport = New arWorkRep
             ofrmReportViewer.p_preview = False
             ofrmReportViewer.ShowDialog()
+            ofrmReportViewer.Dispose()
         End If
     End Sub
 
@@ -304,6 +305,7 @@ Partial Public Class frmWorkRep
         ofrmReportViewer.p_targetReport = New arWorkRep
         ofrmReportViewer.p_preview = True
         ofrmReportViewer.ShowDialog()
+        ofrmReportViewer.Dispose()
     End Sub
 
 #End Region
@@ -566,6 +568,9 @@ Partial Public Class frmWorkRep
                 glbSkipEvnt = True
                 chkDR_RM.Checked = b
                 chkDR_TR.Checked = b
+                If getOptionValue("OPTION_FLAG17") = 1 Then
+                    chkDR_TR2.Checked = b
+                End If
 
                 If b Then
                     chkAllPC_RM.Checked = False
