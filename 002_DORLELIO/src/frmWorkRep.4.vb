@@ -418,7 +418,7 @@ Partial Public Class frmWorkRep
         ' NULLToZERO turns empty input into 0. The value is rounded with thousands separators, so
         ' 1234.6 becomes "1,235" on all three tabs.
         Dim lstr As Double = NULLToZERO(CType(sender, Windows.Forms.TextBox).Text)
-        If lstr > 999999 Then lstr = 99999
+        If lstr > 999999 Then lstr = 999999
         txtTotalRunH_RM.Text = String.Format("{0:#,##0}", lstr)
         txtTotalRunH_TR.Text = txtTotalRunH_RM.Text
         txtTotalRunH_PS.Text = txtTotalRunH_RM.Text
@@ -572,15 +572,24 @@ Partial Public Class frmWorkRep
             Dim oSearcher As New System.Management.ManagementObjectSearcher(oScope, oQuery)
             Dim oCollection As System.Management.ManagementObjectCollection = oSearcher.Get()
             Dim varArgoment(0) As Object
-            For Each obj As System.Management.ManagementObject In oCollection
-                obj.InvokeMethod("GetOwner", varArgoment)
+            Try
+                For Each obj As System.Management.ManagementObject In oCollection
+                    Try
+                        obj.InvokeMethod("GetOwner", varArgoment)
 
-                ' Only an instance owned by the current Windows user blocks a new launch.
-                ' Instances owned by other users do not.
-                If CStr(varArgoment(0)) = Environment.UserName Then
-                    Exit Sub
-                End If
-            Next
+                        ' Only an instance owned by the current Windows user blocks a new launch.
+                        ' Instances owned by other users do not.
+                        If CStr(varArgoment(0)) = Environment.UserName Then
+                            Exit Sub
+                        End If
+                    Finally
+                        obj.Dispose()
+                    End Try
+                Next
+            Finally
+                oCollection.Dispose()
+                oSearcher.Dispose()
+            End Try
         End If
 
         ' The last argument False means Shell returns at once without waiting for the tool. The
