@@ -177,7 +177,7 @@ Partial Public Class frmWorkRep
         If getOptionValue("OPTION_FLAG17") = 1 Then
             '「ＴＲ」メンテナンス履歴
             txtHandWorkingH_TR2.Text = txtHandWorkingH_RM.Text
-            txtHandWorkingM_TR.Text = txtHandWorkingM_RM.Text
+            txtHandWorkingM_TR2.Text = txtHandWorkingM_RM.Text
             chkAllPC_TR2.Checked = chkAllPC_RM.Checked
             chkDR_TR2.Checked = chkDR_RM.Checked
             chkPR_TR2.Checked = chkPR_RM.Checked
