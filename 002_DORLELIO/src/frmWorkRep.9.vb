@@ -13,10 +13,13 @@ Partial Public Class frmWorkRep
         Dim objDBCm As Object = Nothing
         Dim dr As DataRow = Nothing
         Dim sSQL As String
+        Dim objGr As System.Drawing.Graphics = Nothing
 
         '作業実施結果
         objDBCn = mdlDBCtl.openDatabase(glbCNN_SYSDB)
         mdlDBCtl.setCommandObj(objDBCm, objDBCn, "")
+        Try
+        objGr = Me.CreateGraphics
 
         ' DB_TYPE 0 joins text with "&"; other database types use CONCAT. Both build "code |
         ' name", e.g. code 01 gives "01 | " followed by the name.
@@ -43,11 +46,11 @@ Partial Public Class frmWorkRep
         cmbWR_RM.DrawMode = DrawMode.OwnerDrawFixed
         cmbWR_TR.DrawMode = DrawMode.OwnerDrawFixed
         '幅設定
-        haba1(0) = Me.CreateGraphics.MeasureString(StrDup(2, "#"), cmbWR_RM.Font)
+        haba1(0) = objGr.MeasureString(StrDup(2, "#"), cmbWR_RM.Font)
         ' Only the height of the 2-character measure is kept; its width is zeroed, and the
         ' 8-character column gets 4 extra.
         haba1(0).Width = 0
-        haba1(1) = Me.CreateGraphics.MeasureString(StrDup(8, "#"), cmbWR_RM.Font)
+        haba1(1) = objGr.MeasureString(StrDup(8, "#"), cmbWR_RM.Font)
         haba1(1).Width += 4
         cmbWR_RM.DropDownWidth = upGetHabaTotal(2, haba1)
 
@@ -76,11 +79,11 @@ Partial Public Class frmWorkRep
         cmbNKCS_TR.DataSource = cmbDT2
         cmbNKCS_TR.DrawMode = DrawMode.OwnerDrawFixed
         '幅設定
-        haba2(0) = Me.CreateGraphics.MeasureString(StrDup(2, "#"), cmbNKCS_TR.Font)
+        haba2(0) = objGr.MeasureString(StrDup(2, "#"), cmbNKCS_TR.Font)
         haba2(0).Width = 0
         ' haba2 is measured for 30 characters in the cause list's font and reused by the trouble,
         ' disposal and work-result lists, so it must be filled before those widths are set.
-        haba2(1) = Me.CreateGraphics.MeasureString(StrDup(30, "#"), cmbNKCS_TR.Font)
+        haba2(1) = objGr.MeasureString(StrDup(30, "#"), cmbNKCS_TR.Font)
         haba2(1).Width += 4
         cmbNKCS_TR.DropDownWidth = upGetHabaTotal(2, haba2)
 
@@ -186,9 +189,9 @@ Partial Public Class frmWorkRep
         cmbEquipCode_RM.DrawMode = DrawMode.OwnerDrawFixed
         cmbEquipCode_TR.DrawMode = DrawMode.OwnerDrawFixed
         '幅設定
-        haba3(0) = Me.CreateGraphics.MeasureString(StrDup(8, "#"), cmbEquipCode_RM.Font)
+        haba3(0) = objGr.MeasureString(StrDup(8, "#"), cmbEquipCode_RM.Font)
         haba3(0).Width += 4
-        haba3(1) = Me.CreateGraphics.MeasureString(StrDup(30, "#"), cmbEquipCode_RM.Font)
+        haba3(1) = objGr.MeasureString(StrDup(30, "#"), cmbEquipCode_RM.Font)
         haba3(1).Width += 4
         cmbEquipCode_RM.DropDownWidth = upGetHabaTotal(2, haba3)
         cmbEquipCode_TR.DropDownWidth = upGetHabaTotal(2, haba3)
@@ -203,9 +206,12 @@ Partial Public Class frmWorkRep
         dr.Item("EQUIP_NAME") = "Free Report"
         cmbDT6.Rows.InsertAt(dr, 0)
 
+        Finally
+        If objGr IsNot Nothing Then objGr.Dispose()
         Call mdlDBCtl.closeDatabase(objDBCn)
 
         subDispose(objDBCm)
+        End Try
 
         log.DebugFormat("[TRACE] END : {0}", MethodBase.GetCurrentMethod().Name)
 
@@ -369,7 +375,7 @@ Partial Public Class frmWorkRep
                     If bRet Then
                         Dim dNextDue As DateTime
                         Dim lTotalRunH As Long
-                        recalcNextDueDateandTotalRunH(convStrDate(dtptWorkDate_TR.Text), dNextDue, lTotalRunH)
+                        recalcNextDueDateandTotalRunH(convStrDate(dtptReportedDate_PS.Text), dNextDue, lTotalRunH)
                         txtTotalRunH_PS.Text = String.Format("{0:#,##0}", lTotalRunH)
                     End If
                 End If
