@@ -64,7 +64,6 @@ Partial Public Class frmWorkRep
         End If
 
         'DB CONNECTION OPEN
-        Call openDatabase(glbCNN_SHPDB)
         cnSHIPPMS = openDatabase(glbCNN_SHPDB)
 
         'SELECT report_table
