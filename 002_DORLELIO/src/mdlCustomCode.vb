@@ -340,16 +340,16 @@ Module mdlCustomCode
                 ' invalidate the enumerator and throw.
                 Dim keys As New List(Of String)(dicCustomCode.Keys)
                 For Each key As String In keys
-                    ' Bare keys also match here. Their values contain no comma, so they are
-                    ' skipped below.
-                    If key.Contains(orgEquipCode) Then
+                    ' Only pair keys of this exact equipment code match here. Bare keys are
+                    ' not matched.
+                    If key.StartsWith(orgEquipCode & ",") Then
                         Dim val As String = dicCustomCode(key)
                         Dim pos As Integer = val.LastIndexOf(",")
                         If pos <> -1 Then
                             Dim str As String = val
                             ' Only the equipment part of a pair value is swapped. For example,
                             ' "X9,17" with new code "Y2" becomes "Y2,17".
-                            str = str.Replace(val.Substring(0, pos), ctmEquipCode)
+                            str = ctmEquipCode & val.Substring(pos)
                             dicCustomCode(key) = str
                         End If
                     End If
