@@ -32,7 +32,7 @@ Module mdlDBCtl
 				retObject = conn
 			End If
 		Catch ex As System.Exception
-			log.ErrorFormat("[MESSAGE] An exception occurred but passed.:{0}", p_connStr)
+			log.ErrorFormat("[MESSAGE] An exception occurred but passed.")
 			log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
 			log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", ex.StackTrace)
 
@@ -411,7 +411,7 @@ Module mdlDBCtl
 			Try
 
 				Call setCommandObj(CmdObj, p_conn, SQLtxt)
-				CmdObj.Parameters.AddWithValue("@TableName", p_TableName)
+				CmdObj.Parameters.AddWithValue("@TableName", p_TableName.Replace("\", "\\").Replace("_", "\_").Replace("%", "\%"))
 				'ＳＱＬ発行
 				DataReaderObj = setDataReader(CmdObj)
 				While DataReaderObj.Read()
@@ -463,9 +463,9 @@ Module mdlDBCtl
 		If File.Exists(Environment.GetEnvironmentVariable("SystemRoot") & "\streams.exe") Then
 
 			Dim cmd = CreateObject("Wscript.Shell")
-			cmd.CurrentDirectory = p_Path.Substring(p_Path.Length - 1)
+			cmd.CurrentDirectory = p_Path.Substring(0, p_Path.Length - 1)
 			Try
-				cmd.Run("cmd.exe /c start /NORMAL streams -d """ & p_Path & "*.*""", ProcessWindowStyle.Hidden)
+				cmd.Run("cmd.exe /c start /NORMAL streams -d """ & p_Path & "*.*""", 0)
 			Catch ex As System.Exception
 				log.ErrorFormat("[MESSAGE] An exception occurred but passed.")
 				log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
