@@ -551,12 +551,12 @@ Partial Module mdlLTPTab
                                         ' to 11, so no mark is set.
                                         snglCalc = -1
                                     ElseIf frmMain.optNext1Y_LTP.Checked Then
-                                        ' Month offset from January of the shown year. For
-                                        ' example, a work date in March gives 2 and column 18. A
+                                        ' Month offset from the start month of the shown year. For
+                                        ' example, with a January start, a work date in March gives 2 and column 18. A
                                         ' value outside 0 to 11 puts no mark.
-                                        snglCalc = DateDiff(DateInterval.Month, DateSerial(snglThisYear + 1, 1, 1), dateMarkDate)
+                                        snglCalc = DateDiff(DateInterval.Month, DateSerial(snglThisYear + 1, shtLtpStrtMonth, 1), dateMarkDate)
                                     Else
-                                        snglCalc = DateDiff(DateInterval.Month, DateSerial(snglThisYear, 1, 1), dateMarkDate)
+                                        snglCalc = DateDiff(DateInterval.Month, DateSerial(snglThisYear, shtLtpStrtMonth, 1), dateMarkDate)
                                     End If
                                     If snglCalc >= 0 And snglCalc <= 11 Then
                                         Call .SetValue(intCntRow, 16 + snglCalc, strMark_Due_Soon_Date)
