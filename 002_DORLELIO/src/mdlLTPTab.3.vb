@@ -150,8 +150,8 @@ Partial Module mdlLTPTab
 
             If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
 
-            Call setCommandObj(appCmd, Nothing, strSQL)
-            judgCond.AllItemCnt = NULLToZERO(appCmd.ExecuteScalar)
+            Call setCommandObj(appCmd2, Nothing, strSQL)
+            judgCond.AllItemCnt = NULLToZERO(appCmd2.ExecuteScalar)
 
             ' 超過数ｶﾚﾝﾄ
             strSQL = Replace(strSQL, "pln_00", "cnt_00")
@@ -171,8 +171,8 @@ Partial Module mdlLTPTab
 
             If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
 
-            Call setCommandObj(appCmd, Nothing, strSQL)
-            judgCond.C_AllItemCnt = NULLToZERO(appCmd.ExecuteScalar)
+            Call setCommandObj(appCmd2, Nothing, strSQL)
+            judgCond.C_AllItemCnt = NULLToZERO(appCmd2.ExecuteScalar)
             ' 超過数ｶﾚﾝﾄ
             strSQL = Replace(strSQL, "pln_00", "cnt_00")
             Call setCommandObj(appCmd, Nothing, strSQL)
