@@ -147,13 +147,13 @@ Partial Module mdlMenuTab
         End If
 
         strImpVer = getDBVER(aImpDB, True)
-        ' Or is not short-circuited, so both version strings need at least four characters for
-        ' Substring. The comparison is by string order, not number: "9" sorts after "10". Equal
+        ' VB.Left takes up to four characters, so short or empty version strings are compared
+        ' whole. The comparison is by string order, not number: "9" sorts after "10". Equal
         ' first four characters are also accepted.
         strShipVer = getDBVER(aShipDB, False)
 
         ' 取り込んだVER >= 本船VER ならOK
-        If strImpVer >= strShipVer Or strImpVer.Substring(0, 4) = strShipVer.Substring(0, 4) Then
+        If strImpVer >= strShipVer OrElse VB.Left(strImpVer, 4) = VB.Left(strShipVer, 4) Then
             checkDBVER = True
         End If
     End Function
