@@ -17,13 +17,14 @@ Partial Module mdlMenuTab
                     Case "REPORT_ID", "SHIP_CODE2", "EQUIP_MODEL_SFI", "CALL_SIGN"
                         Continue For
                 End Select
-                If i > 0 Then
+                If sqlstr.Length > 1 Then
                     sqlstr = sqlstr & ","
                 End If
                 sqlstr = sqlstr & .GetName(i)
             End With
         Next i
         sqlstr = sqlstr & ") VALUES ("
+        Dim vstart As Integer = sqlstr.Length
         For i As Short = 0 To p_dr.FieldCount - 1
             With p_dr
                 ' These skips must match the name loop exactly, or values would shift against the
@@ -34,7 +35,7 @@ Partial Module mdlMenuTab
                     Case "REPORT_ID", "SHIP_CODE2", "EQUIP_MODEL_SFI", "CALL_SIGN"
                         Continue For
                 End Select
-                If i > 0 Then
+                If sqlstr.Length > vstart Then
                     sqlstr = sqlstr & ","
                 End If
                 ' Only String and DateTime fields are quoted; every other type goes through
