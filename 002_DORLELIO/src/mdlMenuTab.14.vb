@@ -46,10 +46,10 @@ Partial Module mdlMenuTab
                         sSQL = sSQL & glbCompanyID.ToString
                     Case "SHIP_ID"
                         sSQL = sSQL & glbAppInfo.SHIP_ID.ToString
-                    ' The key is matched against the upper-cased name without upper-casing p_idxF.
-                    ' It is left out of the values only when p_idxF is passed in upper case, which
+                    ' The key is matched against the upper-cased name with p_idxF upper-cased too.
+                    ' It is left out of the values whatever case p_idxF is passed in, which
                     ' keeps this list aligned with the column list.
-                    Case p_idxF
+                    Case p_idxF.ToUpper
                         Continue For
                     ' Both flags are set from the parameters and ignore the source value.
                     Case "MAXIMO_FLAG"
@@ -162,7 +162,11 @@ Partial Module mdlMenuTab
                                     trh.MergeFromSBS(str2)
 
                                     Dim str3 As String = trh.ToJson()
-                                    sSQL = sSQL & "TR_HISTORY='" & chkEscapeStringOLEDB(str3) & "',"
+                                    If glbAppInfo.DB_TYPE = MainDBType.OLEDB Then
+                                        sSQL = sSQL & "TR_HISTORY='" & chkEscapeStringOLEDB(str3) & "',"
+                                    Else
+                                        sSQL = sSQL & "TR_HISTORY='" & chkEscapeString(str3) & "',"
+                                    End If
 
                                 End If
                             End If
