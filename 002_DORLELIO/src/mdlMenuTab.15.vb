@@ -57,7 +57,7 @@ Partial Module mdlMenuTab
                     Case "SHIP_ID"
                         l_sqlS = l_sqlS & glbAppInfo.SHIP_ID.ToString
 
-                    Case p_idxF, "SPICS_USE"
+                    Case p_idxF.ToUpper, "SPICS_USE"
                         Continue For
 
                     Case "MAXIMO_FLAG"
