@@ -196,8 +196,8 @@ Partial Module mdlMenuTab
 
             lngSHIP_ID = CType(tabShip.GetValue(i, COLUMNS_TAB_SHIP.SHIP_ID), Long)
 
-            ' The alert count is always taken from glbCNN_SHPDB, filtered by SHIP_ID.
-            cnn = openDatabase(glbCNN_SHPDB)
+            ' The alert count is taken from the ship's own database, filtered by SHIP_ID.
+            cnn = openDatabase(strCNN)
 
             '----------------------------------------------------------------
             ' Alert件数を取得
