@@ -424,7 +424,7 @@ Partial Module mdlMenuTab
                             log.InfoFormat("[DB] {0}", OraImpSql)
                             OraShpCmd.ExecuteNonQuery()
                             CurrentCount += 1
-                            dlgProgress.ProgressBar1.Value = CInt(10 + (20 * (CurrentCount / AllCount)))
+                            If AllCount > 0 Then dlgProgress.ProgressBar1.Value = Min(30, CInt(10 + (20 * (CurrentCount / AllCount))))
                             Application.DoEvents()
                         Loop
                         closeDataReaderOLEDB(OraImpRd)
@@ -594,7 +594,7 @@ Partial Module mdlMenuTab
                         System.IO.File.Copy(Files(Cnt).FullName, glbAttachPATH + "\" + Files(Cnt).Name, True)
                     Next
                     subDeleteFile(ExtractFile + "\Attachment", "*.*")
-                    System.IO.Directory.Delete(ExtractFile + "\Attachment")
+                    System.IO.Directory.Delete(ExtractFile + "\Attachment", True)
                 End If
 
                 ''CMAXS addition - 09.01.2019 S
@@ -683,7 +683,7 @@ Partial Module mdlMenuTab
                             OraImpSql += "EXPECTED_HOURS=" & NULLToZERO(OraImpRd.Item("EXPECTED_HOURS")) & ","
                             OraImpSql += "RUN_HOURS_UPDATE=" & DECODE_Date(OraImpRd.Item("RUN_HOURS_UPDATE"), 7) & ","
                             ' RUN_RATE becomes TRUE when the file's ACTUAL_RUN_HOURS is non-zero.
-                            OraImpSql += "RUN_RATE=" & IIf(OraImpRd.Item("ACTUAL_RUN_HOURS"), "TRUE", "FALSE") & " "
+                            OraImpSql += "RUN_RATE=" & IIf(NULLToZERO(OraImpRd.Item("ACTUAL_RUN_HOURS")) <> 0, "TRUE", "FALSE") & " "
                             OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " "
                             OraImpSql += "AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                             OraImpSql += "AND DEPT_CODE='" & escapeSqlText(OraImpRd.Item("DEPT_CODE")) & "' "
@@ -726,7 +726,7 @@ Partial Module mdlMenuTab
                         ' master by copying EQUIP_ID into EQUIPMENTS_Master_ID.
                         If OraImpSql.Substring(0, 6) = "INSERT" Then
                             OraImpSql = "UPDATE M_EQUIPMENT SET EQUIPMENTS_Master_ID=EQUIP_ID "
-                            OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
+                            OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='" & escapeSqlText(OraImpRd.Item("DEPT_CODE")) & "' AND DORLELIO_USE=TRUE "
                             OraImpSql += "AND EQUIP_CODE='" & escapeSqlText(OraImpRd.Item("EQUIP_CODE")) & "';"
                             setCommandObj(OraSysCmd, , OraImpSql)
                             log.InfoFormat("[DB] {0}", OraImpSql)
