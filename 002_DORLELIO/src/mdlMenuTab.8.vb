@@ -537,6 +537,7 @@ Partial Module mdlMenuTab
             If varDR.Read = False Then
 
                 bFind = False
+                blnFirstTimeExec = True
 
                 'CMANAGER VER.1.00.18B 2009/02/07
                 closeDataReader(varDR)
@@ -699,6 +700,7 @@ Partial Module mdlMenuTab
                     ' EXPORT_DATE is read from the open reader here, so the reader may be closed
                     ' only after this check. Approval and export fields are written only while the
                     ' existing row has no export date.
+                    varDR.Read()
                     If IsDBNull(varDR.Item("EXPORT_DATE")) AndAlso blnNotApprove = False Then
                         strSQL = strSQL & ","
                         strSQL = strSQL & "APPROVE_DATE=" & DECODE_Date(daHistoryApprove, 7) & ","
@@ -707,7 +709,7 @@ Partial Module mdlMenuTab
                         strSQL = strSQL & "EXPORT_FLAG=True"
                     End If
 
-                    strSQL = strSQL & " WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E';"      'CMANAGER VER.1.00.00
+                    strSQL = strSQL & " WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND SERIAL=" & CStr(varDR.Item("SERIAL")) & ";"      'CMANAGER VER.1.00.00
 
                     If glbAppInfo.INIT_DEPT = 0 Then
                         strSQL = Replace(strSQL, "='E'", "<>'E'")
@@ -951,6 +953,7 @@ Partial Module mdlMenuTab
             Cursor.Current = Cursors.Default
             closeDatabaseOLEDB(varConnectOLEDB)
             closeDatabase(varConnect)
+            closeDatabase(varConnectSYS)
 
             dlgProgress.Close()
 
