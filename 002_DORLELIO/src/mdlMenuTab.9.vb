@@ -23,10 +23,10 @@ Partial Module mdlMenuTab
         sSQL = sSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
         sSQL = sSQL & "AND EQUIP_CODE='" & sqlLiteral(aEquipcode) & "';"
         If (glbAppInfo.INIT_DEPT = 0) Then
-            ' With INIT_DEPT = 0 every "='E'" in the statement becomes "<>'E'", so the filter
-            ' selects every department except E. Any new "='E'" text added to this statement is
+            ' With INIT_DEPT = 0 the "DEPT_CODE='E'" test becomes "DEPT_CODE<>'E'", so the filter
+            ' selects every department except E. Any new "DEPT_CODE='E'" text added to this statement is
             ' flipped the same way.
-            sSQL = Replace(sSQL, "='E'", "<>'E'")
+            sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         setCommandObj(aCommand, Nothing, sSQL)
         log.InfoFormat("[DB] {0}", sSQL)
@@ -64,7 +64,7 @@ Partial Module mdlMenuTab
             sSQL = sSQL & ";"
         End If
         If (glbAppInfo.INIT_DEPT = 0) Then
-            sSQL = Replace(sSQL, "='E'", "<>'E'")
+            sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         setCommandObj(aCommand, Nothing, sSQL)
         log.InfoFormat("[DB] {0}", sSQL)
@@ -93,7 +93,7 @@ Partial Module mdlMenuTab
             sSQL = sSQL & ";"
         End If
         If (glbAppInfo.INIT_DEPT = 0) Then
-            sSQL = Replace(sSQL, "='E'", "<>'E'")
+            sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         setCommandObj(aCommand, Nothing, sSQL)
         log.InfoFormat("[DB] {0}", sSQL)
@@ -144,7 +144,7 @@ Partial Module mdlMenuTab
                     ' ship filter. A matching row in any company or ship keeps this equipment.
                     sSQL = "SELECT Count(*) FROM M_EQUIPMENT WHERE DORLELIO_USE=TRUE AND DEPT_CODE='E' AND EQUIP_CODE='" & sqlLiteral(DECODE_Str(objADOX.Item("EQUIP_CODE"), 0)) & "';"
                     If (glbAppInfo.INIT_DEPT = 0) Then
-                        sSQL = Replace(sSQL, "='E'", "<>'E'")
+                        sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
                     setCommandObjOLEDB(adoxConvert, Nothing, sSQL)
                     If (adoxConvert.ExecuteScalar() = 0) Then
@@ -292,18 +292,20 @@ Partial Module mdlMenuTab
         setCommandObj(aCommonSrc, Nothing, sSQL)
         objADOX = setDataReader(aCommonSrc)
 
-        While objADOX.Read()
+        Try
+            While objADOX.Read()
 
-            sSQL = "INSERT INTO M_EQUIP_CONV "
-            sSQL = sSQL & makeINSQuery(objADOX, 0, "")
+                sSQL = "INSERT INTO M_EQUIP_CONV "
+                sSQL = sSQL & makeINSQuery(objADOX, 0, "")
 
-            setCommandObjOLEDB(aDst, Nothing, sSQL)
-            log.InfoFormat("[DB] {0}", sSQL)
-            aDst.ExecuteNonQuery()
-        End While
-
-        ' The reader must be closed before the variable is reused for the second query.
-        closeDataReader(objADOX)
+                setCommandObjOLEDB(aDst, Nothing, sSQL)
+                log.InfoFormat("[DB] {0}", sSQL)
+                aDst.ExecuteNonQuery()
+            End While
+        Finally
+            ' The reader must be closed before the variable is reused for the second query.
+            closeDataReader(objADOX)
+        End Try
 
         ' 機器の点検項目有効設定
         sSQL = "SELECT * FROM M_CODE_CONV WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E'"
