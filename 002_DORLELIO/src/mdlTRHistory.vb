@@ -236,10 +236,11 @@ Module mdlTRHistory
                             If sbsHistory.hqs_input_date = "" Then sbsHistory.hqs_input_date = hqsHistory.hqs_input_date
                             If sbsHistory.hqs_next_due_date = "" Then sbsHistory.hqs_next_due_date = hqsHistory.hqs_next_due_date
                             If sbsHistory.hqs_comment = "" Then sbsHistory.hqs_comment = hqsHistory.hqs_comment
-                            If sbsHistory.hqs_attachments.Count = 0 Then sbsHistory.hqs_attachments = hqsHistory.hqs_attachments
+                            If IsNothing(sbsHistory.hqs_attachments) OrElse sbsHistory.hqs_attachments.Count = 0 Then sbsHistory.hqs_attachments = hqsHistory.hqs_attachments
                         Else
                             '見つからない
                             histories.Add(hqsHistory)
+                            If hqsHistory.seq > current_seq Then current_seq = hqsHistory.seq
                         End If
 
                     Next
@@ -266,10 +267,11 @@ Module mdlTRHistory
                             If hqsHistory.sbs_input_date = "" Then hqsHistory.sbs_input_date = sbsHistory.sbs_input_date
                             If hqsHistory.sbs_work_date = "" Then hqsHistory.sbs_work_date = sbsHistory.sbs_work_date
                             If hqsHistory.sbs_comment = "" Then hqsHistory.sbs_comment = sbsHistory.sbs_comment
-                            If hqsHistory.sbs_attachments.Count = 0 Then hqsHistory.sbs_attachments = sbsHistory.sbs_attachments
+                            If IsNothing(hqsHistory.sbs_attachments) OrElse hqsHistory.sbs_attachments.Count = 0 Then hqsHistory.sbs_attachments = sbsHistory.sbs_attachments
                         Else
                             '見つからない
                             histories.Add(sbsHistory)
+                            If sbsHistory.seq > current_seq Then current_seq = sbsHistory.seq
                         End If
 
                     Next
