@@ -278,9 +278,9 @@ chk_exit:
         errmsg = "SELECT * FROM M_REPORT "
         errmsg = errmsg & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
         errmsg = errmsg & "AND EQUIP_CODE='" & Replace(pEcode, "'", "''") & "' And ITEM_CODE='" & Replace(pIcode, "'", "''") & "' "
-        ' Postponement reports are included here, and rows whose APPLICATION_FLAG is NULL do not
-        ' satisfy <> 'D' under SQL comparison rules.
-        errmsg = errmsg & "AND APPLICATION_FLAG<>'D' ORDER BY WORK_DATE DESC;"
+        ' Postponement reports are included here, and rows whose APPLICATION_FLAG is NULL are
+        ' treated as not deleted.
+        errmsg = errmsg & "AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL) ORDER BY WORK_DATE DESC;"
 
         cn = openDatabase(glbCNN_SHPDB)
 
