@@ -134,12 +134,15 @@ Partial Module mdlWorkRep
         ' This update uses its own connection with no transaction, so it takes effect
         ' independently of any caller's work.
         objCNN = mdlDBCtl.openDatabase(mdlCommonTable.glbCNN_SHPDB)
-        mdlDBCtl.setCommandObj(objCom, objCNN, strSQL)
-        log.InfoFormat("[DB] {0}", strSQL)
-        objCom.ExecuteNonQuery()
-        Call mdlDBCtl.closeDatabase(objCNN)
+        Try
+            mdlDBCtl.setCommandObj(objCom, objCNN, strSQL)
+            log.InfoFormat("[DB] {0}", strSQL)
+            objCom.ExecuteNonQuery()
+        Finally
+            Call mdlDBCtl.closeDatabase(objCNN)
 
-        Call subDispose(objCom)
+            Call subDispose(objCom)
+        End Try
         log.DebugFormat("[TRACE] END : {0}", MethodBase.GetCurrentMethod().Name)
     End Sub
 
