@@ -82,6 +82,7 @@ Partial Module mdlWorkRep
 
         ' connect to database
         cnn = openDatabase(glbCNN_SHPDB)
+        Try
 
         ' create commands objects
         Call setCommandObj(ObjCmd1, cnn, "")
@@ -153,6 +154,7 @@ Partial Module mdlWorkRep
                 sSql = sSql & "AND REPORT_DATE=" & DECODE_Date(frmWorkRep.dtpReportedDate_RM.Value, 8) & ""
 
             End If
+            sSql = sSql & " ORDER BY REPORT_ID DESC"
             Call setCommandObj(ObjCmd1, Nothing, sSql)
             dataReader = setDataReader(ObjCmd1)
             Call dataReader.Read()
@@ -394,7 +396,7 @@ Partial Module mdlWorkRep
                 deleteAttachmentFile()
                 '----- 2018/06/26 E N D -----
 
-                If (frmWorkRep.chkAllPC_RM.Checked <> w_APPROVE_FLAG) Or Date.Compare(convDate(tmpWorkDate, 1), convDate(tmpReportDate, 1)) <> 0 Then
+                If (If(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkAllPC_TR2.Checked, frmWorkRep.chkAllPC_RM.Checked) <> w_APPROVE_FLAG) Or Date.Compare(convDate(tmpWorkDate, 1), convDate(tmpReportDate, 1)) <> 0 Then
                     Call checkPendingCleared(cnn, Nothing, w_EQUIP_CODE, w_ITEM_CODE, w_APPROVE_FLAG, convDate(tmpWorkDate, 1), convDate(tmpReportDate, 1))
                 End If
                 ' Both the next-due and the postpone pickers are passed for every report type;
@@ -407,7 +409,7 @@ Partial Module mdlWorkRep
                     deleteAttachmentFile()
                     '----- 2018/06/26 E N D -----
 
-                    If (frmWorkRep.chkAllPC_RM.Checked <> w_APPROVE_FLAG) Or _
+                    If (If(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkAllPC_TR2.Checked, frmWorkRep.chkAllPC_RM.Checked) <> w_APPROVE_FLAG) Or _
                             (Date.Compare(convDate(tmpWorkDate, 1), convDate(tmpReportDate, 1)) <> 0) Then
                         Call checkPendingCleared(cnn, Nothing, w_EQUIP_CODE, w_ITEM_CODE, w_APPROVE_FLAG, convDate(tmpWorkDate, 1), convDate(tmpReportDate, 1))
                     End If
@@ -443,7 +445,7 @@ Partial Module mdlWorkRep
                         End If
                     End If
 
-                    .SetValue(w_row, 8, frmWorkRep.dtpWorkDate_RM.Value)
+                    .SetValue(w_row, 8, tmpWorkDate)
                     Select Case strRepType
                         Case "T"
                             .SetValue(w_row, 9, setIfLangText("Trouble", "故障修理"))
@@ -455,9 +457,9 @@ Partial Module mdlWorkRep
                     End Select
                     .SetValue(w_row, 10, frmWorkRep.txtFileNo_RM.Text)
                     .SetValue(w_row, 11, frmWorkRep.txtVoyNo_RM.Text)
-                    .SetValue(w_row, 12, frmWorkRep.chkDR_RM.Checked)
-                    .SetValue(w_row, 13, frmWorkRep.chkPR_RM.Checked)
-                    .SetValue(w_row, 14, frmWorkRep.chkAllPC_RM.Checked)
+                    .SetValue(w_row, 12, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkDR_TR2.Checked, frmWorkRep.chkDR_RM.Checked))
+                    .SetValue(w_row, 13, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkPR_TR2.Checked, frmWorkRep.chkPR_RM.Checked))
+                    .SetValue(w_row, 14, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkAllPC_TR2.Checked, frmWorkRep.chkAllPC_RM.Checked))
                     ' 2014/02/04 履歴の添付ファイルボタン表示不具合対応 ----- START
                     .SetValue(w_row, 15, IIf((DECODE_Str(frmWorkRep.txtShipsComment_RM.Text, 0) <> ""), True, False))
                     .SetValue(w_row, 16, IIf((DECODE_Str(frmWorkRep.txtCompanyComment_RM.Text, 0) <> ""), True, False))
@@ -508,6 +510,13 @@ Partial Module mdlWorkRep
                 frmMain.sprWH.ResumeLayout(True)
 
         End Select
+        Catch
+            closeDatabase(cnn)
+            Call subDispose(dataReader)
+            Call subDispose(ObjCmd1)
+            Call subDispose(ObjCmd2)
+            Throw
+        End Try
         ' 2014/04/21 急遽Ver.2のみ修正 ----- START
         closeDatabase(cnn)
         Call subDispose(dataReader)
