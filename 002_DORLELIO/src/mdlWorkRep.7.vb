@@ -116,6 +116,7 @@ Partial Module mdlWorkRep
 
         ' ltpedit is only read after this call, in the run-hours month checks below.
         ltpUntil = getLTPUpdateDate(ltpedit, -1)
+        Try
         setCommandObj(sqlCmdA, p_conn, "")
 
         ' The run hours and the S/L date columns below are written only when checkReportNewest
@@ -215,7 +216,7 @@ Partial Module mdlWorkRep
             '運転時間入力月以前の作業日
             If ltpedit And (Format(convDate(pWkDate, 1), "yyyy/MM") < Format(convDate(ltpUntil, 1), "yyyy/MM")) Then
                 If pRepType <> "P" Then
-                    strSQL = strSQL & "LAST_DATE_L=" & DECODE_Date(pWkDate, 8) & ","
+                    If Not (glbHQSJob And blnPost = False) Then strSQL = strSQL & "LAST_DATE_L=" & DECODE_Date(pWkDate, 8) & ","
                     strSQL = strSQL & "DUE_DATE_L=" & DECODE_Date(DateDue, 8) & ""
                 Else
                     strSQL = strSQL & "DUE_DATE_L=" & DECODE_Date(DateDue, 8) & ""
@@ -228,6 +229,7 @@ Partial Module mdlWorkRep
                 strSQL = strSQL.Substring(0, strSQL.Length - 1)
             End If
 
+            If strSQL <> "UPDATE M_PLAN SET " Then
             strSQL = strSQL & " "
             strSQL = strSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             strSQL = strSQL & "AND EQUIP_CODE='" & sqlEcode & "' AND ITEM_CODE='" & sqlIcode & "';"
@@ -237,6 +239,7 @@ Partial Module mdlWorkRep
             setCommandObj(sqlCmdU, Nothing, strSQL)
             log.InfoFormat("[DB] {0}", strSQL)
             sqlCmdU.ExecuteNonQuery()
+            End If
         Else
             ' For a report that is not the newest, only the L columns can change, and the S
             ' columns keep their stored values.
@@ -291,17 +294,19 @@ Partial Module mdlWorkRep
 
         End If
 
-        closeDataReader(sqlRdA)
-        closeDatabase(sqlConnA)
+        Finally
+        If sqlRdA IsNot Nothing Then closeDataReader(sqlRdA)
+        If sqlConnA IsNot Nothing Then closeDatabase(sqlConnA)
+
+        'SQLコマンドの破棄
+        If sqlRdA IsNot Nothing Then subDispose(sqlRdA)
+        If sqlCmdA IsNot Nothing Then subDispose(sqlCmdA)
+        If sqlCmdU IsNot Nothing Then subDispose(sqlCmdU)
+        End Try
 
         ' The plan count and repair state are recalculated after the plan row has been written and
         ' the reader closed.
         RecalcPlanCnt(Nothing, pEcode, pIcode, Nothing, "")
-
-        'SQLコマンドの破棄
-        subDispose(sqlRdA)
-        subDispose(sqlCmdA)
-        subDispose(sqlCmdU)
 
         setRepair(pEcode, pIcode)
 
