@@ -117,7 +117,7 @@ Partial Module mdlWorkRep
         SQL = SQL & "AND EQUIP_CODE='" & pEcode & "' AND ITEM_CODE='" & pIcode & "';"
         ' INIT_DEPT = 0 flips the department filter to every plan outside 'E'.
         If mdlCommonTable.glbAppInfo.INIT_DEPT = 0 Then
-            SQL = Replace(SQL, "='E'", "<>'E'")
+            SQL = Replace(SQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         'SQL文設定 
         setCommandObj(Cmd, Nothing, SQL)
