@@ -14,7 +14,7 @@ Partial Module mdlWorkRep
     '-------------------------------------------------------------------------------
     Private Function chkInputDataWR(ByVal pSerial As Long) As Boolean
         ' Returns True only when every check passes. Each failure shows a message and leaves ret
-        ' False, and all but one exit through Exit_Function so the reader and connection get
+        ' False, and every one exits through Exit_Function so the reader and connection get
         ' closed.
         log.DebugFormat("[TRACE] BEGIN : {0}", System.Reflection.MethodBase.GetCurrentMethod().Name)
 
@@ -180,7 +180,7 @@ Partial Module mdlWorkRep
                         End If
                     End If
                     log.DebugFormat("[TRACE] Return {0} : {1}", 1, System.Reflection.MethodBase.GetCurrentMethod().Name)
-                    Return False
+                    GoTo Exit_Function
                 Else
                     frmWorkRep.txtHandWorkingM_RM.Text = "0"
                     frmWorkRep.txtHandWorkingM_TR.Text = "0"
