@@ -1276,7 +1276,7 @@ Partial Public Class arWorkRepSubT
         Me.TextBox1.Border.LeftStyle = DataDynamics.ActiveReports.BorderLineStyle.Solid
         Me.TextBox1.Border.RightStyle = DataDynamics.ActiveReports.BorderLineStyle.Solid
         Me.TextBox1.Border.TopStyle = DataDynamics.ActiveReports.BorderLineStyle.Solid
-        Me.TextBox1.DataField = "WR_CODE"
+        Me.TextBox1.DataField = "WK_CODE"
         Me.TextBox1.Height = 0.1889764!
         Me.TextBox1.Left = 8.012599!
         Me.TextBox1.MultiLine = False
