@@ -275,6 +275,7 @@ Partial Public Class frmFleetOutstanding
 
         report.p_preview = False
         report.ShowDialog(Me)
+        report.Dispose()
     End Sub
 
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
@@ -296,6 +297,7 @@ Partial Public Class frmFleetOutstanding
 
         report.p_preview = True
         report.ShowDialog(Me)
+        report.Dispose()
     End Sub
 
     Private Sub btnSaveExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExcel.Click
