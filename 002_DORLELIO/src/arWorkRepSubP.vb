@@ -195,8 +195,8 @@ Public Class arWorkRepSubP
 		SQLStr = SQLStr & "AND EQUIP_CODE='" & Replace(glbEquipCode, "'", "''") & "' AND ITEM_CODE='" & Replace(glbItemCode, "'", "''") & "';"
         If glbAppInfo.INIT_DEPT = 0 Then
             ' When INIT_DEPT is 0, every department except 'E' is selected. The Replace rewrites
-            ' every "='E'" in the text, so that literal must appear only in the DEPT_CODE test.
-            SQLStr = Replace(SQLStr, "='E'", "<>'E'")
+            ' only the DEPT_CODE test, so an equipment or item code E is left as it is.
+            SQLStr = Replace(SQLStr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 		setCommandObj(cmd, Nothing, SQLStr)
 

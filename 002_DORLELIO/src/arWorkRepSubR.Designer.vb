@@ -1497,7 +1497,7 @@ Class arWorkRepSubR
                   "AND EQUIP_CODE='" & Replace(glbEquipCode, "'", "''") & "' AND ITEM_CODE='" & Replace(glbItemCode, "'", "''") & "';"
 
         If glbAppInfo.INIT_DEPT = 0 Then
-            strSQL = Replace(strSQL, "='E'", "<>'E'")
+            strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 
         Call setCommandObj(varCmd, Nothing, strSQL)

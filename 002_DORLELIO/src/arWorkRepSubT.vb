@@ -376,7 +376,7 @@ Public Class arWorkRepSubT
     cSql &= "AND EQUIP_CODE='" & Replace(glbEquipCode, "'", "''") & "' And ITEM_CODE='" & Replace(glbItemCode, "'", "''") & "';"
     ' With INIT_DEPT = 0 the filter becomes DEPT_CODE<>'E', so the plan row is looked up in every
     ' department other than E.
-    If glbAppInfo.INIT_DEPT = 0 Then cSql = Replace(cSql, "='E'", "<>'E'")
+    If glbAppInfo.INIT_DEPT = 0 Then cSql = Replace(cSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
     setCommandObj(cmd, Nothing, cSql)                           'SQLCMD作成
     ' Later lines read Rows(0) without a check, so the plan must have a matching row. An empty
     ' table makes the first read throw.

@@ -291,7 +291,7 @@ Public Class dlgSelectWorkData
 		strSQL = strSQL & "WHERE DEPT_CODE='E' AND COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
 		strSQL = strSQL & "AND EQUIP_CODE='" & EscapeSqlText(vEquip) & "' AND ITEM_CODE='" & EscapeSqlText(vItem) & "';"
 		If glbAppInfo.INIT_DEPT = 0 Then		' 船舶のデフォルト設定が甲板部の場合
-			strSQL = Replace(strSQL, "='E'", "<>'E'")
+			strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
 		End If
 		Call setCommandObj(CMD1, Nothing, strSQL)
 		DR = setDataReader(CMD1)

@@ -420,7 +420,7 @@ Public Class frmEquipDetail
             Sql += "AND Equip_Code='" & orgCode & "' AND DORLELIO_USE=TRUE;"
         End If
         If glbAppInfo.INIT_DEPT = 0 Then
-            Sql = Replace(Sql, "='E'", "<>'E'")
+            Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         cnn1 = openDatabase(glbCNN_SYSDB)
         Call setCommandObj(cmm1, cnn1, Sql)
@@ -479,7 +479,7 @@ Public Class frmEquipDetail
                 Sql += "AND Equip_Code='" & orgEquipCode & "' AND DORLELIO_USE=TRUE;"
 
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    Sql = Replace(Sql, "='E'", "<>'E'")
+                    Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
 
                 If m_PreCode <> txtCode.Text Then
@@ -565,7 +565,7 @@ Public Class frmEquipDetail
                     Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                     Sql += "AND Equip_Code='" & orgEquipCode & "' AND DORLELIO_USE=FALSE;"
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        Sql = Replace(Sql, "='E'", "<>'E'")
+                        Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
                 Else
                     Sql = "INSERT INTO M_EQUIPMENT "
@@ -666,7 +666,7 @@ SAVE_END:
             Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             Sql += "AND EQUIP_CODE='" & p_ECODE & "';"
             If glbAppInfo.INIT_DEPT = 0 Then
-                Sql = Replace(Sql, "='E'", "<>'E'")
+                Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             Call setCommandObj(cmm1, Nothing, Sql)
             log.InfoFormat("[DB] {0}", Sql)
@@ -676,7 +676,7 @@ SAVE_END:
             Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             Sql += "AND EQUIP_CODE='" & p_ECODE & "';"
             If glbAppInfo.INIT_DEPT = 0 Then
-                Sql = Replace(Sql, "='E'", "<>'E'")
+                Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             Call setCommandObj(cmm1, Nothing, Sql)
             log.InfoFormat("[DB] {0}", Sql)
@@ -688,7 +688,7 @@ SAVE_END:
                 Sql += "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 Sql += "AND EQUIP_CODE='" & p_ECODE & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    Sql = Replace(Sql, "='E'", "<>'E'")
+                    Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 Call setCommandObj(cmm1, Nothing, Sql)
                 log.InfoFormat("[DB] SQL Write Command : {0}", Sql)
@@ -710,7 +710,7 @@ SAVE_END:
             Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             Sql += "AND EQUIP_CODE='" & p_ECODE & "';"
             If glbAppInfo.INIT_DEPT = 0 Then
-                Sql = Replace(Sql, "='E'", "<>'E'")
+                Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             Call setCommandObj(cmm2, Nothing, Sql)
             log.InfoFormat("[DB] {0}", Sql)
@@ -720,7 +720,7 @@ SAVE_END:
             Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
             Sql += "AND EQUIP_CODE='" & p_ECODE & "';"
             If glbAppInfo.INIT_DEPT = 0 Then
-                Sql = Replace(Sql, "='E'", "<>'E'")
+                Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             Call setCommandObj(cmm2, Nothing, Sql)
             log.InfoFormat("[DB] {0}", Sql)
@@ -730,7 +730,7 @@ SAVE_END:
             Sql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             Sql += "AND EQUIP_CODE='" & p_ECODE & "';"
             If glbAppInfo.INIT_DEPT = 0 Then
-                Sql = Replace(Sql, "='E'", "<>'E'")
+                Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             Call setCommandObj(cmm2, Nothing, Sql)
             log.InfoFormat("[DB] {0}", Sql)
@@ -781,7 +781,7 @@ DELETE_END:
         End If
         Sql += "AND EQUIP_CODE='" & p_Code & "';"
         If glbAppInfo.INIT_DEPT = 0 Then
-            Sql = Replace(Sql, "='E'", "<>'E'")
+            Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         cnn1 = openDatabase(glbCNN_SYSDB)
         Call setCommandObj(cmm1, cnn1, Sql)
@@ -815,7 +815,7 @@ DELETE_END:
         End If
         Sql += "AND EQUIP_CODE='" & p_Code & "';"
         If glbAppInfo.INIT_DEPT = 0 Then
-            Sql = Replace(Sql, "='E'", "<>'E'")
+            Sql = Replace(Sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         cnn = openDatabase(glbCNN_SYSDB)
         Call setCommandObj(cmm, cnn, Sql)

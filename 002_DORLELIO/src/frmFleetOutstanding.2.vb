@@ -412,7 +412,7 @@ Partial Public Class frmFleetOutstanding
             sSQL = sSQL & "AND SMS_CODE='" & sms & "' AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL);"
             If p_deck = True Then
                 ' For the deck side, the department filter becomes everything except 'E'.
-                sSQL = Replace(sSQL, "='E'", "<>'E'")
+                sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
 
             setCommandObj(p_cmd, Nothing, sSQL)

@@ -155,9 +155,9 @@ Partial Public Class frmFleetOutstanding
             strSQL = strSQL + "AND SMS_CODE='" & Replace(strCode, "'", "''") & "' AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL);"
 
             If p_deck Then
-                ' Deck means every department other than 'E'. The Replace rewrites every "='E'" in
-                ' the text, not only DEPT_CODE.
-                strSQL = Replace(strSQL, "='E'", "<>'E'")
+                ' Deck means every department other than 'E'. The Replace rewrites only the
+                ' DEPT_CODE test.
+                strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
 
             dblCount1 = calcCount(p_cmd, strSQL, dtFrom, dtTo)
@@ -363,7 +363,7 @@ Partial Public Class frmFleetOutstanding
                 strWhereDueDate1Day = "AND DATE_FORMAT(DUE_DATE_S,'%Y%m%d') <= '" & DECODE_Date(dtDueDateE, 12) & "'"
             End If
             If aDeptCode = "D" Then
-                buf = Replace(buf, "='E'", "<>'E'")
+                buf = Replace(buf, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             '-- 全計画数
             setCommandObj(comGetRef, Nothing, buf & ";")

@@ -225,7 +225,7 @@ Partial Module mdlLTPTab
                                 ' The same department rule as the M_PLAN statement must apply
                                 ' here, or the two tables would be updated for different
                                 ' departments.
-                                strSQL = Replace(strSQL, "='E'", "<>'E'")
+                                strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                             End If
                             Call setCommandObj(cmd, Nothing, strSQL)
                             log.InfoFormat("[DB] {0}", strSQL)
@@ -239,7 +239,7 @@ Partial Module mdlLTPTab
                             strSQL = strSQL & "AND EQUIP_CODE='" & Replace(strEquip_Code, "'", "''") & "' AND ITEM_CODE='" & Replace(strItem_Code, "'", "''") & "';"
                             ' 1.2.6.0 部門別対応
                             If glbAppInfo.INIT_DEPT = 0 Then
-                                strSQL = Replace(strSQL, "='E'", "<>'E'")
+                                strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                             End If
                             Call setCommandObj(cmd, Nothing, strSQL)
                             cmd.ExecuteNonQuery()
@@ -286,7 +286,7 @@ Partial Module mdlLTPTab
                                     strSQL = strSQL & "AND EQUIP_CODE='" & Replace(strEquip_Code, "'", "''") & "' AND ITEM_CODE='" & Replace(strItem_Code, "'", "''") & "';"
                                     ' 1.2.6.0 部門別対応
                                     If glbAppInfo.INIT_DEPT = 0 Then
-                                        strSQL = Replace(strSQL, "='E'", "<>'E'")
+                                        strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                                     End If
                                     Call setCommandObj(cmd, Nothing, strSQL)
                                     log.InfoFormat("[DB] {0}", strSQL)
@@ -298,7 +298,7 @@ Partial Module mdlLTPTab
                                     strSQL = strSQL & "AND EQUIP_CODE='" & Replace(strEquip_Code, "'", "''") & "' AND ITEM_CODE='" & Replace(strItem_Code, "'", "''") & "';"
                                     ' 1.2.6.0 部門別対応
                                     If glbAppInfo.INIT_DEPT = 0 Then
-                                        strSQL = Replace(strSQL, "='E'", "<>'E'")
+                                        strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                                     End If
                                     Call setCommandObj(cmd, Nothing, strSQL)
                                     log.InfoFormat("[DB] {0}", strSQL)
@@ -318,7 +318,7 @@ Partial Module mdlLTPTab
                                 strSQL = strSQL & "AND EQUIP_CODE='" & Replace(strEquip_Code, "'", "''") & "' And ITEM_CODE='" & Replace(strItem_Code, "'", "''") & "';"
                                 ' 1.2.6.0 部門別対応
                                 If glbAppInfo.INIT_DEPT = 0 Then
-                                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                                 End If
                                 Call setCommandObj(cmd, Nothing, strSQL)
                                 log.InfoFormat("[DB] {0}", strSQL)
@@ -330,7 +330,7 @@ Partial Module mdlLTPTab
                                 strSQL = strSQL & "AND EQUIP_CODE='" & Replace(strEquip_Code, "'", "''") & "' AND ITEM_CODE='" & Replace(strItem_Code, "'", "''") & "';"
                                 ' 1.2.6.0 部門別対応
                                 If glbAppInfo.INIT_DEPT = 0 Then
-                                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                                 End If
                                 Call setCommandObj(cmd, Nothing, strSQL)
                                 cmd.ExecuteNonQuery()

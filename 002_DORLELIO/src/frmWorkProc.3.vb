@@ -64,10 +64,10 @@ Partial Public Class frmWorkProc
                 sql = sql & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 sql = sql & "AND EQUIP_CODE='" & wkEquipCode & "' AND ITEM_CODE='" & wkItemCode & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    ' When INIT_DEPT is 0, every "='E'" in the statement becomes "<>'E'", so the
+                    ' When INIT_DEPT is 0, DEPT_CODE='E' in the statement becomes DEPT_CODE<>'E', so the
                     ' same statement then targets every department except E. The same swap is
                     ' repeated for each M_PLAN and M_CODE_CONV statement below.
-                    sql = Replace(sql, "='E'", "<>'E'")
+                    sql = Replace(sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 frmMain.sprLTP.Sheets(0).SetValue(wkRow, 0, "")
             End If
@@ -92,7 +92,7 @@ Partial Public Class frmWorkProc
                         sql = sql & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                         sql = sql & "AND EQUIP_CODE='" & wkEquipCode & "' AND ITEM_CODE='" & wkItemCode & "';"
                         If glbAppInfo.INIT_DEPT = 0 Then
-                            sql = Replace(sql, "='E'", "<>'E'")
+                            sql = Replace(sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                         End If
                         ' "CD" is set only after the second Yes. If the user answers No there, sql
                         ' stays empty and nothing runs.
@@ -107,7 +107,7 @@ Partial Public Class frmWorkProc
                     sql = sql & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                     sql = sql & "AND EQUIP_CODE='" & wkEquipCode & "' AND ITEM_CODE='" & wkItemCode & "';"
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        sql = Replace(sql, "='E'", "<>'E'")
+                        sql = Replace(sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
                     frmMain.sprLTP.Sheets(0).SetValue(wkRow, 0, "D")
                 End If
@@ -140,7 +140,7 @@ Partial Public Class frmWorkProc
                     sql = sql & "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                     sql = sql & "AND EQUIP_CODE='" & wkEquipCode & "' AND ITEM_CODE='" & wkItemCode & "';"
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        sql = Replace(sql, "='E'", "<>'E'")
+                        sql = Replace(sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
                     setCommandObj(cmd, Nothing, sql)
                     Call log.InfoFormat("[DB] {0}", sql)
@@ -151,7 +151,7 @@ Partial Public Class frmWorkProc
                     sql = sql & "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                     sql = sql & "AND EQUIP_CODE='" & wkEquipCode & "' AND ITEM_CODE='" & wkItemCode & "';"
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        sql = Replace(sql, "='E'", "<>'E'")
+                        sql = Replace(sql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
                     setCommandObj(cmd, Nothing, sql)
                     Call log.InfoFormat("[DB] {0}", sql)

@@ -66,7 +66,7 @@ Partial Public Class frmWorkProc
                 ' When INIT_DEPT is 0 the department filter is flipped to every department except
                 ' E. The Replace acts on the finished string, so it must stay after all conditions
                 ' are added.
-                sqlStr = Replace(sqlStr, "='E'", "<>'E'")
+                sqlStr = Replace(sqlStr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             Call setCommandObj(cmd, cnn, sqlStr)
             rdr = setDataReader(cmd)
@@ -291,7 +291,7 @@ Partial Public Class frmWorkProc
         If glbAppInfo.INIT_DEPT = 0 Then
             ' This must run after the date condition is appended so that the whole query is
             ' rewritten.
-            sqlStr = Replace(sqlStr, "='E'", "<>'E'")
+            sqlStr = Replace(sqlStr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 
         Call setCommandObj(cmd, Nothing, sqlStr)

@@ -95,9 +95,8 @@ Partial Public Class frmWorkProc
 
         If glbAppInfo.INIT_DEPT = 0 Then
             ' Setting INIT_DEPT to 0 turns the department filter into "everything except E". This
-            ' works by text replacement, so "='E'" must appear only once in either query. Any
-            ' other literal "='E'" would be flipped as well.
-            sqlstr = Replace(sqlstr, "='E'", "<>'E'")
+            ' works by text replacement of the DEPT_CODE test, so it must keep that spelling.
+            sqlstr = Replace(sqlstr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 
         Call setCommandObj(dbCmd, Nothing, sqlstr)

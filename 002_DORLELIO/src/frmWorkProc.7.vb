@@ -25,7 +25,7 @@ Partial Public Class frmWorkProc
         SQL += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
         SQL += "AND EQUIP_CODE='" & Replace(orgEquipCode, "'", "''") & "' AND ITEM_CODE='" & Replace(orgItemCode, "'", "''") & "';"
         If glbAppInfo.INIT_DEPT = 0 Then
-            SQL = Replace(SQL, "='E'", "<>'E'")
+            SQL = Replace(SQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         cnSHP = openDatabase(glbCNN_SHPDB)
 

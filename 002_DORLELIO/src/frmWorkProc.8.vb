@@ -35,7 +35,7 @@ Partial Public Class frmWorkProc
             ' When INIT_DEPT is 0, the department filter is flipped from 'E' to every department
             ' except 'E'. The same replacement is repeated on each query, so all of them read and
             ' write the same set of rows.
-            strSQL = Replace(strSQL, "='E'", "<>'E'")
+            strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD END
 
@@ -91,7 +91,7 @@ Partial Public Class frmWorkProc
 
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD START
         If glbAppInfo.INIT_DEPT = 0 Then
-            strSQL = Replace(strSQL, "='E'", "<>'E'")
+            strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD END
 
@@ -183,7 +183,7 @@ Partial Public Class frmWorkProc
 
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD START
         If glbAppInfo.INIT_DEPT = 0 Then
-            strUpdSQL = Replace(strUpdSQL, "='E'", "<>'E'")
+            strUpdSQL = Replace(strUpdSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD END
 

@@ -74,7 +74,7 @@ Partial Public Class frmWorkRep
 			strSQL = strSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
 			strSQL = strSQL & "AND EQUIP_CODE='" & Replace(orgEquipCode, "'", "''") & "' AND ITEM_CODE='" & Replace(orgItemCode, "'", "''") & "';"
 
-			If glbAppInfo.INIT_DEPT = DEPT_DEF.DEPT_NON_USER Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+			If glbAppInfo.INIT_DEPT = DEPT_DEF.DEPT_NON_USER Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
 			Call setCommandObj(cmdJob, Nothing, strSQL)
 			rsJob = setDataReader(cmdJob)
 

@@ -49,7 +49,7 @@ Partial Public Class frmWorkRep
         If glbAppInfo.INIT_DEPT = 0 Then   'Implement :NO_TK15-137- 2015/06/10
             ' With INIT_DEPT 0 the department test is inverted, so the plan is looked up among
             ' every department other than 'E'.
-            strSQL = Replace(strSQL, "='E'", "<>'E'")    'ship -> code:!='E'
+            strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")    'ship -> code:!='E'
         End If
 
         Call setCommandObj(cmd, Nothing, strSQL)

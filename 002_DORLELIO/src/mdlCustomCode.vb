@@ -125,7 +125,7 @@ Module mdlCustomCode
         strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
         strSQL &= "AND CUSTOM_EQUIP_CODE='" & EscapeSql(ctmEquipCode) & "';"
 
-        If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+        If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
 
         cnnC = openDatabase(glbCNN_SYSDB)
         setCommandObj(cmdC, cnnC, strSQL)
@@ -268,7 +268,7 @@ Module mdlCustomCode
                 strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(objCmdS, Nothing, strSQL)
                 log.InfoFormat("[DB] {0}", strSQL)
@@ -315,7 +315,7 @@ Module mdlCustomCode
                 strSQL &= "DORLELIO_USE=TRUE WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(objCmdS, Nothing, strSQL)
                 log.InfoFormat("[DB] {0}", strSQL)
@@ -328,7 +328,7 @@ Module mdlCustomCode
                 strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(cmd, Nothing, strSQL)
                 log.InfoFormat("[DB] {0}", strSQL)
@@ -430,7 +430,7 @@ Module mdlCustomCode
                 strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "' And ITEM_CODE = '" & EscapeSql(orgItemCode) & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(cmd, Nothing, strSQL)
                 log.InfoFormat("[DB] {0}", strSQL)
@@ -481,7 +481,7 @@ Module mdlCustomCode
                     strSQL = "UPDATE M_EQUIP_CONV SET DORLELIO_USE=TRUE "
                     strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                     strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "';"
-                    If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     setCommandObj(objCmdS, Nothing, strSQL)
                     log.InfoFormat("[DB] {0}", strSQL)
                     objCmdS.ExecuteNonQuery()
@@ -527,7 +527,7 @@ Module mdlCustomCode
         strVal = "SELECT SPICS_USE FROM M_EQUIPMENT "
         strVal &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
         strVal &= "AND EQUIP_CODE='" & EscapeSql(pEquipCode) & "';"
-        If glbAppInfo.INIT_DEPT = 0 Then strVal = Replace(strVal, "='E'", "<>'E'")
+        If glbAppInfo.INIT_DEPT = 0 Then strVal = Replace(strVal, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
 
         ' ãªã‘ã‚Œã°æ–°è¦ã‚³ãƒžãƒ³ãƒ‰ã‚ªãƒ–ã‚¸ã‚§ã‚¯ãƒˆä½œæˆ
         setCommandObj(pCmdC, Nothing, strVal)
@@ -609,7 +609,7 @@ Module mdlCustomCode
             strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "' And ITEM_CODE = '" & EscapeSql(orgItemCode) & "';"
             If glbAppInfo.INIT_DEPT = 0 Then
-                strSQL = Replace(strSQL, "='E'", "<>'E'")
+                strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             setCommandObj(cmd, Nothing, strSQL)
             log.InfoFormat("[DB] {0}", strSQL)

@@ -89,7 +89,7 @@ Partial Module mdlLTPTab
             '掲載日カラムを使用してカウント
             strSQL = strSQL & "AND DATE_FORMAT(EXPORT_DATE, '%Y%m%d')= '" & DECODE_Date(judgCond.Judge_Date, enmDate.D_TYPE12) & "';"
         End If
-        If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+        If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         '### 2018.07.31 MySQL対応 E ########################################################################
         Call setCommandObj(appCmd, Nothing, strSQL)
 
@@ -169,7 +169,7 @@ Partial Module mdlLTPTab
             strSQL = strSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             strSQL = strSQL & "AND SMS_CODE='" & judgCond.C_SMS_CODE & "' AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL);"
 
-            If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+            If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
 
             Call setCommandObj(appCmd2, Nothing, strSQL)
             judgCond.C_AllItemCnt = NULLToZERO(appCmd2.ExecuteScalar)
@@ -193,7 +193,7 @@ Partial Module mdlLTPTab
                 strSQL = strSQL & "AND DATE_FORMAT(EXPORT_DATE,'%Y%m%d')='" & DECODE_Date(judgCond.Judge_Date, enmDate.D_TYPE12) & "';"
             End If
 
-            If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+            If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             '### 2018.07.31 MySQL対応 E ########################################################################
 
             Call setCommandObj(appCmd, Nothing, strSQL)
@@ -310,7 +310,7 @@ Partial Module mdlLTPTab
             strSQL = strSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             strSQL = strSQL & "AND EQUIP_CODE='" & appDR.Item("EQUIP_CODE") & "' AND ITEM_CODE='" & appDR.Item("ITEM_CODE") & "';"
 
-            If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+            If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
 
             Call setCommandObj(appCmd2, Nothing, strSQL)
             log.InfoFormat("[DB] {0}", strSQL)

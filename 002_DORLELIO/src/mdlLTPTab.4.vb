@@ -54,10 +54,10 @@ Partial Module mdlLTPTab
         strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
         strSQL &= "AND EQUIP_CODE='" & Replace(ecode, "'", "''") & "' AND ITEM_CODE='" & Replace(icode, "'", "''") & "';"
 
-        ' With INIT_DEPT 0, every "='E'" in the statement becomes "<>'E'", so the update covers
-        ' every department except E. The same rewrite is used in every query in this module.
+        ' With INIT_DEPT 0, DEPT_CODE='E' in the statement becomes DEPT_CODE<>'E', so the update
+        ' covers every department except E.
         If glbAppInfo.INIT_DEPT = 0 Then
-          strSQL = Replace(strSQL, "='E'", "<>'E'")
+          strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 
         setCommandObj(plnCmd, Nothing, strSQL)
@@ -72,7 +72,7 @@ Partial Module mdlLTPTab
         strSQL &= "AND EQUIP_CODE='" & Replace(ecode, "'", "''") & "' AND ITEM_CODE='" & Replace(icode, "'", "''") & "';"
 
         If glbAppInfo.INIT_DEPT = 0 Then
-          strSQL = Replace(strSQL, "='E'", "<>'E'")
+          strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 
         setCommandObj(plnCmd, Nothing, strSQL)
@@ -145,7 +145,7 @@ Partial Module mdlLTPTab
     strSQL &= "AND ATTACHMENT<>'';"
 
     If glbAppInfo.INIT_DEPT = 0 Then
-      strSQL = Replace(strSQL, "='E'", "<>'E'")
+      strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
     End If
 
     conn = openDatabase(glbCNN_SHPDB)
@@ -230,7 +230,7 @@ Partial Module mdlLTPTab
         End If
 
         If glbAppInfo.INIT_DEPT = 0 Then
-          strSQL = Replace(strSQL, "='E'", "<>'E'")
+          strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 
         setCommandObj(cmd, Nothing, strSQL)
@@ -254,7 +254,7 @@ Partial Module mdlLTPTab
         End If
 
         If glbAppInfo.INIT_DEPT = 0 Then
-          strSQL = Replace(strSQL, "='E'", "<>'E'")
+          strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 
         setCommandObj(cmd, Nothing, strSQL)
@@ -278,7 +278,7 @@ Partial Module mdlLTPTab
         End If
 
         If glbAppInfo.INIT_DEPT = 0 Then
-          strSQL = Replace(strSQL, "='E'", "<>'E'")
+          strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
 
         setCommandObj(cmd, Nothing, strSQL)

@@ -205,7 +205,7 @@ Partial Module mdlLTPTab
                 End If
 
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    SQL = Replace(SQL, "='E'", "<>'E'")
+                    SQL = Replace(SQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 mdlDBCtl.setCommandObj(dbCMD2, Nothing, SQL)
                 If dbCMD2.executeScalar > 0 Then postponed = "v"

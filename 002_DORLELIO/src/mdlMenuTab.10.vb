@@ -25,7 +25,7 @@ Partial Module mdlMenuTab
             strSQL = strSQL & "AND EQUIP_CODE='" & chkEscapeString(DECODE_Str(aDataReader("EQUIP_CODE"), 0)) & "';"
 
             If glbAppInfo.INIT_DEPT = 0 Then
-                strSQL = Replace(strSQL, "='E'", "<>'E'")
+                strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             setCommandObj(aCommonDst, Nothing, strSQL)
 
@@ -55,7 +55,7 @@ Partial Module mdlMenuTab
                 strSQL = strSQL & "AND SHIP_ID=" & glbAppInfo.SHIP_ID & ";"
 
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
             End If
             setCommandObj(aCommonDst, Nothing, strSQL)

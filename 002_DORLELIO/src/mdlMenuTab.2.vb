@@ -127,11 +127,10 @@ Partial Module mdlMenuTab
             End If
 
             If sDateWhere <> "" Then sSQL += " AND " & sDateWhere
-            ' Replace is textual and runs after every condition is appended, so each ='E' literal
-            ' in the statement is flipped to <>'E', not only DEPT_CODE; a critical code of E would
-            ' be flipped too.
+            ' Replace is textual and runs after every condition is appended; it flips only the
+            ' DEPT_CODE test, so a critical code of E is left as it is.
             If glbAppInfo.INIT_DEPT = 0 Then
-                sSQL = Replace(sSQL, "='E'", "<>'E'")
+                sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
 
             setCommandObj(cmd, cnn, sSQL)

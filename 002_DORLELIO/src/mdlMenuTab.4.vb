@@ -304,7 +304,7 @@ Partial Module mdlMenuTab
                         sqlstr = sqlstr & "AND EQUIP_CODE='" & chkEscapeStringOLEDB(rs("EQUIP_CODE")) & "' "
                         sqlstr = sqlstr & "AND ITEM_CODE='" & chkEscapeStringOLEDB(rs("ITEM_CODE")) & "';"
                         If glbAppInfo.INIT_DEPT = DEPT_CLASS.DK Then
-                            sqlstr = Replace(sqlstr, "='E'", "<>'E'")
+                            sqlstr = Replace(sqlstr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                         End If
                         Call setCommandObj(cmd, Nothing, sqlstr)
                         log.InfoFormat("[DB] {0}", sqlstr)
@@ -534,7 +534,7 @@ Partial Module mdlMenuTab
                         sqlstr = sqlstr & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='" & chkEscapeStringOLEDB(rs("DEPT_CODE")) & "' "
                         sqlstr = sqlstr & "AND EQUIP_CODE='" & chkEscapeStringOLEDB(rs("EQUIP_CODE")) & "';"
                         If impDeptCode <> "E" Then
-                            sqlstr = Replace(sqlstr, "='E'", "<>'E'")
+                            sqlstr = Replace(sqlstr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                         End If
                         Call setCommandObj(rsCom, Nothing, sqlstr)
                         rsTmpSh = setDataReader(rsCom)
@@ -686,7 +686,7 @@ Partial Module mdlMenuTab
                 sqlstr = "SELECT Count(*) FROM T_IMPORTLOG "
                 sqlstr = sqlstr & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_CODE='" & glbAppInfo.SHIP_CODE & "' AND DEPT_CODE='E'"
                 If impDeptCode <> "E" Then
-                    sqlstr = Replace(sqlstr, "='E'", "<>'E'")
+                    sqlstr = Replace(sqlstr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 Call setCommandObj(rsCntSh, Nothing, sqlstr)
                 If NULLToZERO(rsCntSh.ExecuteScalar()) = 0 Then
@@ -702,7 +702,7 @@ Partial Module mdlMenuTab
                     sqlstr = sqlstr & "LAST_IMPORT_DATE=" & DECODE_Date(tmpDate, 8) & " "
                     sqlstr = sqlstr & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_CODE='" & glbAppInfo.SHIP_CODE & "' AND DEPT_CODE='E'"
                     If impDeptCode <> "E" Then
-                        sqlstr = Replace(sqlstr, "='E'", "<>'E'")
+                        sqlstr = Replace(sqlstr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
                 End If
                 Call setCommandObj(cmd, Nothing, sqlstr)

@@ -714,7 +714,7 @@ Partial Module mdlMenuTab
                         OraImpSql = "SELECT * FROM M_EQUIPMENT "
                         OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='" & escapeSqlText(OraImpRd.Item("DEPT_CODE")) & "' "
                         OraImpSql += "AND EQUIP_CODE='" & escapeSqlText(OraImpRd.Item("EQUIP_CODE")) & "';"
-                        If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                        If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                         setCommandObj(OraSysCmd, , OraImpSql)
                         OraShpRd = setDataReader(OraSysCmd)
                         OraImpSql = makeExecuteSQLEQUIP(OraImpRd, OraShpRd, "M_EQUIPMENT", "EQUIP_ID", False)
@@ -784,7 +784,7 @@ Partial Module mdlMenuTab
                         OraImpSql += "AND DATE_FORMAT(UPDATE_DATE, '%Y%m%d')='" & DECODE_Date(OraImpRd.Item("UPDATE_DATE"), 12) & "' "
                     End If
                     OraImpSql += "AND UPDATE_USER='" & escapeSqlText(OraImpRd.Item("UPDATE_USER")) & "';"
-                    If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                    If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     setCommandObj(OraShpCmd2, , OraImpSql)
                     If NULLToZERO(OraShpCmd2.ExecuteScalar) = 0 Then
                         OraImpSql = "INSERT INTO T_LTP_IMP_EXP_HISTORY "
@@ -825,7 +825,7 @@ Partial Module mdlMenuTab
                         Else
                             OraImpSql += "AND DATE_FORMAT(IMPORT_DATE, '%Y%m%d')='" & DECODE_Date(OraImpRd.Item("EXPORT_DATE"), 12) & "'"
                         End If
-                        If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                        If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                         setCommandObj(OraShpCmd2, , OraImpSql)
                         If OraShpCmd2.ExecuteScalar = 0 Then
                             OraImpSql = "INSERT INTO T_OVERDUE_RATE "
@@ -869,7 +869,7 @@ Partial Module mdlMenuTab
                 ' LAST_IMPORT_DATE records the extracted MDB's creation time, not the time of
                 ' import.
                 OraImpSql = "SELECT Count(*) FROM T_IMPORTLOG WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_CODE='" & glbAppInfo.SHIP_CODE & "' AND DEPT_CODE='E';"
-                If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 setCommandObj(OraShpCmd2, , OraImpSql)
                 If OraShpCmd2.ExecuteScalar = 0 Then
                     OraImpSql = "INSERT INTO T_IMPORTLOG (COMPANY_ID, SHIP_CODE, DEPT_CODE, LAST_IMPORT_DATE) VALUES ("
@@ -881,7 +881,7 @@ Partial Module mdlMenuTab
                     OraImpSql = "UPDATE T_IMPORTLOG SET "
                     OraImpSql += "LAST_IMPORT_DATE=" & DECODE_Date(fileExportDateTime, 8) & " "
                     OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_CODE='" & glbAppInfo.SHIP_CODE & "' AND DEPT_CODE='E'"
-                    If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                    If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(OraShpCmd, , OraImpSql)
                 log.InfoFormat("[DB] {0}", OraImpSql)

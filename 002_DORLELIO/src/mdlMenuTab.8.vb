@@ -625,7 +625,7 @@ Partial Module mdlMenuTab
                 strSQL = strSQL & "AND UPDATE_USER='" & Replace(strHistoryUpdate, "'", "''") & "'"
 
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
 
                 setCommandObj(varCmd, Nothing, strSQL)
@@ -712,7 +712,7 @@ Partial Module mdlMenuTab
                     strSQL = strSQL & " WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND SERIAL=" & CStr(varDR.Item("SERIAL")) & ";"      'CMANAGER VER.1.00.00
 
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        strSQL = Replace(strSQL, "='E'", "<>'E'")
+                        strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
 
                 End If

@@ -162,7 +162,7 @@ Partial Module mdlMenuTab
                         sSQL = "UPDATE M_EQUIP_CONV SET DORLELIO_USE=FALSE "
                         sSQL = sSQL & "WHERE DEPT_CODE='E' AND EQUIP_CODE='" & sqlLiteral(DECODE_Str(objADOX.Item("EQUIP_CODE"), 0)) & "' AND COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & ";"
                         If (glbAppInfo.INIT_DEPT = 0) Then
-                            sSQL = Replace(sSQL, "='E'", "<>'E'")
+                            sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                         End If
                         setCommandObj(aCommandCommon, Nothing, sSQL)
                         log.InfoFormat("[DB] {0}", sSQL)
@@ -250,7 +250,7 @@ Partial Module mdlMenuTab
                     ' exact pair is still in the import master.
                     sSQL = "SELECT Count(*) FROM M_PLAN WHERE DEPT_CODE='E' AND EQUIP_CODE='" & sqlLiteral(DECODE_Str(objADOX.Item("EQUIP_CODE"), 0)) & "' AND ITEM_CODE='" & sqlLiteral(DECODE_Str(objADOX.Item("ITEM_CODE"), 0)) & "';"
                     If (glbAppInfo.INIT_DEPT = 0) Then
-                        sSQL = Replace(sSQL, "='E'", "<>'E'")
+                        sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
                     setCommandObjOLEDB(adoxConvert, Nothing, sSQL)
                     If (adoxConvert.ExecuteScalar() = 0) Then

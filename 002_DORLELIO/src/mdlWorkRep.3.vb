@@ -252,7 +252,7 @@ Partial Module mdlWorkRep
                     ' except 'E'. All three M_PLAN statements apply the same swap, so they touch
                     ' the same rows; keep them in step.
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        mySql = Replace(mySql, "='E'", "<>'E'")
+                        mySql = Replace(mySql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
 
                     'SQL文のセット
@@ -351,7 +351,7 @@ Partial Module mdlWorkRep
                     mySql &= "AND EQUIP_CODE='" & sqlEquipCode & "' AND ITEM_CODE='" & sqlItemCode & "';"
 
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        mySql = Replace(mySql, "='E'", "<>'E'")
+                        mySql = Replace(mySql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
 
                     'SQL文のセット
@@ -366,7 +366,7 @@ Partial Module mdlWorkRep
                 mySql &= "WHERE DEPT_CODE='E' AND COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                 mySql &= "AND EQUIP_CODE='" & sqlEquipCode & "' And ITEM_CODE='" & sqlItemCode & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    mySql = Replace(mySql, "='E'", "<>'E'")
+                    mySql = Replace(mySql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
 
                 'SQL文のセット
@@ -403,7 +403,7 @@ Partial Module mdlWorkRep
                     mySql &= "AND EQUIP_CODE='" & sqlEquipCode & "' AND ITEM_CODE='" & sqlItemCode & "';"
 
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        mySql = Replace(mySql, "='E'", "<>'E'")
+                        mySql = Replace(mySql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
 
                     'SQL文のセット

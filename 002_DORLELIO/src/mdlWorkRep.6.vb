@@ -59,9 +59,9 @@ Partial Module mdlWorkRep
         tmpSQL = tmpSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
         tmpSQL = tmpSQL & "AND EQUIP_CODE='" & escapeSQLValue(varTemp) & "' AND ITEM_CODE='" & Free_Item & "' "
         ' With INIT_DEPT = 0 the lookup becomes DEPT_CODE<>'E', which matches the 'D' row the
-        ' insert writes. The Replace relies on "='E'" appearing only in the department clause at
-        ' this point.
-        If glbAppInfo.INIT_DEPT = 0 Then tmpSQL = Replace(tmpSQL, "='E'", "<>'E'")
+        ' insert writes. The Replace rewrites only the department clause, so an item code E
+        ' is left as it is.
+        If glbAppInfo.INIT_DEPT = 0 Then tmpSQL = Replace(tmpSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         setCommandObj(cmdDB, Nothing, tmpSQL)
         ' The F00 placeholder plan item is created only when it is missing, so repeated saves add
         ' no duplicates.

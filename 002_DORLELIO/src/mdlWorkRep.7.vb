@@ -134,7 +134,7 @@ Partial Module mdlWorkRep
             strSQL = strSQL & "AND EQUIP_CODE='" & sqlEcode & "' AND ITEM_CODE='" & sqlIcode & "';"
             ' When INIT_DEPT is 0, the filter matches every department except 'E'.
             If glbAppInfo.INIT_DEPT = 0 Then
-                strSQL = Replace(strSQL, "='E'", "<>'E'")
+                strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             setCommandObj(sqlCmdU, Nothing, strSQL)
             log.InfoFormat("[DB] {0}", strSQL)
@@ -156,7 +156,7 @@ Partial Module mdlWorkRep
         strSQL = strSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
         strSQL = strSQL & "AND EQUIP_CODE='" & sqlEcode & "' AND ITEM_CODE='" & sqlIcode & "';"
         If glbAppInfo.INIT_DEPT = 0 Then
-            strSQL = Replace(strSQL, "='E'", "<>'E'")
+            strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         setCommandObj(sqlCmdA, Nothing, strSQL)
         sqlRdA = setDataReader(sqlCmdA)
@@ -234,7 +234,7 @@ Partial Module mdlWorkRep
             strSQL = strSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             strSQL = strSQL & "AND EQUIP_CODE='" & sqlEcode & "' AND ITEM_CODE='" & sqlIcode & "';"
             If glbAppInfo.INIT_DEPT = 0 Then
-                strSQL = Replace(strSQL, "='E'", "<>'E'")
+                strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             setCommandObj(sqlCmdU, Nothing, strSQL)
             log.InfoFormat("[DB] {0}", strSQL)
@@ -284,7 +284,7 @@ Partial Module mdlWorkRep
                     strSQL = strSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                     strSQL = strSQL & "AND EQUIP_CODE='" & sqlEcode & "' AND ITEM_CODE='" & sqlIcode & "';"
                     If glbAppInfo.INIT_DEPT = 0 Then
-                        strSQL = Replace(strSQL, "='E'", "<>'E'")
+                        strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     End If
                     setCommandObj(sqlCmdU, Nothing, strSQL)
                     log.InfoFormat("[DB] {0}", strSQL)
