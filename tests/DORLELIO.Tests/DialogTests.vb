@@ -210,10 +210,13 @@ Public Class DialogTests
                               Dim d = CType(f, dlgFilter)
                               d.chkItem_PLN.Checked = True
                               d.txtItem_PLN.Text = "engine"
+                              d.chkIntv_PLN.Checked = True
+                              d.txtIntvF_PLN.Text = "0"
+                              d.txtIntvT_PLN.Text = "1,500"
                               d.btnOK_PLN.PerformClick()
                           End Sub)
         Forms.frmMain.btnFilter_LTP.PerformClick()
-        Check.IsTrue(glbFilter.Enable AndAlso glbFilter.StrWhere.Contains("ITEM_NAME Like '%engine%'"), "filter: " & glbFilter.StrWhere)
+        Check.IsTrue(glbFilter.Enable AndAlso glbFilter.StrWhere.Contains("ITEM_NAME Like '%engine%'") AndAlso glbFilter.StrWhere.Contains("INTERV BETWEEN 0 AND 1500"), "filter: " & glbFilter.StrWhere)
         With Forms.frmMain.sprLTP.Sheets(0)
             Check.IsTrue(.RowCount > 0 AndAlso .RowCount < all, "rows " & .RowCount & " of " & all)
             For r As Integer = 0 To .RowCount - 1

@@ -131,14 +131,16 @@ Public Class MenuTests
                               e.txtCode.Text = "PST"
                               e.btnDelete.PerformClick()
                           End Sub)
+        TestEnv.Exec("INSERT INTO M_SHIP (COMPANY_ID, SHIP_NAME, SHIP_CODE) VALUES (2, 'OTHER STAR', 'PST')", "admax_db")
         f.btnShipDelete.PerformClick()
-        Check.AreEqual(0L, CLng(TestEnv.Scalar("SELECT COUNT(*) FROM M_SHIP WHERE SHIP_CODE='PST'", "admax_db")), "M_SHIP row deleted")
+        Check.AreEqual(0L, CLng(TestEnv.Scalar("SELECT COUNT(*) FROM M_SHIP WHERE COMPANY_ID=1 AND SHIP_CODE='PST'", "admax_db")), "M_SHIP row deleted")
+        Check.AreEqual(1L, CLng(TestEnv.Scalar("SELECT COUNT(*) FROM M_SHIP WHERE COMPANY_ID=2", "admax_db")), "other company's ship of that code kept")
         Check.AreEqual("OPR", Col(f.sprSHIP_HQS, COL_SHIP_ABR), "row removed from the list")
         Check.AreEqual("OPR", glbAppInfo.SHIP_CODE, "current ship is the remaining one")
         TestEnv.Messages.Clear()
         f.btnShipDelete.PerformClick()
         Check.IsTrue(TestEnv.Messages.Any(Function(m) m.Contains("last one cannot be deleted")), "last ship refused")
-        Check.AreEqual(1L, CLng(TestEnv.Scalar("SELECT COUNT(*) FROM M_SHIP", "admax_db")), "last ship kept")
+        Check.AreEqual(1L, CLng(TestEnv.Scalar("SELECT COUNT(*) FROM M_SHIP WHERE COMPANY_ID=1", "admax_db")), "last ship kept")
         f.Hide()
     End Sub
 

@@ -369,4 +369,21 @@ Public Class WorkProcTests
         Forms.frmMain.Hide()
         Check.AreEqual("", CStr(Plan("APPLICATION_FLAG", "002")), "restored")
     End Sub
+
+    ' An HQS row (H01) deleted with a plain row after it: only the HQS row goes for good.
+    <Test> Public Sub DeleteOfAnHqsRowOnlyMarksThePlainRowAfterIt()
+        OpenLTP(1)
+        With Forms.frmMain.sprLTP.Sheets(0)
+            Dim h As Integer = TabTests.FindRow(Forms.frmMain.sprLTP.Sheets(0), 1, "E1010000", "H01")
+            Dim p As Integer = TabTests.FindRow(Forms.frmMain.sprLTP.Sheets(0), 1, "E1010000", "002")
+            Check.IsTrue(h >= 0 AndAlso p >= 0, "rows shown")
+            .ClearSelection()
+            .AddSelection(h, 0, 1, 1)
+            .AddSelection(p, 0, 1, 1)
+        End With
+        Forms.frmMain.btnDelete_LTP.PerformClick()
+        Forms.frmMain.Hide()
+        Check.IsTrue(Plan("APPLICATION_FLAG", "H01") Is Nothing, "HQS row deleted")
+        Check.AreEqual("D", CStr(Plan("APPLICATION_FLAG", "002")), "plain row marked deleted")
+    End Sub
 End Class
