@@ -83,6 +83,7 @@ Partial Public Class frmFleetOutstanding
             Catch ex As Exception
                 log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
                 log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", ex.StackTrace)
+                If r > 5 Then v.RemoveRows(r, 1)
             Finally
                 closeDatabase(obj_SHPDB_Connection)
                 subDispose(obj_SHPDB_Command)
@@ -352,6 +353,7 @@ Partial Public Class frmFleetOutstanding
                 Catch ex As Exception
                     log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", ex.Message)
                     log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", ex.StackTrace)
+                    If r > 6 Then .RemoveRows(r, 1)
                 Finally
                     '会社のデータベースを閉じる
                     closeDatabase(obj_SHPDB_Connection)
@@ -368,7 +370,7 @@ Partial Public Class frmFleetOutstanding
                 Next
                 ' The averages go one row below the last ship, and the divisor is the number of
                 ' ships written.
-                .SetValue(r + 1, c, dbl / (r - 6))
+                If r > 6 Then .SetValue(r + 1, c, dbl / (r - 6))
             Next
 
         End With
@@ -410,7 +412,7 @@ Partial Public Class frmFleetOutstanding
             sSQL = sSQL & "AND SMS_CODE='" & sms & "' AND (APPLICATION_FLAG<>'D' OR APPLICATION_FLAG IS NULL);"
             If p_deck = True Then
                 ' For the deck side, the department filter becomes everything except 'E'.
-                sSQL = Replace(sSQL, "='E'", "<>'E'")
+                sSQL = Replace(sSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
 
             setCommandObj(p_cmd, Nothing, sSQL)

@@ -17,6 +17,7 @@ Partial Public Class frmWorkProc
         Dim tran As Object = Nothing
 
         con = openDatabase(glbCNN_SHPDB)
+        Try
 
         setCommandObj(cmd, con, "")
 
@@ -34,7 +35,7 @@ Partial Public Class frmWorkProc
             ' When INIT_DEPT is 0, the department filter is flipped from 'E' to every department
             ' except 'E'. The same replacement is repeated on each query, so all of them read and
             ' write the same set of rows.
-            strSQL = Replace(strSQL, "='E'", "<>'E'")
+            strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD END
 
@@ -90,7 +91,7 @@ Partial Public Class frmWorkProc
 
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD START
         If glbAppInfo.INIT_DEPT = 0 Then
-            strSQL = Replace(strSQL, "='E'", "<>'E'")
+            strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD END
 
@@ -159,10 +160,10 @@ Partial Public Class frmWorkProc
             Else
                 '期間単位の変更がなかった場合、
                 '今回の実施日に基づく計画日再設定を行わない
-                strUpdSQL = strUpdSQL & "DUE_DATE_S=" & "Null,"
-                strUpdSQL = strUpdSQL & "PLAN_DATE_S=" & "Null,"
-                strUpdSQL = strUpdSQL & "DUE_DATE_L=" & "Null,"
-                strUpdSQL = strUpdSQL & "PLAN_DATE_L=" & "Null,"
+                strUpdSQL = strUpdSQL & "DUE_DATE_S=" & "DUE_DATE_S,"
+                strUpdSQL = strUpdSQL & "PLAN_DATE_S=" & "PLAN_DATE_S,"
+                strUpdSQL = strUpdSQL & "DUE_DATE_L=" & "DUE_DATE_L,"
+                strUpdSQL = strUpdSQL & "PLAN_DATE_L=" & "PLAN_DATE_L,"
             End If
 
         End If
@@ -182,7 +183,7 @@ Partial Public Class frmWorkProc
 
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD START
         If glbAppInfo.INIT_DEPT = 0 Then
-            strUpdSQL = Replace(strUpdSQL, "='E'", "<>'E'")
+            strUpdSQL = Replace(strUpdSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         End If
         '2007.11.19 Ⅰ期サポートシステム稼動対応 ADD END
 
@@ -216,10 +217,12 @@ Partial Public Class frmWorkProc
                 End If
         End Select
 
-        Call closeDatabase(con)
+        Finally
+            Call closeDatabase(con)
 
-        Call subDispose(rd)
-        Call subDispose(cmd)
+            Call subDispose(rd)
+            Call subDispose(cmd)
+        End Try
 
         log.DebugFormat("[TRACE] END : {0}", System.Reflection.MethodBase.GetCurrentMethod().Name)
 

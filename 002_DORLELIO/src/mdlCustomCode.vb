@@ -125,7 +125,7 @@ Module mdlCustomCode
         strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
         strSQL &= "AND CUSTOM_EQUIP_CODE='" & EscapeSql(ctmEquipCode) & "';"
 
-        If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+        If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
 
         cnnC = openDatabase(glbCNN_SYSDB)
         setCommandObj(cmdC, cnnC, strSQL)
@@ -268,7 +268,7 @@ Module mdlCustomCode
                 strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(objCmdS, Nothing, strSQL)
                 log.InfoFormat("[DB] {0}", strSQL)
@@ -315,7 +315,7 @@ Module mdlCustomCode
                 strSQL &= "DORLELIO_USE=TRUE WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(objCmdS, Nothing, strSQL)
                 log.InfoFormat("[DB] {0}", strSQL)
@@ -328,7 +328,7 @@ Module mdlCustomCode
                 strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(cmd, Nothing, strSQL)
                 log.InfoFormat("[DB] {0}", strSQL)
@@ -340,16 +340,16 @@ Module mdlCustomCode
                 ' invalidate the enumerator and throw.
                 Dim keys As New List(Of String)(dicCustomCode.Keys)
                 For Each key As String In keys
-                    ' Bare keys also match here. Their values contain no comma, so they are
-                    ' skipped below.
-                    If key.Contains(orgEquipCode) Then
+                    ' Only pair keys of this exact equipment code match here. Bare keys are
+                    ' not matched.
+                    If key.StartsWith(orgEquipCode & ",") Then
                         Dim val As String = dicCustomCode(key)
                         Dim pos As Integer = val.LastIndexOf(",")
                         If pos <> -1 Then
                             Dim str As String = val
                             ' Only the equipment part of a pair value is swapped. For example,
                             ' "X9,17" with new code "Y2" becomes "Y2,17".
-                            str = str.Replace(val.Substring(0, pos), ctmEquipCode)
+                            str = ctmEquipCode & val.Substring(pos)
                             dicCustomCode(key) = str
                         End If
                     End If
@@ -430,7 +430,7 @@ Module mdlCustomCode
                 strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                 strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "' And ITEM_CODE = '" & EscapeSql(orgItemCode) & "';"
                 If glbAppInfo.INIT_DEPT = 0 Then
-                    strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(cmd, Nothing, strSQL)
                 log.InfoFormat("[DB] {0}", strSQL)
@@ -481,7 +481,7 @@ Module mdlCustomCode
                     strSQL = "UPDATE M_EQUIP_CONV SET DORLELIO_USE=TRUE "
                     strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " And SHIP_ID = " & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
                     strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "';"
-                    If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "='E'", "<>'E'")
+                    If glbAppInfo.INIT_DEPT = 0 Then strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     setCommandObj(objCmdS, Nothing, strSQL)
                     log.InfoFormat("[DB] {0}", strSQL)
                     objCmdS.ExecuteNonQuery()
@@ -527,7 +527,7 @@ Module mdlCustomCode
         strVal = "SELECT SPICS_USE FROM M_EQUIPMENT "
         strVal &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
         strVal &= "AND EQUIP_CODE='" & EscapeSql(pEquipCode) & "';"
-        If glbAppInfo.INIT_DEPT = 0 Then strVal = Replace(strVal, "='E'", "<>'E'")
+        If glbAppInfo.INIT_DEPT = 0 Then strVal = Replace(strVal, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
 
         ' ãªã‘ã‚Œã°æ–°è¦ã‚³ãƒžãƒ³ãƒ‰ã‚ªãƒ–ã‚¸ã‚§ã‚¯ãƒˆä½œæˆ
         setCommandObj(pCmdC, Nothing, strVal)
@@ -609,7 +609,7 @@ Module mdlCustomCode
             strSQL &= "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             strSQL &= "AND EQUIP_CODE='" & EscapeSql(orgEquipCode) & "' And ITEM_CODE = '" & EscapeSql(orgItemCode) & "';"
             If glbAppInfo.INIT_DEPT = 0 Then
-                strSQL = Replace(strSQL, "='E'", "<>'E'")
+                strSQL = Replace(strSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
             End If
             setCommandObj(cmd, Nothing, strSQL)
             log.InfoFormat("[DB] {0}", strSQL)

@@ -424,7 +424,7 @@ Partial Module mdlMenuTab
                             log.InfoFormat("[DB] {0}", OraImpSql)
                             OraShpCmd.ExecuteNonQuery()
                             CurrentCount += 1
-                            dlgProgress.ProgressBar1.Value = CInt(10 + (20 * (CurrentCount / AllCount)))
+                            If AllCount > 0 Then dlgProgress.ProgressBar1.Value = Min(30, CInt(10 + (20 * (CurrentCount / AllCount))))
                             Application.DoEvents()
                         Loop
                         closeDataReaderOLEDB(OraImpRd)
@@ -594,7 +594,7 @@ Partial Module mdlMenuTab
                         System.IO.File.Copy(Files(Cnt).FullName, glbAttachPATH + "\" + Files(Cnt).Name, True)
                     Next
                     subDeleteFile(ExtractFile + "\Attachment", "*.*")
-                    System.IO.Directory.Delete(ExtractFile + "\Attachment")
+                    System.IO.Directory.Delete(ExtractFile + "\Attachment", True)
                 End If
 
                 ''CMAXS addition - 09.01.2019 S
@@ -683,7 +683,7 @@ Partial Module mdlMenuTab
                             OraImpSql += "EXPECTED_HOURS=" & NULLToZERO(OraImpRd.Item("EXPECTED_HOURS")) & ","
                             OraImpSql += "RUN_HOURS_UPDATE=" & DECODE_Date(OraImpRd.Item("RUN_HOURS_UPDATE"), 7) & ","
                             ' RUN_RATE becomes TRUE when the file's ACTUAL_RUN_HOURS is non-zero.
-                            OraImpSql += "RUN_RATE=" & IIf(OraImpRd.Item("ACTUAL_RUN_HOURS"), "TRUE", "FALSE") & " "
+                            OraImpSql += "RUN_RATE=" & IIf(NULLToZERO(OraImpRd.Item("ACTUAL_RUN_HOURS")) <> 0, "TRUE", "FALSE") & " "
                             OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " "
                             OraImpSql += "AND SHIP_ID=" & glbAppInfo.SHIP_ID & " "
                             OraImpSql += "AND DEPT_CODE='" & escapeSqlText(OraImpRd.Item("DEPT_CODE")) & "' "
@@ -714,7 +714,7 @@ Partial Module mdlMenuTab
                         OraImpSql = "SELECT * FROM M_EQUIPMENT "
                         OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='" & escapeSqlText(OraImpRd.Item("DEPT_CODE")) & "' "
                         OraImpSql += "AND EQUIP_CODE='" & escapeSqlText(OraImpRd.Item("EQUIP_CODE")) & "';"
-                        If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                        If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                         setCommandObj(OraSysCmd, , OraImpSql)
                         OraShpRd = setDataReader(OraSysCmd)
                         OraImpSql = makeExecuteSQLEQUIP(OraImpRd, OraShpRd, "M_EQUIPMENT", "EQUIP_ID", False)
@@ -726,7 +726,7 @@ Partial Module mdlMenuTab
                         ' master by copying EQUIP_ID into EQUIPMENTS_Master_ID.
                         If OraImpSql.Substring(0, 6) = "INSERT" Then
                             OraImpSql = "UPDATE M_EQUIPMENT SET EQUIPMENTS_Master_ID=EQUIP_ID "
-                            OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
+                            OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='" & escapeSqlText(OraImpRd.Item("DEPT_CODE")) & "' AND DORLELIO_USE=TRUE "
                             OraImpSql += "AND EQUIP_CODE='" & escapeSqlText(OraImpRd.Item("EQUIP_CODE")) & "';"
                             setCommandObj(OraSysCmd, , OraImpSql)
                             log.InfoFormat("[DB] {0}", OraImpSql)
@@ -784,7 +784,7 @@ Partial Module mdlMenuTab
                         OraImpSql += "AND DATE_FORMAT(UPDATE_DATE, '%Y%m%d')='" & DECODE_Date(OraImpRd.Item("UPDATE_DATE"), 12) & "' "
                     End If
                     OraImpSql += "AND UPDATE_USER='" & escapeSqlText(OraImpRd.Item("UPDATE_USER")) & "';"
-                    If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                    If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                     setCommandObj(OraShpCmd2, , OraImpSql)
                     If NULLToZERO(OraShpCmd2.ExecuteScalar) = 0 Then
                         OraImpSql = "INSERT INTO T_LTP_IMP_EXP_HISTORY "
@@ -825,7 +825,7 @@ Partial Module mdlMenuTab
                         Else
                             OraImpSql += "AND DATE_FORMAT(IMPORT_DATE, '%Y%m%d')='" & DECODE_Date(OraImpRd.Item("EXPORT_DATE"), 12) & "'"
                         End If
-                        If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                        If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                         setCommandObj(OraShpCmd2, , OraImpSql)
                         If OraShpCmd2.ExecuteScalar = 0 Then
                             OraImpSql = "INSERT INTO T_OVERDUE_RATE "
@@ -869,7 +869,7 @@ Partial Module mdlMenuTab
                 ' LAST_IMPORT_DATE records the extracted MDB's creation time, not the time of
                 ' import.
                 OraImpSql = "SELECT Count(*) FROM T_IMPORTLOG WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_CODE='" & glbAppInfo.SHIP_CODE & "' AND DEPT_CODE='E';"
-                If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 setCommandObj(OraShpCmd2, , OraImpSql)
                 If OraShpCmd2.ExecuteScalar = 0 Then
                     OraImpSql = "INSERT INTO T_IMPORTLOG (COMPANY_ID, SHIP_CODE, DEPT_CODE, LAST_IMPORT_DATE) VALUES ("
@@ -881,7 +881,7 @@ Partial Module mdlMenuTab
                     OraImpSql = "UPDATE T_IMPORTLOG SET "
                     OraImpSql += "LAST_IMPORT_DATE=" & DECODE_Date(fileExportDateTime, 8) & " "
                     OraImpSql += "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_CODE='" & glbAppInfo.SHIP_CODE & "' AND DEPT_CODE='E'"
-                    If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "='E'", "<>'E'")
+                    If DEPT_CODE <> "E" Then OraImpSql = Replace(OraImpSql, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
                 End If
                 setCommandObj(OraShpCmd, , OraImpSql)
                 log.InfoFormat("[DB] {0}", OraImpSql)

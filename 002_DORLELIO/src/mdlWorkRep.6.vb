@@ -59,9 +59,9 @@ Partial Module mdlWorkRep
         tmpSQL = tmpSQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
         tmpSQL = tmpSQL & "AND EQUIP_CODE='" & escapeSQLValue(varTemp) & "' AND ITEM_CODE='" & Free_Item & "' "
         ' With INIT_DEPT = 0 the lookup becomes DEPT_CODE<>'E', which matches the 'D' row the
-        ' insert writes. The Replace relies on "='E'" appearing only in the department clause at
-        ' this point.
-        If glbAppInfo.INIT_DEPT = 0 Then tmpSQL = Replace(tmpSQL, "='E'", "<>'E'")
+        ' insert writes. The Replace rewrites only the department clause, so an item code E
+        ' is left as it is.
+        If glbAppInfo.INIT_DEPT = 0 Then tmpSQL = Replace(tmpSQL, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
         setCommandObj(cmdDB, Nothing, tmpSQL)
         ' The F00 placeholder plan item is created only when it is missing, so repeated saves add
         ' no duplicates.
@@ -317,9 +317,9 @@ Partial Module mdlWorkRep
                     .SetValue(curRow, 10, frmWorkRep.txtFileNo_RM.Text)
                     .SetValue(curRow, 11, frmWorkRep.txtVoyNo_RM.Text)
 
-                    .SetValue(curRow, 12, frmWorkRep.chkDR_RM.Checked)
-                    .SetValue(curRow, 13, frmWorkRep.chkPR_RM.Checked)
-                    .SetValue(curRow, 14, frmWorkRep.chkAllPC_RM.Checked)
+                    .SetValue(curRow, 12, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkDR_TR2.Checked, frmWorkRep.chkDR_RM.Checked))
+                    .SetValue(curRow, 13, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkPR_TR2.Checked, frmWorkRep.chkPR_RM.Checked))
+                    .SetValue(curRow, 14, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkAllPC_TR2.Checked, frmWorkRep.chkAllPC_RM.Checked))
 
                     .SetValue(curRow, 15, IIf(DECODE_Str(frmWorkRep.txtShipsComment_RM.Text, 0) <> "", True, False))
                     .SetValue(curRow, 16, IIf(DECODE_Str(frmWorkRep.txtCompanyComment_RM.Text, 0) <> "", True, False))
