@@ -1,4 +1,0 @@
-Partial Class dlgFilter
-    Inherits System.Windows.Forms.Form
-
-End Class
