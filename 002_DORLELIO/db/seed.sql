@@ -10,7 +10,7 @@ INSERT INTO M_COMPANY (COMPANY_ID, COMPANY_NAME, COMPANY_CODE, EXPIRE_DATE, ADDR
 VALUES (1, 'Sample Shipping Co., Ltd.', 'SMP', '2099-12-31 00:00:00',
         '1-1 Kaigan, Minato-ku, Tokyo', '03-0000-0000', '03-0000-0001');
 
--- 001's new-database defaults (clsDBConv.2.vb:183-205) plus the LTP start month (DATA2),
+-- 001's new-database defaults (clsDBConv.CreateDB.vb:183-205) plus the LTP start month (DATA2),
 -- the equipment-code length (DATA5) and the category title (CONTROL_VAL1).
 INSERT INTO M_OPTION (COMPANY_ID, SYSTEM_NO, OPTION_FLAG1, OPTION_FLAG2, OPTION_FLAG3, OPTION_FLAG4,
   OPTION_FLAG5, OPTION_FLAG6, OPTION_FLAG7, OPTION_FLAG8, OPTION_FLAG9, OPTION_DATA1, OPTION_DATA2,
@@ -193,7 +193,7 @@ INSERT INTO T_WR_IMP_EXP_HISTORY (COMPANY_ID, SHIP_ID, DEPT_CODE, EXECUTE_DATE, 
  (1,2,'E','2026-11-02 09:00:00','2026-10-01','2026-10-31',1,'2026-11-03 09:00:00',1,'2026-11-02 09:00:00',NULL),
  (1,2,'D','2026-11-02 09:30:00','2026-10-01','2026-10-31',1,'2026-11-03 09:00:00',1,'2026-11-02 09:30:00',NULL);
 
--- Each row is one department; the program writes the _E columns, the _D ones for deck (mdlLTPTab.3.vb:204-219).
+-- Each row is one department; the program writes the _E columns, the _D ones for deck (mdlLTPTab.PlanUpdate.vb:204-219).
 INSERT INTO T_OVERDUE_RATE (COMPANY_ID, SHIP_ID, DEPT_CODE, EXECUTE_DATE, IMPORT_DATE, EXPORT_DATE,
   OVERDUE_D, OVERDUE_E, ALLITEM_D, ALLITEM_E, C_OVERDUE_D, C_OVERDUE_E, C_ALLITEM_D, C_ALLITEM_E) VALUES
  (1,1,'E','2026-09-30 23:00:00',NULL,'2026-10-01 09:00:00', 0,1,0,5, 0,0,0,2),

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Menu page jobs beyond the ship list: export/import through the exchange folder PATH/SERVER (mdlMenuTab.17.vb; the
+' Menu page jobs beyond the ship list: export/import through the exchange folder PATH/SERVER (mdlMenuTab.ExchangeServer.vb; the
 ' .mdb archive itself can't be made here), backup (BackupLib), run-hour report (dlgRunHReport), master maintenance.
 Public Class MenuJobTests
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports FarPoint.Win.Spread
 
-' The main window's menu page (frmMain.2.vb, frmMain.3.vb, mdlMenuTab.vb) in the three modes: rights, ship list,
+' The main window's menu page (frmMain.ShipList.vb, frmMain.MenuPlans.vb, mdlMenuTab.vb) in the three modes: rights, ship list,
 ' ship switch, ship add/modify/delete, fleet outstanding and outstanding views. Exchange, backup, run-hour report
 ' and master maintenance are in MenuJobTests.vb.
 Public Class MenuTests
