@@ -86,7 +86,7 @@ Partial Public Class clsDBConv
             End If
         End If
         Finally
-            If reader IsNot Nothing Then Call closeDataReaderOLEDB(reader)
+            Call closeDataReaderOLEDB(reader)
             Call closeDatabaseOLEDB(conn)
 
             subDispose(command)

@@ -52,7 +52,7 @@ Public Class dlgImportPeriod
             Me.PeriodTo.Text = convDateStr(rs.Item("TO_DATE"))
         End If
         Finally
-            If rs IsNot Nothing Then closeDataReaderOLEDB(rs)
+            closeDataReaderOLEDB(rs)
             closeDatabaseOLEDB(cn)
 
             subDispose(rs)

@@ -295,13 +295,13 @@ Partial Module mdlWorkRep
         End If
 
         Finally
-        If sqlRdA IsNot Nothing Then closeDataReader(sqlRdA)
-        If sqlConnA IsNot Nothing Then closeDatabase(sqlConnA)
+        closeDataReader(sqlRdA)
+        closeDatabase(sqlConnA)
 
         'SQLコマンドの破棄
-        If sqlRdA IsNot Nothing Then subDispose(sqlRdA)
-        If sqlCmdA IsNot Nothing Then subDispose(sqlCmdA)
-        If sqlCmdU IsNot Nothing Then subDispose(sqlCmdU)
+        subDispose(sqlRdA)
+        subDispose(sqlCmdA)
+        subDispose(sqlCmdU)
         End Try
 
         ' The plan count and repair state are recalculated after the plan row has been written and
