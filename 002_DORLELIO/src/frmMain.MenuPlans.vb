@@ -21,7 +21,6 @@ Partial Public Class frmMain
                 glbBrinkMode = 5
             Case "btnInpWR_SBS", "btnInpWR_PICS"
                 'ver2.0.0 Changed From Here------------------------------------------>>>>
-                'Issues 2338
                 If dtpWorkDate_STP.MinDate > Now() Then
                     ' The picker cannot go below MinDate, and Validating rejects any date after
                     ' now. When MinDate is later than now, no work date is valid, so report input

@@ -226,7 +226,7 @@ Partial Module mdlWorkRep
                 If mySingleFlag Then
                     cutOffDate = getShipDelivery()
 
-                    '書き方変えた場合あわせる必要あり。工程ID:DORLELIO_FACTORY-Issue#1484
+                    '書き方変えた場合あわせる必要あり。
                     mySql = "UPDATE M_PLAN SET "
 
                     mySql &= "LAST_DATE_S=" & DECODE_Date(cutOffDate, 7) & ","
@@ -327,7 +327,7 @@ Partial Module mdlWorkRep
                         cutOffDate = getShipDelivery()
                     End If
 
-                    '書き方変えた場合あわせる必要あり。工程ID:DORLELIO_FACTORY-Issue#1484
+                    '書き方変えた場合あわせる必要あり。
                     mySql = "UPDATE M_PLAN SET "
 
                     mySql &= "LAST_DATE_S=" & DECODE_Date(cutOffDate, 7) & ","
