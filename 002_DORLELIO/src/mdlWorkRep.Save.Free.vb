@@ -317,9 +317,10 @@ Partial Module mdlWorkRep
                     .SetValue(curRow, 10, frmWorkRep.txtFileNo_RM.Text)
                     .SetValue(curRow, 11, frmWorkRep.txtVoyNo_RM.Text)
 
-                    .SetValue(curRow, 12, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkDR_TR2.Checked, frmWorkRep.chkDR_RM.Checked))
-                    .SetValue(curRow, 13, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkPR_TR2.Checked, frmWorkRep.chkPR_RM.Checked))
-                    .SetValue(curRow, 14, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkAllPC_TR2.Checked, frmWorkRep.chkAllPC_RM.Checked))
+                    Dim blnTR2 As Boolean = (getOptionValue("OPTION_FLAG17") = 1)
+                    .SetValue(curRow, 12, If(blnTR2, frmWorkRep.chkDR_TR2.Checked, frmWorkRep.chkDR_RM.Checked))
+                    .SetValue(curRow, 13, If(blnTR2, frmWorkRep.chkPR_TR2.Checked, frmWorkRep.chkPR_RM.Checked))
+                    .SetValue(curRow, 14, If(blnTR2, frmWorkRep.chkAllPC_TR2.Checked, frmWorkRep.chkAllPC_RM.Checked))
 
                     .SetValue(curRow, 15, IIf(DECODE_Str(frmWorkRep.txtShipsComment_RM.Text, 0) <> "", True, False))
                     .SetValue(curRow, 16, IIf(DECODE_Str(frmWorkRep.txtCompanyComment_RM.Text, 0) <> "", True, False))

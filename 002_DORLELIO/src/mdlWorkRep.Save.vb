@@ -457,9 +457,10 @@ Partial Module mdlWorkRep
                     End Select
                     .SetValue(w_row, 10, frmWorkRep.txtFileNo_RM.Text)
                     .SetValue(w_row, 11, frmWorkRep.txtVoyNo_RM.Text)
-                    .SetValue(w_row, 12, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkDR_TR2.Checked, frmWorkRep.chkDR_RM.Checked))
-                    .SetValue(w_row, 13, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkPR_TR2.Checked, frmWorkRep.chkPR_RM.Checked))
-                    .SetValue(w_row, 14, IIf(getOptionValue("OPTION_FLAG17") = 1, frmWorkRep.chkAllPC_TR2.Checked, frmWorkRep.chkAllPC_RM.Checked))
+                    Dim blnTR2 As Boolean = (getOptionValue("OPTION_FLAG17") = 1)
+                    .SetValue(w_row, 12, If(blnTR2, frmWorkRep.chkDR_TR2.Checked, frmWorkRep.chkDR_RM.Checked))
+                    .SetValue(w_row, 13, If(blnTR2, frmWorkRep.chkPR_TR2.Checked, frmWorkRep.chkPR_RM.Checked))
+                    .SetValue(w_row, 14, If(blnTR2, frmWorkRep.chkAllPC_TR2.Checked, frmWorkRep.chkAllPC_RM.Checked))
                     ' 2014/02/04 履歴の添付ファイルボタン表示不具合対応 ----- START
                     .SetValue(w_row, 15, IIf((DECODE_Str(frmWorkRep.txtShipsComment_RM.Text, 0) <> ""), True, False))
                     .SetValue(w_row, 16, IIf((DECODE_Str(frmWorkRep.txtCompanyComment_RM.Text, 0) <> ""), True, False))
