@@ -200,7 +200,7 @@ Partial Class clsDBConv
             For i As Short = 1 To 5
                 SQL = SQL & "CONTROL_VAL" & i.ToString & ", "
             Next
-            SQL = SQL.Substring(0, SQL.Length - 1) & ") VALUES ("
+            SQL = SQL.Substring(0, SQL.Length - 2) & ") VALUES ("
             SQL = SQL & m_COMPANYID & ","
             SQL = SQL & "1,"
             For i As Short = 1 To 20
@@ -464,7 +464,7 @@ Partial Class clsDBConv
 
             Else
                 SQL = "SELECT DORLELIO_USE FROM M_EQUIPMENT "
-                SQL = SQL & "WHERE COMPANY_ID=" & m_COMPANYID & " AND SHIP_ID=" & SHIP_ID & " AND DEPT_CODE='" & chkEscapeString(inDataReaderOLEDB.Item("DEPT_CODE").ToString) & "' "
+                SQL = SQL & "WHERE COMPANY_ID=" & inDataReaderOLEDB.Item("COMPANY_ID") & " AND SHIP_ID=" & inDataReaderOLEDB.Item("SHIP_ID") & " AND DEPT_CODE='" & chkEscapeString(inDataReaderOLEDB.Item("DEPT_CODE").ToString) & "' "
                 SQL = SQL & "AND EQUIP_CODE='" & chkEscapeString(inDataReaderOLEDB.Item("EQUIP_CODE").ToString) & "';"
                 Call mdlDBCtl.setCommandObjOLEDB(outCommandOLEDB, Nothing, SQL)
                 Dim blnUse As Boolean = outCommandOLEDB.ExecuteScalar
