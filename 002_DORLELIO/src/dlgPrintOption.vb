@@ -200,10 +200,10 @@ Public Class dlgPrintOption
             Case Keys.Enter, Keys.Delete
             Case Keys.Back, Keys.Escape, Keys.Left, Keys.Right
 
-            Case Keys.D0 To Keys.D9
+            Case Keys.D0 To Keys.D9, Keys.NumPad0 To Keys.NumPad9
 
             Case Else
-                e.SuppressKeyPress = False
+                e.SuppressKeyPress = True
 
         End Select
     End Sub

@@ -72,6 +72,18 @@ Public Class DialogTests
         Next
     End Sub
 
+    <Test> Public Sub PrintOptionPageBoxesTakeOnlyDigits()
+        TestEnv.Start()
+        Using f As New dlgPrintOption
+            f.Show()
+            For Each k As Keys In {Keys.A, Keys.D5, Keys.NumPad5, Keys.Back}
+                Dim e As New KeyEventArgs(k)
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtStartNo, {e})
+                Check.AreEqual(k = Keys.A, e.SuppressKeyPress, "key " & k.ToString & " suppressed")
+            Next
+        End Using
+    End Sub
+
     <Test> Public Sub CodeSearchFindsTheRowInTheCurrentGrid()
         OpenMain()
         With Forms.frmMain
