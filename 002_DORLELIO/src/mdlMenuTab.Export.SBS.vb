@@ -543,7 +543,8 @@ NEXT_REP_LOOP:
             Call closeDataReader(RS_SYSDB_L)
 
             ' Equipment taken out of DORLELIO use but flagged 'PD' is still exported so the office can
-            ' see the removal. The delete and flag reset below must run after this copy.
+            ' see the removal. The delete and flag reset run only once the archive is kept, after the
+            ' size check.
             WK_SQL = "SELECT * FROM M_EQUIPMENT "
             WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
             WK_SQL = WK_SQL & "AND DORLELIO_USE=FALSE AND APPLICATION_FLAG='PD';"
@@ -560,28 +561,6 @@ NEXT_REP_LOOP:
                 EXP_DB_L.ExecuteNonQuery()
             End While
             Call closeDataReader(RS_SYSDB_L)
-
-            ' Only rows unused by both DORLELIO and SPICS are deleted. The rest keep the row and only
-            ' lose the 'PD' flag.
-            WK_SQL = "DELETE FROM M_EQUIPMENT "
-            WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
-            WK_SQL = WK_SQL & "AND APPLICATION_FLAG='PD' AND DORLELIO_USE=FALSE AND SPICS_USE=FALSE;"
-            If (glbAppInfo.INIT_DEPT = 0) Then     '部門
-                WK_SQL = Replace(WK_SQL, "='E'", "<>'E'")
-            End If
-            Call setCommandObj(EXP_SYSDB_L, Nothing, WK_SQL)
-            log.InfoFormat("[DB] {0}", WK_SQL)
-            EXP_SYSDB_L.ExecuteNonQuery()
-
-            WK_SQL = "UPDATE M_EQUIPMENT SET APPLICATION_FLAG='' "
-            WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
-            WK_SQL = WK_SQL & "AND APPLICATION_FLAG='PD';"
-            If (glbAppInfo.INIT_DEPT = 0) Then     '部門
-                WK_SQL = Replace(WK_SQL, "='E'", "<>'E'")
-            End If
-            Call setCommandObj(EXP_SYSDB_L, Nothing, WK_SQL)
-            log.InfoFormat("[DB] {0}", WK_SQL)
-            EXP_SYSDB_L.ExecuteNonQuery()
 
             'エクスポート履歴テーブル
             WK_SQL = "INSERT INTO T_WR_IMP_EXP_HISTORY "
@@ -684,6 +663,9 @@ NEXT_REP_LOOP:
                         Call setCommandObj(EXP_SHPDB_L, Nothing, WK_SQL)
                         log.InfoFormat("[DB] {0}", WK_SQL)
                         EXP_SHPDB_L.ExecuteNonQuery()
+                        ' The new row's serial is kept, so that a cancel deletes this row.
+                        Call setCommandObj(EXP_SHPDB_L, Nothing, "SELECT @@IDENTITY;")
+                        serial = EXP_SHPDB_L.ExecuteScalar
                     End If
                 End If
                 Call closeDataReader(RS_SHPDB_L)
@@ -798,10 +780,12 @@ NEXT_REP_LOOP:
             '圧縮ファイル作成
             If File_Cnt > 0 Then
                 If (CreateZip(SV_TempPath, ExportFileName, 1) = False) Then
+                    ' The snapshot goes back to Temp, and the Catch block below undoes the export on
+                    ' the ship connection, which stays open for it.
+                    If (f_exp_plan = True) Then Call IO.File.Move(glbINIPATH & "\PMSC_PLANSV_DB.mdb", ExportPlanDBFile)
                     dlgProgress.Close()
                     Call closeDatabase(CNN_SYSDB_L)
-                    Call closeDatabase(CNN_SHPDB_L)
-                    Call closeDatabase(CNN_EXPDB_L)
+                    Call closeDatabaseOLEDB(CNN_EXPDB_L)
                     If (IO.File.Exists(ExportDBFile)) Then IO.File.Delete(ExportDBFile)
                     If (IO.File.Exists(ImportDBFile)) Then IO.File.Delete(ImportDBFile)
                     Call subDeleteFile(SV_TempPath & "\Attachment", "*.*")
@@ -815,14 +799,14 @@ NEXT_REP_LOOP:
                         IO.Directory.Delete(SV_TempPath & "\Report")
                     End If
                     log.DebugFormat("[TRACE] Return {0} : {1}", 5, System.Reflection.MethodBase.GetCurrentMethod.Name)
-                    Exit Sub
+                    Throw New IO.IOException(glbMSG)
                 End If
             Else
                 If (CreateZip(ExportDBFile, ExportFileName, 0) = False) Then
                     dlgProgress.Close()
                     Call closeDatabase(CNN_SYSDB_L)
                     Call closeDatabase(CNN_SHPDB_L)
-                    Call closeDatabase(CNN_EXPDB_L)
+                    Call closeDatabaseOLEDB(CNN_EXPDB_L)
                     If (IO.File.Exists(ExportDBFile)) Then IO.File.Delete(ExportDBFile)
                     If (IO.File.Exists(ImportDBFile)) Then IO.File.Delete(ImportDBFile)
                     log.DebugFormat("[TRACE] Return {0} : {1}", 6, System.Reflection.MethodBase.GetCurrentMethod.Name)
@@ -899,8 +883,8 @@ NEXT_REP_LOOP:
 
                                 While RS_PLANDB_L.Read
                                     WK_SQL = "INSERT INTO M_PLAN "
-                                    WK_SQL = WK_SQL & makeINSQuery(RS_PLANDB_L, 0, Fields)
-                                    Call setCommandObjOLEDB(EXP_SHPDB_L, Nothing, WK_SQL)
+                                    WK_SQL = WK_SQL & makeINSQuery(RS_PLANDB_L, glbAppInfo.DB_TYPE, Fields)
+                                    Call setCommandObj(EXP_SHPDB_L, Nothing, WK_SQL)
                                     log.InfoFormat("[DB] {0}", WK_SQL)
                                     EXP_SHPDB_L.ExecuteNonQuery()
                                 End While
@@ -971,6 +955,30 @@ NEXT_REP_LOOP:
                 End If
             End If
 
+            If (f_auto_cancel = False) Then
+                ' Only rows unused by both DORLELIO and SPICS are deleted. The rest keep the row and only
+                ' lose the 'PD' flag.
+                WK_SQL = "DELETE FROM M_EQUIPMENT "
+                WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+                WK_SQL = WK_SQL & "AND APPLICATION_FLAG='PD' AND DORLELIO_USE=FALSE AND SPICS_USE=FALSE;"
+                If (glbAppInfo.INIT_DEPT = 0) Then     '部門
+                    WK_SQL = Replace(WK_SQL, "='E'", "<>'E'")
+                End If
+                Call setCommandObj(EXP_SYSDB_L, Nothing, WK_SQL)
+                log.InfoFormat("[DB] {0}", WK_SQL)
+                EXP_SYSDB_L.ExecuteNonQuery()
+
+                WK_SQL = "UPDATE M_EQUIPMENT SET APPLICATION_FLAG='' "
+                WK_SQL = WK_SQL & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' "
+                WK_SQL = WK_SQL & "AND APPLICATION_FLAG='PD';"
+                If (glbAppInfo.INIT_DEPT = 0) Then     '部門
+                    WK_SQL = Replace(WK_SQL, "='E'", "<>'E'")
+                End If
+                Call setCommandObj(EXP_SYSDB_L, Nothing, WK_SQL)
+                log.InfoFormat("[DB] {0}", WK_SQL)
+                EXP_SYSDB_L.ExecuteNonQuery()
+            End If
+
             Call closeDatabase(CNN_SYSDB_L)
             Call closeDatabase(CNN_SHPDB_L)
             dlgProgress.Close()
@@ -1008,8 +1016,8 @@ NEXT_REP_LOOP:
 
 
             ' This rebuilds the department's live plan rows from the snapshot taken before the
-            ' plan changes.
-            If (IO.File.Exists(ExportPlanDBFile)) Then
+            ' plan changes, once the snapshot is complete.
+            If (f_exp_plan = True AndAlso IO.File.Exists(ExportPlanDBFile)) Then
                 '計画SVファイルのインポート
                 CNN_PLANDB_L = openDatabaseOLEDB(PlanDBCnnStr_L)
 
@@ -1029,9 +1037,9 @@ NEXT_REP_LOOP:
 
                     While RS_PLANDB_L.Read
                         WK_SQL = "INSERT INTO M_PLAN "
-                        WK_SQL = WK_SQL & makeINSQuery(RS_PLANDB_L, 0, "")
+                        WK_SQL = WK_SQL & makeINSQuery(RS_PLANDB_L, glbAppInfo.DB_TYPE, "")
 
-                        Call setCommandObjOLEDB(EXP_SHPDB_L, Nothing, WK_SQL)
+                        Call setCommandObj(EXP_SHPDB_L, Nothing, WK_SQL)
                         log.InfoFormat("[DB] {0}", WK_SQL)
                         EXP_SHPDB_L.ExecuteNonQuery()
                     End While
@@ -1098,7 +1106,7 @@ NEXT_REP_LOOP:
             dlgProgress.Close()
 
             Call closeDatabase(CNN_SHPDB_L)
-            Call closeDatabase(CNN_EXPDB_L)
+            Call closeDatabaseOLEDB(CNN_EXPDB_L)
             ' A half-written archive is removed so the user is not left with it.
             If (IO.File.Exists(ExportFileName)) Then IO.File.Delete(ExportFileName)
             If (IO.File.Exists(ExportDBFile)) Then IO.File.Delete(ExportDBFile)
@@ -1113,7 +1121,7 @@ NEXT_REP_LOOP:
         End Try
 
         Call closeDatabase(CNN_SYSDB_L)
-        Call closeDatabase(CNN_EXPDB_L)
+        Call closeDatabaseOLEDB(CNN_EXPDB_L)
         Call closeDatabase(CNN_SHPDB_L)
 
         Cursor.Current = Cursors.Default
