@@ -441,8 +441,7 @@ Partial Module mdlMenuTab
                 log.InfoFormat("[DB] {0}", sqlstr)
                 cmd.ExecuteNonQuery()
                 Dim attachment_file_info As System.IO.FileInfo()
-                ' An error anywhere in this pass ends the loop at that row. The rows already
-                ' written stay in the transaction, and the import carries on to the commit.
+                ' An error anywhere in this pass is passed on, so the whole import is rolled back.
                 Try
                     'Reportテーブルのレコードを取込む。(条件：IMP_DECK_SIGN='E'に関する抽出はない。)
                     sqlstr = "SELECT * FROM M_REPORT WHERE EXT_JOB_TYPE='HQS_JOB';"
@@ -476,6 +475,7 @@ Partial Module mdlMenuTab
                     log.ErrorFormat("[MESSAGE] An exception occurred but passed.")
                     log.ErrorFormat("[MESSAGE] Exception occurred. Message :{0}", exEx.Message)
                     log.ErrorFormat("[TRACE] Exception occurred. StackTrace :{0}", exEx.StackTrace)
+                    Throw
                 Finally
                     Call closeDataReaderOLEDB(rs)
                 End Try
@@ -554,6 +554,9 @@ Partial Module mdlMenuTab
                             sqlstr = "UPDATE M_EQUIPMENT SET EQUIPMENTS_Master_ID=EQUIP_ID "
                             sqlstr = sqlstr & "WHERE COMPANY_ID=" & glbCompanyID & " AND SHIP_ID=" & glbAppInfo.SHIP_ID & " AND DEPT_CODE='E' AND DORLELIO_USE=TRUE "
                             sqlstr = sqlstr & "AND EQUIP_CODE='" & chkEscapeStringOLEDB(rs("EQUIP_CODE")) & "';"
+                            If impDeptCode <> "E" Then
+                                sqlstr = Replace(sqlstr, "DEPT_CODE='E'", "DEPT_CODE<>'E'")
+                            End If
                             Call setCommandObj(rsCom, Nothing, sqlstr)
                             log.InfoFormat("[DB] {0}", sqlstr)
                             rsCom.ExecuteNonQuery()
