@@ -21,6 +21,7 @@ Partial Module mdlWorkRep
         Dim flgOT_EDIT As Boolean
 
         Dim valREP_TYPE As Object
+        Dim delCheckSheets As New List(Of String)
         strORG_CD = ""
         strSTF_CD = ""
 
@@ -83,10 +84,10 @@ Partial Module mdlWorkRep
                         Select Case glbAppInfo.SYSMODE
                             Case 0
                                 If getOptionValue("OPTION_FLAG10") > 0 Then
-                                    ' Removes files named by the row's codes and SID with any
-                                    ' suffix. For example, ORG "A1", STF "S2", SID 15 gives
-                                    ' "A1-S2_15-*.*". This runs per row, before the commit.
-                                    subDeleteFile(glbCheckSPATH, strORG_CD & "-" & strSTF_CD & "_" & CStr(tmpAutoSID) & "-*" & ".*")
+                                    ' Files named by the row's codes and SID with any suffix are
+                                    ' removed after the commit. For example, ORG "A1", STF "S2",
+                                    ' SID 15 gives "A1-S2_15-*.*".
+                                    delCheckSheets.Add(strORG_CD & "-" & strSTF_CD & "_" & CStr(tmpAutoSID) & "-*" & ".*")
                                 End If
                         End Select
 
@@ -99,6 +100,9 @@ Partial Module mdlWorkRep
         End With
         ' end the whole tran
         Call wkTR.Commit()
+        For Each delCheckSheet As String In delCheckSheets
+            subDeleteFile(glbCheckSPATH, delCheckSheet)
+        Next
 CommitAndExit:
         frmMain.Cursor = Cursors.Default
         closeDatabase(wkDB)
